@@ -7,6 +7,9 @@ Public Class EditConfig_
     Public Enum CVType As Byte
         正常显示 = 0
         显示时间 = 1
+        CView = 正常显示
+        NumViewStyle = 正常显示
+        TextBox = 正常显示
     End Enum
 
 #Region "属性"

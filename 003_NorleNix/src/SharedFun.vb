@@ -304,36 +304,36 @@ Public Class SharedFun
     ''' <remarks>20160405</remarks>
     Public Shared Function GetDoubleNum(ByVal SourceNum As Double, Optional ByVal point As Byte = 1, _
                                         Optional ByVal Flag As Add_Cut = Add_Cut.进位) As String
-        Dim decimalNum As Double
+        Dim decimalNum As Decimal
 
-        ' Each branch first cuts the value to the target precision with CLng and integer division.
-        ' Rounding up then adds one unit if anything was cut off. Point 0 yields a whole number:
-        ' 2.3 gives 3 when rounding up and "2.0" when truncating.
+        ' Each branch first cuts the value to the target precision with Fix on its Decimal value, so
+        ' no digit is rounded up. Rounding up then adds one unit if anything was cut off. Point 0
+        ' yields a whole number: 2.3 gives 3 when rounding up and "2.0" when truncating.
         If point = 0 Then
             '保留小数点后1位
-            decimalNum = CLng(SourceNum * 10) \ 10
+            decimalNum = Fix(CDec(SourceNum))
             If Flag = Add_Cut.进位 Then
-                Return IIf(SourceNum - decimalNum > 0, decimalNum + 1, decimalNum)
+                Return IIf(CDec(SourceNum) - decimalNum > 0, decimalNum + 1, decimalNum)
             Else
                 Return Format(decimalNum, "0.0")
             End If
 
         ElseIf point = 1 Then
             '保留小数点后1位
-            decimalNum = (CLng(SourceNum * 100) \ 10) / 10
+            decimalNum = Fix(CDec(SourceNum) * 10) / 10
             If Flag = Add_Cut.进位 Then
                 ' 2.34 gives "2.4" when rounding up and "2.3" when truncating.
-                Return IIf(SourceNum - decimalNum > 0, Format(decimalNum + 0.1, "0.0"), Format(decimalNum, "0.0"))
+                Return IIf(CDec(SourceNum) - decimalNum > 0, Format(decimalNum + 0.1, "0.0"), Format(decimalNum, "0.0"))
             Else
                 Return Format(decimalNum, "0.0")
             End If
 
         ElseIf point = 2 Then
             '保留小数点2位
-            decimalNum = (CLng(SourceNum * 1000) \ 10) / 100
+            decimalNum = Fix(CDec(SourceNum) * 100) / 100
             If Flag = Add_Cut.进位 Then
                 ' 1.234 gives "1.24" when rounding up and "1.23" when truncating.
-                Return IIf(SourceNum - decimalNum > 0, Format(decimalNum + 0.01, "0.00"), Format(decimalNum, "0.00"))
+                Return IIf(CDec(SourceNum) - decimalNum > 0, Format(decimalNum + 0.01, "0.00"), Format(decimalNum, "0.00"))
             Else
                 Return Format(decimalNum, "0.00")
             End If

@@ -1,0 +1,194 @@
+''' <summary>
+''' 控制器插件的基类与各部分共用的状态：主窗口把串口、进度条、取消按钮和当前页面交给这里，
+''' 各控制器的周期(WorkMain)和页面通过 ComCmd 交换命令。
+''' </summary>
+Public Class Common
+    Inherits SharedFun
+
+#Region "枚举"
+    ''' <summary>
+    ''' 界面语言。各部分用的不同写法都是同一个值的别名：简体 0，英文 1，繁体 2。
+    ''' </summary>
+    Public Enum _Language
+        简体中文 = 0
+        中文 = 0
+        Chinese = 0
+        SimpleChinese = 0
+        Simplified_Chinese = 0
+        CN = 0
+        Chinese_S = 0
+        English = 1
+        繁体中文 = 2
+        繁体 = 2
+        TraditionalChinese = 2
+        Traditional_Chinese = 2
+        TW = 2
+        Chinese_T = 2
+    End Enum
+
+    ''' <summary>
+    ''' 当前报警状态，正常与 OtherAlarm 相同。
+    ''' </summary>
+    Public Enum _AlarmType
+        OtherAlarm = 0
+        正常 = 0
+        WarningAlarm = 1
+        ShutdownAlarm = 2
+        TripAlarm = 3
+        TripAndStopAlarm = 4
+        紧急停机 = 5
+    End Enum
+
+    ''' <summary>
+    ''' 通讯方式：串口或 USB HID(SelectUSB 与 HIDUSB 相同)。
+    ''' </summary>
+    Public Enum _ComType
+        SerialPort = 0
+        HIDUSB = 1
+        SelectUSB = 1
+    End Enum
+
+    ''' <summary>
+    ''' 页面和主窗口向通讯周期发出的命令，周期执行后清除。
+    ''' </summary>
+    Public Structure _ComCmd
+        Public RConfig As Boolean
+        Public WConfig As Boolean
+        Public RData As Integer
+        Public WriteClearFlash As Boolean
+        Public WriteChars As Boolean
+        Public WriteLangString As Boolean
+        Public RLCDDisPlay As Boolean
+        Public RModeConfig As Boolean
+        Public ReadUcode As Boolean
+        Public ClearLabelStrWord As Boolean
+        ''' <summary>非0时写校准数据，低16位为首个寄存器地址</summary>
+        Public WriteJZData As ULong
+        Public ReadJZData As Boolean
+        ''' <summary>遥控命令：线圈号+1，0 表示无命令</summary>
+        Public RemoteControl As Integer
+        Public ReadEventLog As Boolean
+        Public ClrEventLog As Boolean
+        Public WritePicture As Boolean
+        Public ReadMonitorData As Boolean
+        Public ReadCommConfig As Boolean
+    End Structure
+#End Region
+
+#Region "共用状态"
+    Public Shared ComCmd As _ComCmd
+    Public Shared ModAddr As Byte = 1
+    Public Shared COM As System.IO.Ports.SerialPort
+    Public Shared _Parity As System.IO.Ports.Parity = System.IO.Ports.Parity.None
+    Public Shared _BaudRate As Integer = 9600
+    Public Shared ComStyle As _ComType = _ComType.SerialPort
+    Public Shared USB_Com As Boolean
+    ''' <summary>USB HID 帧序号 1-255</summary>
+    Public Shared YzCode As Byte
+    ''' <summary>接收超时定时器，由插件把 Tick 接到本部分的 Tmr_Rxd_Flag</summary>
+    Public Shared Tmr_Rxd As New System.Windows.Forms.Timer
+    Public Shared CRCH As Byte = &HFF
+    Public Shared CRCL As Byte = &HFF
+
+    Public Shared ProgressBar As System.Windows.Forms.ProgressBar
+    Public Shared BtnCancel As Button
+    Public Shared CancelFlag As Boolean
+    ''' <summary>当前打开的页面</summary>
+    Public Shared fr As Form
+    Public Shared frmMain As Form
+    Public Shared Frm_MDI As Form
+    Public Shared TopLable As System.Windows.Forms.Label
+
+    Public Shared ModName As String = ""
+    Public Shared ContrConfigName As String = ""
+    Public Shared ContrMonitorName As String = ""
+    Public Shared MonitorVersion As UInt16
+
+    Public Shared Com_Err As Boolean
+    Public Shared ComData_Err As Boolean
+    Public Shared Com_Hold As Boolean
+    Public Shared Com_Refresh As Boolean
+    Public Shared ReadOrNot As Boolean
+    Public Shared WriteZKFlag As Boolean
+    Public Shared AlarmType As _AlarmType
+    Public Shared Language As _Language = _Language.简体中文
+    Public Shared selectCurve As CurveInfo
+#End Region
+
+    ''' <summary>
+    ''' CRC-16/Modbus 累加一个字节，调用前 CRCH、CRCL 置 &amp;HFF，发送时低位(CRCL)在前。
+    ''' </summary>
+    Public Shared Sub Calc_CRC(ByVal data As Byte)
+        Dim crc As Integer = ((CInt(CRCH) << 8) Or CRCL) Xor data
+        For i As Integer = 0 To 7
+            If (crc And 1) = 1 Then
+                crc = (crc >> 1) Xor &HA001
+            Else
+                crc >>= 1
+            End If
+        Next
+        CRCH = (crc >> 8) And &HFF
+        CRCL = crc And &HFF
+    End Sub
+
+    ''' <summary>
+    ''' 调试输出
+    ''' </summary>
+    Public Shared Sub debugPrint(ByVal s As String, Optional ByVal flag As Boolean = False)
+        Debug.Print(s)
+    End Sub
+
+    ''' <summary>
+    ''' 记录控制器报告的型号代码
+    ''' </summary>
+    Public Shared Sub SetMmonitorName(ByVal code As UInt16)
+        ContrMonitorName = CStr(code)
+    End Sub
+
+#Region "插件"
+    Public Overridable Sub LoadTree(ByRef TV As TreeView)
+    End Sub
+
+    Public Overridable Sub TreeViewEvents(ByVal e As TreeViewEventArgs)
+    End Sub
+
+    Public Overridable Function SaveFile(ByVal FileName As String) As Boolean
+        Return False
+    End Function
+
+    Public Overridable Function LoadFile(ByVal FileName As String) As Boolean
+        Return False
+    End Function
+
+    ''' <summary>
+    ''' 每个周期共用的部分：把设定的波特率和校验位用到已打开的串口上。
+    ''' </summary>
+    Public Overridable Sub Main_Cycle()
+        If COM IsNot Nothing AndAlso COM.IsOpen Then
+            If _Parity <> COM.Parity Then COM.Parity = _Parity
+            If _BaudRate <> COM.BaudRate Then COM.BaudRate = _BaudRate
+        End If
+    End Sub
+#End Region
+End Class
+
+''' <summary>
+''' 曲线类型，顺序与 Mod_Curve 的 CurveType_C/TW/E 相同
+''' </summary>
+Public Enum CurveType
+    温度 = 0
+    压力 = 1
+    液位 = 2
+End Enum
+
+''' <summary>
+''' 曲线库中的一条曲线及其 XML 节点
+''' </summary>
+Public Structure CurveInfo
+    Public CurveTypeNode As System.Xml.XmlNode
+    Public CurveNode As System.Xml.XmlNode
+    Public CurveNameNode As System.Xml.XmlNode
+    Public CurvePointNode As System.Xml.XmlNode
+    Public PointXY() As Point
+    Public CurveType As CurveType
+End Structure
