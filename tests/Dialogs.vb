@@ -1,18 +1,21 @@
 ''' <summary>
-''' Closes the next modal dialog (a MsgBox or a form shown with ShowDialog) from a timer that ticks
-''' inside its message loop, and keeps its caption and text so a test can check what it said.
+''' Closes the next modal dialog (a MsgBox, an InputBox or a form shown with ShowDialog) from a timer
+''' that ticks inside its message loop, and keeps its caption and text so a test can check what it
+''' said. An InputBox gets Typed in its text box.
 ''' </summary>
 Public Class Dialogs
     Public Shared Captions As New List(Of String)
     Public Shared Texts As New List(Of String)
     Private Shared WithEvents Tmr As New Timer With {.Interval = 100}
     Private Shared result As DialogResult
+    Private Shared typed As String
 
     ''' <summary>Answers every modal dialog that comes up with the given result.</summary>
-    Public Shared Sub Answer(ByVal reply As DialogResult)
+    Public Shared Sub Answer(ByVal reply As DialogResult, Optional ByVal text As String = "")
         Captions.Clear()
         Texts.Clear()
         result = reply
+        typed = text
         Tmr.Start()
     End Sub
 
@@ -26,9 +29,34 @@ Public Class Dialogs
                 Captions.Add(f.Text)
                 Dim fld = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Texts.Add(If(fld Is Nothing, "", CStr(fld.GetValue(f))))
+                Dim box = FindTextBox(f)
+                If box IsNot Nothing Then
+                    box.Text = typed
+                    If TypeOf f.AcceptButton Is Button Then CType(f.AcceptButton, Button).PerformClick() : Exit For
+                End If
                 f.DialogResult = result
                 Exit For
             End If
         Next
     End Sub
+
+    Private Shared Function FindTextBox(ByVal c As Control) As TextBox
+        For Each child As Control In c.Controls
+            If TypeOf child Is TextBox Then Return child
+            Dim inner = FindTextBox(child)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>Runs the message loop until done() holds or the time is up.</summary>
+    Public Shared Function Pump(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 60) As Boolean
+        Dim t As DateTime = Now
+        Do Until done()
+            If (Now - t).TotalSeconds > seconds Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(5)
+        Loop
+        Return True
+    End Function
 End Class

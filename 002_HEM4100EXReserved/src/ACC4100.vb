@@ -12,6 +12,8 @@ Public Class ACC4100
         ContrConfigName = _Name
         ContrMonitorName = ContrConfigName
         InitValue_ACC4100.SetInitvalue()
+        RemoveHandler Tmr_Rxd.Tick, AddressOf Common_ACC4100.Tmr_Rxd_Tick
+        AddHandler Tmr_Rxd.Tick, AddressOf Common_ACC4100.Tmr_Rxd_Tick
     End Sub
 
     ''' <summary>

@@ -1,6 +1,8 @@
 Module Define_ACC4100
+    '记录已读信息标志
     Public ReadValueFlag As Boolean = False    '用来设定后台轮流读数据 
     Public SoftPassword As UShort = 0           '电脑端软件密码
+    '写控制器密码标志
     Public IFWriteContrPassword As Boolean
     Public ContrPassword As UShort
 
@@ -10,6 +12,11 @@ Module Define_ACC4100
     Public InData() As UShort         '发送接收数据包 
     Public Tmr_Rxd_Flag As Boolean    '接收数据包完成时，置1
 
+#Region "自定义泛型类"
+    ''' <summary>
+    ''' One shared collection per settings group. SaveFile writes each under an element named by its
+    ''' Name, and LoadFile finds it again by that name.
+    ''' </summary>
     Public BigConfig_Timer As BigConfig       '设置定时器结构
     Public BigConfig_Engine As BigConfig      '设置发动机结构
     Public BigConfig_Module As BigConfig      '设置模块结构
@@ -18,6 +25,11 @@ Module Define_ACC4100
     Public BigConfig_Output As BigConfig     '设置输出结构
     Public BigConfig_Maintain As BigConfig     '设置维护结构
     Public BigConfig_String As BigConfig     '设置字符串结构
+    Public BigConfig_Alt As BigConfig  '选择性配置泛型集
+#End Region
+    Public Config_Other As New Config_Other_struct     '其他设置
+    Public Class Config_Other_struct
+    End Class
 
     ''' <summary>
     ''' The upper bound is 126, so this holds 127 words, indexed 0 to 126.

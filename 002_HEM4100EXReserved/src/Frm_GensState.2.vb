@@ -1,5 +1,3 @@
-Imports Interop.TeeChart
-Imports AxInterop.TeeChart
 Imports NorleNix.Frm_VirtualKeyBoard
 Imports NorleNix.Common
 Partial Public Class Frm_GensState

@@ -47,6 +47,27 @@ Partial Public Class Frm_GensState
         InitializeComponent()
     End Sub
 
+    ''' <summary>
+    ''' 各控件的语言文本
+    ''' </summary>
+    Private Sub Linguister()
+    End Sub
+
+    ''' <summary>
+    ''' 停机、警告、指示的显示表
+    ''' </summary>
+    Private Sub InitUserCustomStringInArray()
+        ShutDown_C_real = ShutDown_C.Clone
+        ShutDown_TW_real = ShutDown_TW.Clone
+        ShutDown_E_real = ShutDown_E.Clone
+        Warn_C_real = Warn_C.Clone
+        Warn_TW_real = Warn_TW.Clone
+        Warn_E_real = Warn_E.Clone
+        Indicate_C_real = Indicate_C.Clone
+        Indicate_TW_real = Indicate_TW.Clone
+        Indicate_E_real = Indicate_E.Clone
+    End Sub
+
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)

@@ -108,13 +108,14 @@ Public Class BigConfig
             End If
           End If
         ElseIf CancelFlag = True Then
+          CancelFlag = False
           Return False
         End If
       End If
 
       ' The flag is cleared before returning, so the next write does not start cancelled.
       If CancelFlag = True Then CancelFlag = False : Return False
-      ProgressBar.Value = BarValue + CInt(i * SpacBar)
+      NorleNix.Common.ProgressBar.Value = BarValue + CInt(i * SpacBar)
     Next
     Return True
   End Function

@@ -139,6 +139,13 @@ Public Class Common
     End Sub
 
     ''' <summary>
+    ''' 判断某位是0或者1，同 BitByteN
+    ''' </summary>
+    Public Shared Function BitDataN(ByVal D As UInt16, ByVal d1 As UInt16) As Boolean
+        Return BitByteN(D, d1)
+    End Function
+
+    ''' <summary>
     ''' 记录控制器报告的型号代码
     ''' </summary>
     Public Shared Sub SetMmonitorName(ByVal code As UInt16)

@@ -2,7 +2,7 @@
 ''' Module state covers one device at a time: a write handle, an overlapped read handle and one
 ''' event.
 ''' </summary>
-Module USB_HID_ACC4100
+Public Module USB_HID_ACC4100
     Private bAlertable As Integer
     Private Capabilities As USB_HID_API_ACC4100.HIDP_CAPS
     Private DataString As String
@@ -357,7 +357,7 @@ Module USB_HID_ACC4100
 
 
         If Not MyDeviceDetected And Not DriveContion Then
-            MsgBox(Common_ACC4100.Info(ParaSet_ACC4100.info_Text.通讯失败), MsgBoxStyle.Exclamation, Common_ACC4100.Info(ParaSet_ACC4100.info_Text.错误))
+            MsgBox(Mod_Define.Info(Mod_Define.info_Text.通讯失败), MsgBoxStyle.Exclamation, Mod_Define.Info(Mod_Define.info_Text.错误))
         Else
             If Not MyDeviceDetected And DriveContion Then
                 MyDeviceDetected = FindTheHid()

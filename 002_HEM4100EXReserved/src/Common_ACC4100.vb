@@ -1,0 +1,193 @@
+Imports NorleNix
+Imports STDLLCOMMON = NorleNix.Common
+
+''' <summary>
+''' 本控制器共用的函数：Modbus 读写、密码检查、提示文本、事件记录。
+''' </summary>
+Module Common_ACC4100
+    Public Enum ReadPWResult
+        通讯失败
+        密码错误
+        密码正确
+    End Enum
+
+    ''' <summary>
+    ''' 按当前语言取提示文本
+    ''' </summary>
+    Public Function Info(ByVal inftxt As ParaSet_ACC4100.info_Text) As String
+        Return SharedFun.GetLanString(inftxt, ParaSet_ACC4100.info_Text_C, ParaSet_ACC4100.info_Text_TW, ParaSet_ACC4100.info_Text_E)
+    End Function
+
+    Public Sub AddComboItem(ByRef Combo As ComboBox, ByVal Str_C() As String, ByVal Str_TW() As String, ByVal Str_E() As String)
+        SharedFun.AddComboItem(Combo, Str_C, Str_TW, Str_E)
+    End Sub
+
+    Public Function ByteArray2HexString(ByVal data As Byte()) As String
+        Return SharedFun.ByteArray2HexString(data)
+    End Function
+
+    Public Function GetDisplayStr(ByVal Str_C() As String, ByVal Str_TW() As String, ByVal Str_E() As String, ByVal Index As UInt16) As String
+        Return SharedFun.GetLanString(Index, Str_C, Str_TW, Str_E)
+    End Function
+
+    ''' <summary>
+    ''' 把文本截到 MaxByte 个字节以内，字节数按 string_Conversion_A 计：ASCII 1 个，其它 2 个。
+    ''' </summary>
+    Public Sub ChkTxtMaxByte(ByVal txt As TextBox, ByVal MaxByte As Integer)
+        Dim n As Integer = 0
+        For K As Integer = 1 To Len(txt.Text)
+            Dim LW As String = Mid$(txt.Text, K, 1)
+            n += IIf(AscW(LW) >= 250 Or Asc(LW) < 0, 2, 1)
+            If n > MaxByte Then
+                txt.Text = Left(txt.Text, K - 1)
+                txt.SelectionStart = txt.Text.Length
+                Exit Sub
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' 开关量图片：位为 1 显示闭合，为 0 显示断开
+    ''' </summary>
+    Public Sub DigitalDisplayN(ByVal ctrl As PictureBox, ByVal D As UInt16, ByVal n As Integer)
+        ctrl.Image = IIf(SharedFun.BitByteN(D, n), My.Resources.Resources.开关_合, My.Resources.Resources.开关_断)
+    End Sub
+
+    ''' <summary>
+    ''' 指示灯图片：位为 1 点亮，为 0 熄灭
+    ''' </summary>
+    Public Sub LedDisplayN1(ByVal ctrl As PictureBox, ByVal D As UInt16, ByVal n As Integer)
+        ctrl.Image = IIf(SharedFun.BitByteN(D, n), My.Resources.Resources.Green_light, My.Resources.Resources.Green_Ulight)
+    End Sub
+
+    ''' <summary>
+    ''' 接收超时定时器到时，结束 RWWords 与 ReadWriteData 的等待
+    ''' </summary>
+    Public Sub Tmr_Rxd_Tick(ByVal sender As Object, ByVal e As EventArgs)
+        Define_ACC4100.Tmr_Rxd_Flag = True
+    End Sub
+
+    ''' <summary>
+    ''' 读控制器密码(模块设置第 3 项)，与用户输入的密码比较。
+    ''' </summary>
+    Public Function ReadModulePassword() As ReadPWResult
+        If Not ReadWriteData(STDLLCOMMON.ModAddr, 3, Mod_Enum_ACC4100.Addr_Config_Module + 3, 1, 0) Then Return ReadPWResult.通讯失败
+        Define_ACC4100.ContrPassword = Define_ACC4100.InData(0)
+        Dim typed As String = InputBox(GetDisplayStr({"密码设置"}, {"密碼設置"}, {"Password"}, 0), STDLLCOMMON.ModName)
+        Define_ACC4100.SoftPassword = IIf(IsNumeric(typed) AndAlso Val(typed) >= 0 AndAlso Val(typed) <= 65535, Val(typed), 65535)
+        If typed = "" OrElse Define_ACC4100.SoftPassword <> Define_ACC4100.ContrPassword Then
+            MsgBox(Info(ParaSet_ACC4100.info_Text.密码错误或无权操作), MsgBoxStyle.Exclamation, STDLLCOMMON.ModName)
+            Return ReadPWResult.密码错误
+        End If
+        Return ReadPWResult.密码正确
+    End Function
+
+    ''' <summary>
+    ''' 一次 Modbus 请求：功能码 3 读 NumOrValue 个寄存器到 InData(超过 125 个时分几次读)，
+    ''' 功能码 5/6 写一个线圈/寄存器。串口或 USB HID 按 ComStyle；没有回复或回复不对都算失败。
+    ''' </summary>
+    Public Function ReadWriteData(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal StartAddr As UInt16, ByVal NumOrValue As UInt16, ByVal x As Integer) As Boolean
+        If FunNum = 3 Then
+            ReDim Define_ACC4100.InData(Math.Max(CInt(NumOrValue), 1) - 1)
+            Dim done As Integer = 0
+            Do While done < NumOrValue
+                Dim n As Integer = Math.Min(125, NumOrValue - done)
+                Dim reply() As Byte = Transfer(Addr, FunNum, StartAddr + done, n, 5 + 2 * n)
+                If reply Is Nothing OrElse reply(2) <> 2 * n Then Return False
+                For i As Integer = 0 To n - 1
+                    Define_ACC4100.InData(done + i) = (CUShort(reply(3 + 2 * i)) << 8) Or reply(4 + 2 * i)
+                Next
+                done += n
+            Loop
+            Return True
+        End If
+        Return Transfer(Addr, FunNum, StartAddr, NumOrValue, 8) IsNot Nothing
+    End Function
+
+    ''' <summary>
+    ''' 发送一帧并等待 ReplyLen 字节的回复，校验地址、功能码与 CRC；失败返回 Nothing。
+    ''' </summary>
+    Private Function Transfer(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal Start As UInt16, ByVal Value As UInt16, ByVal ReplyLen As Integer) As Byte()
+        Dim R_Data(7) As Byte
+        Dim ok As Boolean = False
+        STDLLCOMMON.ComData_Err = True
+        Try
+            If STDLLCOMMON.ComStyle = STDLLCOMMON._ComType.HIDUSB Then
+                If STDLLCOMMON.YzCode = 255 Then STDLLCOMMON.YzCode = 0
+                STDLLCOMMON.YzCode += 1
+                Addr = STDLLCOMMON.YzCode
+            ElseIf STDLLCOMMON.COM Is Nothing OrElse Not STDLLCOMMON.COM.IsOpen Then
+                STDLLCOMMON.Com_Err = True
+                Return Nothing
+            End If
+            R_Data(0) = Addr
+            R_Data(1) = FunNum
+            R_Data(2) = Start >> 8
+            R_Data(3) = Start And &HFF
+            R_Data(4) = Value >> 8
+            R_Data(5) = Value And &HFF
+            STDLLCOMMON.CRCH = &HFF
+            STDLLCOMMON.CRCL = &HFF
+            For i As Integer = 0 To 5
+                STDLLCOMMON.Calc_CRC(R_Data(i))
+            Next
+            R_Data(6) = STDLLCOMMON.CRCL
+            R_Data(7) = STDLLCOMMON.CRCH
+            Dim reply(ReplyLen - 1) As Byte
+            Define_ACC4100.Tmr_Rxd_Flag = False
+            If STDLLCOMMON.ComStyle = STDLLCOMMON._ComType.HIDUSB Then
+                If USB_HID_ACC4100.WriteReport(R_Data) = 0 Then Return Nothing
+                STDLLCOMMON.Tmr_Rxd.Interval = 300
+                STDLLCOMMON.Tmr_Rxd.Enabled = True
+                Do While Define_ACC4100.Tmr_Rxd_Flag = False
+                    If USB_HID_ACC4100.ReadReport(reply) Then
+                        ok = True
+                        Exit Do
+                    End If
+                    Application.DoEvents()
+                Loop
+            Else
+                STDLLCOMMON.COM.DiscardInBuffer()
+                STDLLCOMMON.COM.Write(R_Data, 0, R_Data.Length)
+                STDLLCOMMON.Tmr_Rxd.Interval = 1000
+                STDLLCOMMON.Tmr_Rxd.Enabled = True
+                Do While Define_ACC4100.Tmr_Rxd_Flag = False
+                    If STDLLCOMMON.COM.BytesToRead >= ReplyLen Then
+                        STDLLCOMMON.COM.Read(reply, 0, ReplyLen)
+                        ok = True
+                        Exit Do
+                    End If
+                    Application.DoEvents()
+                Loop
+            End If
+            STDLLCOMMON.Tmr_Rxd.Enabled = False
+            ' 没有回复即通讯中断
+            STDLLCOMMON.Com_Err = Not ok
+            If Not ok OrElse reply(0) <> Addr OrElse reply(1) <> FunNum Then Return Nothing
+            STDLLCOMMON.CRCH = &HFF
+            STDLLCOMMON.CRCL = &HFF
+            For i As Integer = 0 To ReplyLen - 3
+                STDLLCOMMON.Calc_CRC(reply(i))
+            Next
+            If reply(ReplyLen - 2) <> STDLLCOMMON.CRCL OrElse reply(ReplyLen - 1) <> STDLLCOMMON.CRCH Then Return Nothing
+            STDLLCOMMON.ComData_Err = False
+            Return reply
+        Catch ex As Exception
+            STDLLCOMMON.Tmr_Rxd.Enabled = False
+            STDLLCOMMON.debugPrint("ReadWriteData " & ex.Message, False)
+            STDLLCOMMON.Com_Err = True
+            Return Nothing
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' 读事件记录(见事件记录页)
+    ''' </summary>
+    Public Function ReadEventlog() As Boolean
+        Return False
+    End Function
+
+    Public Function ClearEvent() As Boolean
+        Return False
+    End Function
+End Module

@@ -1,0 +1,3 @@
+Public Class Frm_Output
+    Inherits System.Windows.Forms.Form
+End Class

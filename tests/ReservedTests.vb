@@ -1,0 +1,132 @@
+Imports NorleNix
+Imports HEM4100EX_Reserved
+
+''' <summary>
+''' The HEM4100EX_Reserved program (002): the Modbus link, the configuration file and the
+''' configuration read and write from the main window, against the controller stand-in.
+''' </summary>
+<Collection("UI")>
+Public Class ReservedTests
+
+    Private Shared Function Fc6(ByVal s As StandIn) As String()
+        Return s.Log.Where(Function(l) l.StartsWith("fc6")).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub ReadWriteData_TalksModbusToTheController()
+        Using s As New StandIn("HEM4100EX_Reserved.dat")
+            Dim p As New ACC4100("HEM4100EX_Reserved")
+            Assert.True(Common_ACC4100.ReadWriteData(1, 3, 3100, 57, 0))
+            Assert.Equal({34US, 0US, 1000US, 1200US}, Define_ACC4100.InData.Take(4))
+            ' more than 125 words go as several requests
+            Assert.True(Common_ACC4100.ReadWriteData(1, 3, 1200, 371, 0))
+            Assert.Equal(371, Define_ACC4100.InData.Length)
+            Assert.Equal(5US, Define_ACC4100.InData(96))
+            Assert.Contains("fc3 read 1325 count 125", s.Log)
+            ' writes go to address 0 and are answered
+            Assert.True(Common_ACC4100.ReadWriteData(0, 6, 3000, 9, 0))
+            Assert.True(Common_ACC4100.ReadWriteData(1, 3, 3000, 1, 0))
+            Assert.Equal(9US, Define_ACC4100.InData(0))
+            Assert.True(Common_ACC4100.ReadWriteData(1, 5, 3, &HFF00, 0))
+            Assert.Contains("fc5 coil 3 = FF00", s.Log)
+            ' no reply is a failure and marks the link down until the next answer
+            Assert.False(Common_ACC4100.ReadWriteData(7, 3, 0, 1, 0))
+            Assert.True(Common.Com_Err)
+            Assert.True(Common_ACC4100.ReadWriteData(1, 3, 0, 1, 0))
+            Assert.False(Common.Com_Err)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurationFile_SavesAndLoadsAndRefusesOtherControllers()
+        Dim p As New ACC4100("HEM4100EX_Reserved")
+        Common.fr = New Form
+        Common.frmMain = New Form
+        Dim file As String = IO.Path.GetTempFileName() & ".hgm"
+        Define_ACC4100.BigConfig_Timer.ConfigList(4).IndataValue = 6
+        Define_ACC4100.Config_string.维护8标签 = "Pump A"
+        Assert.True(p.SaveFile(file))
+        Assert.False(p.SaveFile(file & ".xml"))
+        Define_ACC4100.BigConfig_Timer.ConfigList(4).IndataValue = 8
+        Define_ACC4100.Config_string.维护8标签 = ""
+        Assert.True(p.LoadFile(file))
+        Assert.Equal(6US, Define_ACC4100.BigConfig_Timer.ConfigList(4).IndataValue)
+        Assert.Equal("Pump A", Define_ACC4100.Config_string.维护8标签)
+
+        Dim other As String = file & "2.hgm"
+        IO.File.WriteAllText(other, IO.File.ReadAllText(file).Replace(">HEM4100EX_Reserved<", ">HEM4100EX_M<"))
+        Define_ACC4100.BigConfig_Timer.ConfigList(4).IndataValue = 8
+        Assert.False(p.LoadFile(other))
+        Assert.Equal(8US, Define_ACC4100.BigConfig_Timer.ConfigList(4).IndataValue)
+    End Sub
+
+    <Fact>
+    Public Sub WriteConfig_WritesChangedWordsAndACancelDoesNotStick()
+        Using s As New StandIn("HEM4100EX_Reserved.dat")
+            Dim p As New ACC4100("HEM4100EX_Reserved")
+            Common.ProgressBar = New ProgressBar
+            Dim timer As BigConfig = Define_ACC4100.BigConfig_Timer
+            Assert.True(timer.ReadConfig())
+            Assert.Equal(6US, timer.ConfigList(4).IndataValue)
+            timer.ConfigList(5).IndataValue = 12
+            s.ClearLog()
+            Assert.True(timer.WriteConfig(0, 10))
+            Assert.Equal({"fc6 write 3005 = 12"}, Fc6(s))
+
+            ' cancelled at a changed word: nothing written, and the next write is not cancelled
+            timer.ConfigList(0).IndataValue = 2
+            Common.CancelFlag = True
+            s.ClearLog()
+            Assert.False(timer.WriteConfig(0, 10))
+            Assert.Empty(Fc6(s))
+            Assert.False(Common.CancelFlag)
+            Assert.True(timer.WriteConfig(0, 10))
+            Assert.Contains("fc6 write 3000 = 2", Fc6(s))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MainWindow_ReadsAndWritesTheConfiguration()
+        Using s As New StandIn("HEM4100EX_Reserved.dat", False)
+            Common.Language = Common._Language.简体中文
+            Dim w As New Frm_Main(New ACC4100("HEM4100EX_Reserved"))
+            Try
+                MainWindowJob(s, w)
+            Finally
+                Dialogs.Stop()
+                w.Close()
+            End Try
+        End Using
+    End Sub
+
+    Private Sub MainWindowJob(ByVal s As StandIn, ByVal w As Frm_Main)
+        w.Show()
+        Assert.IsType(Of Frm_Module)(Common.fr)
+        Assert.Equal("模块配置", w.TreeView1.Nodes(0).Text)
+        w.CmbPort.Text = s.Port
+        w.BtnConnect.PerformClick()
+        ' the cycle starts with a reset that drops any command, then polls
+        Assert.True(Dialogs.Pump(Function() s.Log.Contains("fc3 read 0 count 48")))
+        Dialogs.Answer(DialogResult.OK)
+        w.MenuRead.PerformClick()
+        Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.RConfig))
+        Assert.Contains("读取配置完成!", Dialogs.Texts)
+        Dim page As Frm_Module = Common.fr
+        Assert.Equal(7L, page.EditConfig_2.CValue)
+
+        ' a changed value reaches the controller, once the password is right
+        page.EditConfig_2.CValue = 9
+        Dialogs.Answer(DialogResult.OK, "1")
+        w.MenuWrite.PerformClick()
+        Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.WConfig))
+        Assert.Contains("密码错误或无权操作!", Dialogs.Texts)
+        Assert.Empty(Fc6(s))
+        Dialogs.Answer(DialogResult.OK, "1234")
+        w.MenuWrite.PerformClick()
+        Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.WConfig))
+        Dialogs.Stop()
+        Assert.Contains("模块配置写入完成!", Dialogs.Texts)
+        Assert.Equal({"fc6 write 1105 = 9"}, Fc6(s))
+        w.BtnConnect.PerformClick()
+    End Sub
+End Class
