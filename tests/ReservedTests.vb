@@ -99,6 +99,40 @@ Public Class ReservedTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub MainWindow_WritesALabelWithItsNewCharacters()
+        Using s As New StandIn("HEM4100EX_Reserved.dat", False)
+            Common.Language = Common._Language.简体中文
+            Dim w As New Frm_Main(New ACC4100("HEM4100EX_Reserved"))
+            Try
+                w.Show()
+                w.CmbPort.Text = s.Port
+                w.BtnConnect.PerformClick()
+                Assert.True(Dialogs.Pump(Function() s.Log.Contains("fc3 read 0 count 48")))
+                w.TreeView1.SelectedNode = w.TreeView1.Nodes("Config").Nodes("Maintenance").Nodes("Maintenance8")
+                Dim page As Frm_Maintain = Common.fr
+                page.TextBox1.Text = "泵A"
+                s.ClearLog()
+                Dialogs.Answer(DialogResult.OK, "1234")
+                w.MenuWrite.PerformClick()
+                Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.WConfig))
+                Assert.Contains("模块配置写入完成!", Dialogs.Texts)
+                Dim log = s.Log
+                ' the glyph of the new character goes to flash, its code to the character table
+                Assert.Contains("fc9 flash 0x803E000 op 1", log)
+                Assert.Contains(log, Function(l) l.StartsWith("fc10 bytes 0x803E000 count 24"))
+                Assert.Contains("fc10 bytes 0x4E22 count 6: 00 00 00 00 00 01", log)
+                Assert.Contains("fc10 bytes 0x4E28 count 2: 6C F5", log)
+                ' the label words: the table character (lead 250, index 0), then "A", then spaces
+                Assert.Contains("fc6 write 3350 = " & &HFA, log)
+                Assert.Contains("fc6 write 3351 = " & &H2041, log)
+            Finally
+                Dialogs.Stop()
+                w.Close()
+            End Try
+        End Using
+    End Sub
+
     Private Sub MainWindowJob(ByVal s As StandIn, ByVal w As Frm_Main)
         w.Show()
         Assert.IsType(Of Frm_Module)(Common.fr)

@@ -7,9 +7,8 @@ export MONO_IOMAP=all
 dotnet build Tests.vbproj -nologo -v q || exit 1
 mkdir -p ../stubs/bin
 gcc -shared -fPIC -o ../stubs/bin/ptyshim.so ../stubs/ptyshim.c -ldl || exit 1
-export LD_PRELOAD=$PWD/../stubs/bin/ptyshim.so
 runner=$(ls ~/.nuget/packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe)
-xvfb-run -a mono "$runner" bin/Debug/net48/Tests.dll -noshadow -parallel none | tee /tmp/xunit.out
+xvfb-run -a env LD_PRELOAD="$PWD/../stubs/bin/ptyshim.so" mono "$runner" bin/Debug/net48/Tests.dll -noshadow -parallel none | tee /tmp/xunit.out
 summary=$(grep -E "Total: [0-9]+" /tmp/xunit.out | tail -1)
 total=$(echo "$summary" | sed -E 's/.*Total: ([0-9]+).*/\1/')
 failed=$(echo "$summary" | sed -E 's/.*Failed: ([0-9]+).*/\1/')
