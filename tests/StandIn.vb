@@ -49,8 +49,9 @@ Public Class StandIn
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If NorleNix.Common.COM IsNot Nothing Then NorleNix.Common.COM.Close()
+        If proc.HasExited Then Return
         Process.Start("kill", "-TERM " & proc.Id).WaitForExit()
         proc.WaitForExit(5000)
+        If NorleNix.Common.COM IsNot Nothing Then NorleNix.Common.COM.Close()
     End Sub
 End Class

@@ -106,78 +106,80 @@ Module Common_ACC4100
 
     ''' <summary>
     ''' 发送一帧并等待 ReplyLen 字节的回复，校验地址、功能码与 CRC；失败返回 Nothing。
+    ''' 结束时才设置 Com_Err(没有回复)和 ComData_Err(失败)，页面在等待期间看到的是上一次的结果。
     ''' </summary>
     Private Function Transfer(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal Start As UInt16, ByVal Value As UInt16, ByVal ReplyLen As Integer) As Byte()
-        Dim R_Data(7) As Byte
-        Dim ok As Boolean = False
-        STDLLCOMMON.ComData_Err = True
+        Dim answered As Boolean = False
+        Dim reply() As Byte = Nothing
         Try
-            If STDLLCOMMON.ComStyle = STDLLCOMMON._ComType.HIDUSB Then
-                If STDLLCOMMON.YzCode = 255 Then STDLLCOMMON.YzCode = 0
-                STDLLCOMMON.YzCode += 1
-                Addr = STDLLCOMMON.YzCode
-            ElseIf STDLLCOMMON.COM Is Nothing OrElse Not STDLLCOMMON.COM.IsOpen Then
-                STDLLCOMMON.Com_Err = True
-                Return Nothing
-            End If
-            R_Data(0) = Addr
-            R_Data(1) = FunNum
-            R_Data(2) = Start >> 8
-            R_Data(3) = Start And &HFF
-            R_Data(4) = Value >> 8
-            R_Data(5) = Value And &HFF
-            STDLLCOMMON.CRCH = &HFF
-            STDLLCOMMON.CRCL = &HFF
-            For i As Integer = 0 To 5
-                STDLLCOMMON.Calc_CRC(R_Data(i))
-            Next
-            R_Data(6) = STDLLCOMMON.CRCL
-            R_Data(7) = STDLLCOMMON.CRCH
-            Dim reply(ReplyLen - 1) As Byte
-            Define_ACC4100.Tmr_Rxd_Flag = False
-            If STDLLCOMMON.ComStyle = STDLLCOMMON._ComType.HIDUSB Then
-                If USB_HID_ACC4100.WriteReport(R_Data) = 0 Then Return Nothing
-                STDLLCOMMON.Tmr_Rxd.Interval = 300
-                STDLLCOMMON.Tmr_Rxd.Enabled = True
-                Do While Define_ACC4100.Tmr_Rxd_Flag = False
-                    If USB_HID_ACC4100.ReadReport(reply) Then
-                        ok = True
-                        Exit Do
-                    End If
-                    Application.DoEvents()
-                Loop
-            Else
-                STDLLCOMMON.COM.DiscardInBuffer()
-                STDLLCOMMON.COM.Write(R_Data, 0, R_Data.Length)
-                STDLLCOMMON.Tmr_Rxd.Interval = 1000
-                STDLLCOMMON.Tmr_Rxd.Enabled = True
-                Do While Define_ACC4100.Tmr_Rxd_Flag = False
-                    If STDLLCOMMON.COM.BytesToRead >= ReplyLen Then
-                        STDLLCOMMON.COM.Read(reply, 0, ReplyLen)
-                        ok = True
-                        Exit Do
-                    End If
-                    Application.DoEvents()
-                Loop
-            End If
-            STDLLCOMMON.Tmr_Rxd.Enabled = False
-            ' 没有回复即通讯中断
-            STDLLCOMMON.Com_Err = Not ok
-            If Not ok OrElse reply(0) <> Addr OrElse reply(1) <> FunNum Then Return Nothing
-            STDLLCOMMON.CRCH = &HFF
-            STDLLCOMMON.CRCL = &HFF
-            For i As Integer = 0 To ReplyLen - 3
-                STDLLCOMMON.Calc_CRC(reply(i))
-            Next
-            If reply(ReplyLen - 2) <> STDLLCOMMON.CRCL OrElse reply(ReplyLen - 1) <> STDLLCOMMON.CRCH Then Return Nothing
-            STDLLCOMMON.ComData_Err = False
-            Return reply
+            reply = SendAndReceive(Addr, FunNum, Start, Value, ReplyLen, answered)
         Catch ex As Exception
             STDLLCOMMON.Tmr_Rxd.Enabled = False
             STDLLCOMMON.debugPrint("ReadWriteData " & ex.Message, False)
-            STDLLCOMMON.Com_Err = True
-            Return Nothing
         End Try
+        STDLLCOMMON.Com_Err = Not answered
+        STDLLCOMMON.ComData_Err = reply Is Nothing
+        Return reply
+    End Function
+
+    Private Function SendAndReceive(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal Start As UInt16, ByVal Value As UInt16, ByVal ReplyLen As Integer, ByRef answered As Boolean) As Byte()
+        Dim R_Data(7) As Byte
+        If STDLLCOMMON.ComStyle = STDLLCOMMON._ComType.HIDUSB Then
+            If STDLLCOMMON.YzCode = 255 Then STDLLCOMMON.YzCode = 0
+            STDLLCOMMON.YzCode += 1
+            Addr = STDLLCOMMON.YzCode
+        ElseIf STDLLCOMMON.COM Is Nothing OrElse Not STDLLCOMMON.COM.IsOpen Then
+            Return Nothing
+        End If
+        R_Data(0) = Addr
+        R_Data(1) = FunNum
+        R_Data(2) = Start >> 8
+        R_Data(3) = Start And &HFF
+        R_Data(4) = Value >> 8
+        R_Data(5) = Value And &HFF
+        STDLLCOMMON.CRCH = &HFF
+        STDLLCOMMON.CRCL = &HFF
+        For i As Integer = 0 To 5
+            STDLLCOMMON.Calc_CRC(R_Data(i))
+        Next
+        R_Data(6) = STDLLCOMMON.CRCL
+        R_Data(7) = STDLLCOMMON.CRCH
+        Dim reply(ReplyLen - 1) As Byte
+        Define_ACC4100.Tmr_Rxd_Flag = False
+        If STDLLCOMMON.ComStyle = STDLLCOMMON._ComType.HIDUSB Then
+            If USB_HID_ACC4100.WriteReport(R_Data) = 0 Then Return Nothing
+            STDLLCOMMON.Tmr_Rxd.Interval = 300
+            STDLLCOMMON.Tmr_Rxd.Enabled = True
+            Do While Define_ACC4100.Tmr_Rxd_Flag = False
+                If USB_HID_ACC4100.ReadReport(reply) Then
+                    answered = True
+                    Exit Do
+                End If
+                Application.DoEvents()
+            Loop
+        Else
+            STDLLCOMMON.COM.DiscardInBuffer()
+            STDLLCOMMON.COM.Write(R_Data, 0, R_Data.Length)
+            STDLLCOMMON.Tmr_Rxd.Interval = 1000
+            STDLLCOMMON.Tmr_Rxd.Enabled = True
+            Do While Define_ACC4100.Tmr_Rxd_Flag = False
+                If STDLLCOMMON.COM.BytesToRead >= ReplyLen Then
+                    STDLLCOMMON.COM.Read(reply, 0, ReplyLen)
+                    answered = True
+                    Exit Do
+                End If
+                Application.DoEvents()
+            Loop
+        End If
+        STDLLCOMMON.Tmr_Rxd.Enabled = False
+        If Not answered OrElse reply(0) <> Addr OrElse reply(1) <> FunNum Then Return Nothing
+        STDLLCOMMON.CRCH = &HFF
+        STDLLCOMMON.CRCL = &HFF
+        For i As Integer = 0 To ReplyLen - 3
+            STDLLCOMMON.Calc_CRC(reply(i))
+        Next
+        If reply(ReplyLen - 2) <> STDLLCOMMON.CRCL OrElse reply(ReplyLen - 1) <> STDLLCOMMON.CRCH Then Return Nothing
+        Return reply
     End Function
 
     ''' <summary>

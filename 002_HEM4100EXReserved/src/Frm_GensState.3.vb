@@ -134,8 +134,9 @@ Partial Public Class Frm_GensState
 
     Private Sub InitView()
         Dim lbl As Label
-        ' Each control in these group boxes is cast to Label. Any other control type placed in
-        ' them makes the loop throw InvalidCastException.
+        ' Each control in these group boxes is cast to Label; GroupBox2's labels stand in the panels
+        ' of FlowLayoutPanel1. Any other control type placed in them makes the loop throw
+        ' InvalidCastException.
         For Each lbl In GroupBox1.Controls
             If lbl.Name.StartsWith("LblV") Then
                 lbl.Text = "- - -"
@@ -144,10 +145,12 @@ Partial Public Class Frm_GensState
         Next
 
 
-        For Each lbl In GroupBox2.Controls
-            If lbl.Name.StartsWith("LblV") Then
-                lbl.Text = "- - -"
-            End If
+        For Each pnl As Panel In FlowLayoutPanel1.Controls
+            For Each lbl In pnl.Controls
+                If lbl.Name.StartsWith("LblV") Then
+                    lbl.Text = "- - -"
+                End If
+            Next
         Next
 
 

@@ -48,24 +48,130 @@ Partial Public Class Frm_GensState
     End Sub
 
     ''' <summary>
-    ''' 各控件的语言文本
+    ''' 各控件的语言文本；Load 随后把输入口、输出口、可编程传感器、维护和报警的名称记作默认名称。
     ''' </summary>
     Private Sub Linguister()
+        GroupBox1.Text = Lan("发动机", "發動機", "Engine")
+        LblC_11.Text = Lan("转速", "轉速", "Speed")
+        LblC_12.Text = Lan("电压A-B", "電壓A-B", "Voltage A-B")
+        LblC_13.Text = Lan("电压C-A", "電壓C-A", "Voltage C-A")
+
+        GroupBox2.Text = Lan("传感器", "傳感器", "Sensors")
+        LblC_20.Text = Lan("发动机温度", "發動機溫度", "Engine Temp.")
+        LblC_21.Text = Lan("发动机油压", "發動機油壓", "Engine Oil Press.")
+        LblC_22.Text = Lan("燃油位", "燃油位", "Fuel Level")
+        LblC_23.Text = Lan("排气压力", "排氣壓力", "Discharge Press.")
+        Dim flexible() As Label = {LblC_24, LblC_25, LblC_26, LblC_27}
+        For i As Integer = 0 To 3
+            flexible(i).Text = Lan("可编程传感器", "可編程傳感器", "Flexible Sensor ") & (i + 1)
+        Next
+
+        GroupBox3.Text = Lan("ECU数据", "ECU數據", "ECU Data")
+        LblC_31.Text = Lan("涡轮增压压力", "渦輪增壓壓力", "Boost Press.")
+        LblC_32.Text = Lan("冷却液温度", "冷卻液溫度", "Coolant Temp.")
+        LblC_33.Text = Lan("发动机油温", "發動機油溫", "Oil Temp.")
+        LblC_34.Text = Lan("排气温度", "排氣溫度", "Exhaust Temp.")
+        LblC_35.Text = Lan("进气歧管温度", "進氣歧管溫度", "Intake Manifold Temp.")
+        LblC_36.Text = Lan("机油压力", "機油壓力", "Oil Press.")
+        LblC_37.Text = Lan("油压百分比", "油壓百分比", "Oil Press. %")
+        LblC_38.Text = Lan("燃油压力", "燃油壓力", "Fuel Press.")
+        LblC_39.Text = Lan("实时油耗", "實時油耗", "Fuel Rate")
+        LblC_310.Text = Lan("累计油耗", "累計油耗", "Total Fuel")
+        LblC_311.Text = Lan("小时电量百分比", "小時電量百分比", "Hour Charge %")
+        LblC_312.Text = Lan("实时电量百分比", "實時電量百分比", "Charge %")
+        LblC_313.Text = Lan("是否充电", "是否充電", "Charging")
+
+        GroupBox4.Text = Lan("输入口", "輸入口", "Inputs")
+        LblC_411.Text = Lan("紧急停机", "緊急停機", "Emergency Stop")
+        Dim inputs() As Label = {LblC_41, LblC_42, LblC_43, LblC_44, LblC_45}
+        For i As Integer = 0 To 4
+            inputs(i).Text = Lan("输入口 ", "輸入口 ", "Input ") & (i + 1)
+        Next
+
+        GroupBox8.Text = Lan("输出口", "輸出口", "Outputs")
+        LblC_Start.Text = Lan("起动输出", "起動輸出", "Crank Output")
+        Dim outputs() As Label = {LblC_81, LblC_82, LblC_83, LblC_84, LblC_85, LblC_86}
+        For i As Integer = 0 To 5
+            outputs(i).Text = Lan("输出口 ", "輸出口 ", "Output ") & (i + 1)
+        Next
+        For Each btn As Button In New Button() {Btn_11, Btn_21, Btn_31, Btn_41, Btn_51, Btn_61}
+            btn.Text = Lan("输出", "輸出", "Y")
+        Next
+        For Each btn As Button In New Button() {Btn_12, Btn_22, Btn_32, Btn_42, Btn_52, Btn_62}
+            btn.Text = Lan("不输", "不輸", "N")
+        Next
+
+        GroupBox11.Text = Lan("状态及延时", "狀態及延時", "Status And Delay")
+        LblC_111.Text = Lan("发动机状态", "發動機狀態", "Engine Status")
+        LblC_112.Text = Lan("延时", "延時", "Delay")
+
+        GroupBox5.Text = Lan("运行", "運行", "Run")
+        LblC_51.Text = Lan("发动机运行时间", "發動機運行時間", "Running Time")
+        LblC_52.Text = Lan("发动机停机时间", "發動機停機時間", "Stop Time")
+        LblC_53.Text = Lan("总开机次数", "總開機次數", "Total Starts")
+
+        GroupBox10.Text = Lan("模块日期和时间", "模塊日期和時間", "Module Date and Time")
+        LblC_101.Text = Lan("日期", "日期", "Date")
+        LblC_102.Text = Lan("时间", "時間", "Time")
+
+        GroupBox12.Text = Lan("维护剩余时间", "維護剩餘時間", "Maintenance Remaining")
+        Dim maintain() As Label = {LblC_1201, LblC_1202, LblC_1203, LblC_1204, LblC_1205, LblC_1206, LblC_1207, LblC_1208, LblC_1209, LblC_1210}
+        For i As Integer = 0 To 9
+            maintain(i).Text = GetDisplayStr(Maintain_name_C, Maintain_name_TW, Maintain_name_E, i + 1)
+        Next
+
+        GroupBox15.Text = Lan("报警", "報警", "Alarms")
+        Lbl_Alarm1.Text = Info(ParaSet_ACC4100.info_Text.停机报警)
+        Lbl_Alarm4.Text = Info(ParaSet_ACC4100.info_Text.警告报警)
+        Lbl_Alarm5.Text = Lan("指示", "指示", "Indication")
     End Sub
 
+    Private Function Lan(ByVal str_C As String, ByVal str_TW As String, ByVal str_E As String) As String
+        Return GetDisplayStr({str_C}, {str_TW}, {str_E}, 0)
+    End Function
+
     ''' <summary>
-    ''' 停机、警告、指示的显示表
+    ''' 停机、警告、指示的显示表：复制 ParaSet 的表，用户标签代替默认名称。用户自定义的输入口 n
+    ''' 在停机、警告表 63+n、指示表 31+n；维护 n 在停机、警告表 79+n、指示表 47+n；可编程传感器 k
+    ''' 的开路、高、低报警在停机、警告表 36+4k 至 38+4k。
     ''' </summary>
     Private Sub InitUserCustomStringInArray()
-        ShutDown_C_real = ShutDown_C.Clone
-        ShutDown_TW_real = ShutDown_TW.Clone
-        ShutDown_E_real = ShutDown_E.Clone
-        Warn_C_real = Warn_C.Clone
-        Warn_TW_real = Warn_TW.Clone
-        Warn_E_real = Warn_E.Clone
-        Indicate_C_real = Indicate_C.Clone
-        Indicate_TW_real = Indicate_TW.Clone
-        Indicate_E_real = Indicate_E.Clone
+        Dim tables()() As String = {ShutDown_C, ShutDown_TW, ShutDown_E, Warn_C, Warn_TW, Warn_E, Indicate_C, Indicate_TW, Indicate_E}
+        Dim inputLabel() As String = {Monitor_string.开关量输入口1显示字符串, Monitor_string.开关量输入口2显示字符串, Monitor_string.开关量输入口3显示字符串, Monitor_string.开关量输入口4显示字符串, Monitor_string.开关量输入口5显示字符串}
+        Dim maintainLabel() As String = {Monitor_string.维护1标签, Monitor_string.维护2标签, Monitor_string.维护3标签, Monitor_string.维护4标签, Monitor_string.维护5标签, Monitor_string.维护6标签, Monitor_string.维护7标签, Monitor_string.维护8标签, Monitor_string.维护9标签, Monitor_string.维护10标签}
+        Dim sensorLabel() As String = {Monitor_string.传感器5字符串, Monitor_string.传感器6字符串, Monitor_string.传感器7字符串, Monitor_string.传感器8字符串}
+        For t As Integer = 0 To 8
+            tables(t) = tables(t).Clone
+            Dim indicate As Boolean = t >= 6
+            For n As Integer = 1 To 5
+                If BigConfig_Input.ConfigList(15 * (n - 1)).ModValue = 0 AndAlso Trim(inputLabel(n - 1)) <> "" Then
+                    tables(t)(IIf(indicate, 31, 63) + n) = inputLabel(n - 1)
+                End If
+            Next
+            For n As Integer = 1 To 10
+                If Trim(maintainLabel(n - 1)) <> "" Then tables(t)(IIf(indicate, 47, 79) + n) = maintainLabel(n - 1)
+            Next
+            If Not indicate Then
+                For k As Integer = 1 To 4
+                    If Trim(sensorLabel(k - 1)) <> "" Then
+                        For i As Integer = 36 + 4 * k To 38 + 4 * k
+                            For Each name As String In New String() {"可编程传感器" & k, "可编程" & k, "可編程傳感器" & k, "可編程" & k, "Flexible Sensor " & k}
+                                tables(t)(i) = tables(t)(i).Replace(name, sensorLabel(k - 1))
+                            Next
+                        Next
+                    End If
+                Next
+            End If
+        Next
+        ShutDown_C_real = tables(0)
+        ShutDown_TW_real = tables(1)
+        ShutDown_E_real = tables(2)
+        Warn_C_real = tables(3)
+        Warn_TW_real = tables(4)
+        Warn_E_real = tables(5)
+        Indicate_C_real = tables(6)
+        Indicate_TW_real = tables(7)
+        Indicate_E_real = tables(8)
     End Sub
 
     'Form overrides dispose to clean up the component list.
