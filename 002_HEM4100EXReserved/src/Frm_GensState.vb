@@ -130,50 +130,6 @@ Partial Public Class Frm_GensState
         Return GetDisplayStr({str_C}, {str_TW}, {str_E}, 0)
     End Function
 
-    ''' <summary>
-    ''' 停机、警告、指示的显示表：复制 ParaSet 的表，用户标签代替默认名称。用户自定义的输入口 n
-    ''' 在停机、警告表 63+n、指示表 31+n；维护 n 在停机、警告表 79+n、指示表 47+n；可编程传感器 k
-    ''' 的开路、高、低报警在停机、警告表 36+4k 至 38+4k。
-    ''' </summary>
-    Private Sub InitUserCustomStringInArray()
-        Dim tables()() As String = {ShutDown_C, ShutDown_TW, ShutDown_E, Warn_C, Warn_TW, Warn_E, Indicate_C, Indicate_TW, Indicate_E}
-        Dim inputLabel() As String = {Monitor_string.开关量输入口1显示字符串, Monitor_string.开关量输入口2显示字符串, Monitor_string.开关量输入口3显示字符串, Monitor_string.开关量输入口4显示字符串, Monitor_string.开关量输入口5显示字符串}
-        Dim maintainLabel() As String = {Monitor_string.维护1标签, Monitor_string.维护2标签, Monitor_string.维护3标签, Monitor_string.维护4标签, Monitor_string.维护5标签, Monitor_string.维护6标签, Monitor_string.维护7标签, Monitor_string.维护8标签, Monitor_string.维护9标签, Monitor_string.维护10标签}
-        Dim sensorLabel() As String = {Monitor_string.传感器5字符串, Monitor_string.传感器6字符串, Monitor_string.传感器7字符串, Monitor_string.传感器8字符串}
-        For t As Integer = 0 To 8
-            tables(t) = tables(t).Clone
-            Dim indicate As Boolean = t >= 6
-            For n As Integer = 1 To 5
-                If BigConfig_Input.ConfigList(15 * (n - 1)).ModValue = 0 AndAlso Trim(inputLabel(n - 1)) <> "" Then
-                    tables(t)(IIf(indicate, 31, 63) + n) = inputLabel(n - 1)
-                End If
-            Next
-            For n As Integer = 1 To 10
-                If Trim(maintainLabel(n - 1)) <> "" Then tables(t)(IIf(indicate, 47, 79) + n) = maintainLabel(n - 1)
-            Next
-            If Not indicate Then
-                For k As Integer = 1 To 4
-                    If Trim(sensorLabel(k - 1)) <> "" Then
-                        For i As Integer = 36 + 4 * k To 38 + 4 * k
-                            For Each name As String In New String() {"可编程传感器" & k, "可编程" & k, "可編程傳感器" & k, "可編程" & k, "Flexible Sensor " & k}
-                                tables(t)(i) = tables(t)(i).Replace(name, sensorLabel(k - 1))
-                            Next
-                        Next
-                    End If
-                Next
-            End If
-        Next
-        ShutDown_C_real = tables(0)
-        ShutDown_TW_real = tables(1)
-        ShutDown_E_real = tables(2)
-        Warn_C_real = tables(3)
-        Warn_TW_real = tables(4)
-        Warn_E_real = tables(5)
-        Indicate_C_real = tables(6)
-        Indicate_TW_real = tables(7)
-        Indicate_E_real = tables(8)
-    End Sub
-
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
