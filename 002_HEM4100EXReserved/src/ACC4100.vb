@@ -94,6 +94,7 @@ Public Class ACC4100
                 TV.Nodes.Add("Adjust", "模块校准")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "日期/时间及累计数据")
+                    .Add("DataAdjust", "数据校准")
                 End With
                 
             Case _Language.TraditionalChinese
@@ -163,6 +164,7 @@ Public Class ACC4100
                 TV.Nodes.Add("Adjust", "模塊校準")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "日期/時間及累計數據")
+                    .Add("DataAdjust", "數據校準")
                 End With
 
             Case Else
@@ -235,6 +237,7 @@ Public Class ACC4100
                 TV.Nodes.Add("Adjust", "Module Calibrate")
                 With TV.Nodes("Adjust").Nodes
                     .Add("TimeAdjust", "Date/Time and Accumulation")
+                    .Add("DataAdjust", "Data Calibrate")
                 End With
 
 
