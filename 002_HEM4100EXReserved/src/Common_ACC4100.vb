@@ -82,103 +82,10 @@ Module Common_ACC4100
     End Function
 
     ''' <summary>
-    ''' 一次 Modbus 请求：功能码 3 读 NumOrValue 个寄存器到 InData(超过 125 个时分几次读)，
-    ''' 功能码 5/6 写一个线圈/寄存器。串口或 USB HID 按 ComStyle；没有回复或回复不对都算失败。
+    ''' 一次 Modbus 请求(见 Common.ModbusRequest)，读到的数据放入 InData
     ''' </summary>
     Public Function ReadWriteData(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal StartAddr As UInt16, ByVal NumOrValue As UInt16, ByVal x As Integer) As Boolean
-        If FunNum = 3 Then
-            ReDim Define_ACC4100.InData(Math.Max(CInt(NumOrValue), 1) - 1)
-            Dim done As Integer = 0
-            Do While done < NumOrValue
-                Dim n As Integer = Math.Min(125, NumOrValue - done)
-                Dim reply() As Byte = Transfer(Addr, FunNum, StartAddr + done, n, 5 + 2 * n)
-                If reply Is Nothing OrElse reply(2) <> 2 * n Then Return False
-                For i As Integer = 0 To n - 1
-                    Define_ACC4100.InData(done + i) = (CUShort(reply(3 + 2 * i)) << 8) Or reply(4 + 2 * i)
-                Next
-                done += n
-            Loop
-            Return True
-        End If
-        Return Transfer(Addr, FunNum, StartAddr, NumOrValue, 8) IsNot Nothing
-    End Function
-
-    ''' <summary>
-    ''' 发送一帧并等待 ReplyLen 字节的回复，校验地址、功能码与 CRC；失败返回 Nothing。
-    ''' 结束时才设置 Com_Err(没有回复)和 ComData_Err(失败)，页面在等待期间看到的是上一次的结果。
-    ''' </summary>
-    Private Function Transfer(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal Start As UInt16, ByVal Value As UInt16, ByVal ReplyLen As Integer) As Byte()
-        Dim answered As Boolean = False
-        Dim reply() As Byte = Nothing
-        Try
-            reply = SendAndReceive(Addr, FunNum, Start, Value, ReplyLen, answered)
-        Catch ex As Exception
-            STDLLCOMMON.Tmr_Rxd.Enabled = False
-            STDLLCOMMON.debugPrint("ReadWriteData " & ex.Message, False)
-        End Try
-        STDLLCOMMON.Com_Err = Not answered
-        STDLLCOMMON.ComData_Err = reply Is Nothing
-        Return reply
-    End Function
-
-    Private Function SendAndReceive(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal Start As UInt16, ByVal Value As UInt16, ByVal ReplyLen As Integer, ByRef answered As Boolean) As Byte()
-        Dim R_Data(7) As Byte
-        If STDLLCOMMON.ComStyle = STDLLCOMMON._ComType.HIDUSB Then
-            If STDLLCOMMON.YzCode = 255 Then STDLLCOMMON.YzCode = 0
-            STDLLCOMMON.YzCode += 1
-            Addr = STDLLCOMMON.YzCode
-        ElseIf STDLLCOMMON.COM Is Nothing OrElse Not STDLLCOMMON.COM.IsOpen Then
-            Return Nothing
-        End If
-        R_Data(0) = Addr
-        R_Data(1) = FunNum
-        R_Data(2) = Start >> 8
-        R_Data(3) = Start And &HFF
-        R_Data(4) = Value >> 8
-        R_Data(5) = Value And &HFF
-        STDLLCOMMON.CRCH = &HFF
-        STDLLCOMMON.CRCL = &HFF
-        For i As Integer = 0 To 5
-            STDLLCOMMON.Calc_CRC(R_Data(i))
-        Next
-        R_Data(6) = STDLLCOMMON.CRCL
-        R_Data(7) = STDLLCOMMON.CRCH
-        Dim reply(ReplyLen - 1) As Byte
-        Define_ACC4100.Tmr_Rxd_Flag = False
-        If STDLLCOMMON.ComStyle = STDLLCOMMON._ComType.HIDUSB Then
-            If USB_HID_ACC4100.WriteReport(R_Data) = 0 Then Return Nothing
-            STDLLCOMMON.Tmr_Rxd.Interval = 300
-            STDLLCOMMON.Tmr_Rxd.Enabled = True
-            Do While Define_ACC4100.Tmr_Rxd_Flag = False
-                If USB_HID_ACC4100.ReadReport(reply) Then
-                    answered = True
-                    Exit Do
-                End If
-                Application.DoEvents()
-            Loop
-        Else
-            STDLLCOMMON.COM.DiscardInBuffer()
-            STDLLCOMMON.COM.Write(R_Data, 0, R_Data.Length)
-            STDLLCOMMON.Tmr_Rxd.Interval = 1000
-            STDLLCOMMON.Tmr_Rxd.Enabled = True
-            Do While Define_ACC4100.Tmr_Rxd_Flag = False
-                If STDLLCOMMON.COM.BytesToRead >= ReplyLen Then
-                    STDLLCOMMON.COM.Read(reply, 0, ReplyLen)
-                    answered = True
-                    Exit Do
-                End If
-                Application.DoEvents()
-            Loop
-        End If
-        STDLLCOMMON.Tmr_Rxd.Enabled = False
-        If Not answered OrElse reply(0) <> Addr OrElse reply(1) <> FunNum Then Return Nothing
-        STDLLCOMMON.CRCH = &HFF
-        STDLLCOMMON.CRCL = &HFF
-        For i As Integer = 0 To ReplyLen - 3
-            STDLLCOMMON.Calc_CRC(reply(i))
-        Next
-        If reply(ReplyLen - 2) <> STDLLCOMMON.CRCL OrElse reply(ReplyLen - 1) <> STDLLCOMMON.CRCH Then Return Nothing
-        Return reply
+        Return STDLLCOMMON.ModbusRequest(Addr, FunNum, StartAddr, NumOrValue, Define_ACC4100.InData)
     End Function
 
     ''' <summary>

@@ -152,6 +152,116 @@ Public Class Common
         ContrMonitorName = CStr(code)
     End Sub
 
+#Region "Modbus"
+    ''' <summary>接收超时，Tmr_Rxd 到时置位</summary>
+    Private Shared RxdTimeout As Boolean
+
+    Shared Sub New()
+        AddHandler Tmr_Rxd.Tick, Sub() RxdTimeout = True
+    End Sub
+
+    ''' <summary>
+    ''' 一次 Modbus 请求：功能码 3 读 NumOrValue 个寄存器到 Data(超过 125 个时分几次读，
+    ''' StartBar 到 EndBar 为这期间进度条的范围，-1 为不显示)，功能码 5/6 写一个线圈/寄存器。
+    ''' 串口或 USB HID 按 ComStyle；没有回复或回复不对都算失败。
+    ''' </summary>
+    Public Shared Function ModbusRequest(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal StartAddr As UInt32, ByVal NumOrValue As UInt16, ByRef Data() As UShort,
+                                         Optional ByVal StartBar As Integer = -1, Optional ByVal EndBar As Integer = -1) As Boolean
+        If FunNum <> 3 Then Return Transfer(Addr, FunNum, StartAddr, NumOrValue, 8) IsNot Nothing
+        ReDim Data(Math.Max(CInt(NumOrValue), 1) - 1)
+        Dim done As Integer = 0
+        Do While done < NumOrValue
+            Dim n As Integer = Math.Min(125, NumOrValue - done)
+            Dim reply() As Byte = Transfer(Addr, FunNum, StartAddr + done, n, 5 + 2 * n)
+            If reply Is Nothing OrElse reply(2) <> 2 * n Then Return False
+            For i As Integer = 0 To n - 1
+                Data(done + i) = (CUShort(reply(3 + 2 * i)) << 8) Or reply(4 + 2 * i)
+            Next
+            done += n
+            If StartBar >= 0 AndAlso EndBar > StartBar Then ProgressBar.Value = StartBar + (EndBar - StartBar) * done \ NumOrValue
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' 发送一帧并等待 ReplyLen 字节的回复，校验地址、功能码与 CRC；失败返回 Nothing。
+    ''' 结束时才设置 Com_Err(没有回复)和 ComData_Err(失败)，页面在等待期间看到的是上一次的结果。
+    ''' </summary>
+    Private Shared Function Transfer(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal Start As UInt16, ByVal Value As UInt16, ByVal ReplyLen As Integer) As Byte()
+        Dim answered As Boolean = False
+        Dim reply() As Byte = Nothing
+        Try
+            reply = SendAndReceive(Addr, FunNum, Start, Value, ReplyLen, answered)
+        Catch ex As Exception
+            Tmr_Rxd.Enabled = False
+            debugPrint("ReadWriteData " & ex.Message)
+        End Try
+        Com_Err = Not answered
+        ComData_Err = reply Is Nothing
+        Return reply
+    End Function
+
+    Private Shared Function SendAndReceive(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal Start As UInt16, ByVal Value As UInt16, ByVal ReplyLen As Integer, ByRef answered As Boolean) As Byte()
+        Dim R_Data(7) As Byte
+        If ComStyle = _ComType.HIDUSB Then
+            If YzCode = 255 Then YzCode = 0
+            YzCode += 1
+            Addr = YzCode
+        ElseIf COM Is Nothing OrElse Not COM.IsOpen Then
+            Return Nothing
+        End If
+        R_Data(0) = Addr
+        R_Data(1) = FunNum
+        R_Data(2) = Start >> 8
+        R_Data(3) = Start And &HFF
+        R_Data(4) = Value >> 8
+        R_Data(5) = Value And &HFF
+        CRCH = &HFF
+        CRCL = &HFF
+        For i As Integer = 0 To 5
+            Calc_CRC(R_Data(i))
+        Next
+        R_Data(6) = CRCL
+        R_Data(7) = CRCH
+        Dim reply(ReplyLen - 1) As Byte
+        RxdTimeout = False
+        If ComStyle = _ComType.HIDUSB Then
+            If USB_HID_ACC4100.WriteReport(R_Data) = 0 Then Return Nothing
+            Tmr_Rxd.Interval = 300
+            Tmr_Rxd.Enabled = True
+            Do While Not RxdTimeout
+                If USB_HID_ACC4100.ReadReport(reply) Then
+                    answered = True
+                    Exit Do
+                End If
+                Application.DoEvents()
+            Loop
+        Else
+            COM.DiscardInBuffer()
+            COM.Write(R_Data, 0, R_Data.Length)
+            Tmr_Rxd.Interval = 1000
+            Tmr_Rxd.Enabled = True
+            Do While Not RxdTimeout
+                If COM.BytesToRead >= ReplyLen Then
+                    COM.Read(reply, 0, ReplyLen)
+                    answered = True
+                    Exit Do
+                End If
+                Application.DoEvents()
+            Loop
+        End If
+        Tmr_Rxd.Enabled = False
+        If Not answered OrElse reply(0) <> Addr OrElse reply(1) <> FunNum Then Return Nothing
+        CRCH = &HFF
+        CRCL = &HFF
+        For i As Integer = 0 To ReplyLen - 3
+            Calc_CRC(reply(i))
+        Next
+        If reply(ReplyLen - 2) <> CRCL OrElse reply(ReplyLen - 1) <> CRCH Then Return Nothing
+        Return reply
+    End Function
+#End Region
+
 #Region "插件"
     Public Overridable Sub LoadTree(ByRef TV As TreeView)
     End Sub
