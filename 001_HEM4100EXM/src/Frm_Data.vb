@@ -2,7 +2,6 @@ Imports System.Text
 Imports System.Windows.Forms
 Imports NorleNix
 Imports System.IO
-Imports Interop.TeeChart
 
 Public Class Frm_Data
 

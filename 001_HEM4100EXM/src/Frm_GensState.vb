@@ -98,14 +98,14 @@ Public Class Frm_GensState
                 Else
                     ' ModValue 1 selects Fahrenheit; any other value prints Celsius followed by a
                     ' space.
-                    LblV_12.Text = RealTimeData(3) & IIf(BigConfig_Bypass.ConfigList(16).ModValue = 1, "℉", "℃ ")
+                    LblV_12.Text = Cint16(RealTimeData(3)) & IIf(BigConfig_Bypass.ConfigList(16).ModValue = 1, "℉", "℃ ")
                 End If
                 If RealTimeData(4) = &H7FFF Then
                     LblV_13.Text = "++++"
                 ElseIf RealTimeData(4) = &H7FFE Then
                     LblV_13.Text = "####"
                 Else
-                    LblV_13.Text = RealTimeData(4) & IIf(BigConfig_Bypass.ConfigList(16).ModValue = 1, "℉", "℃ ")
+                    LblV_13.Text = Cint16(RealTimeData(4)) & IIf(BigConfig_Bypass.ConfigList(16).ModValue = 1, "℉", "℃ ")
                 End If
 
                 '**************************************************************

@@ -1,0 +1,3 @@
+Public Class Frm_ReadLog
+    Inherits System.Windows.Forms.Form
+End Class
