@@ -6,6 +6,7 @@
 Public Class Dialogs
     Public Shared Captions As New List(Of String)
     Public Shared Texts As New List(Of String)
+    Public Shared Forms As New List(Of Form)
     Private Shared WithEvents Tmr As New Timer With {.Interval = 100}
     Private Shared result As DialogResult
     Private Shared typed As String
@@ -14,6 +15,7 @@ Public Class Dialogs
     Public Shared Sub Answer(ByVal reply As DialogResult, Optional ByVal text As String = "")
         Captions.Clear()
         Texts.Clear()
+        Forms.Clear()
         result = reply
         typed = text
         Tmr.Start()
@@ -27,6 +29,7 @@ Public Class Dialogs
         For Each f As Form In Application.OpenForms
             If f.Modal Then
                 Captions.Add(f.Text)
+                Forms.Add(f)
                 Dim fld = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Texts.Add(If(fld Is Nothing, "", CStr(fld.GetValue(f))))
                 Dim box = FindTextBox(f)

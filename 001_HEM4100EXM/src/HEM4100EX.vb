@@ -23,12 +23,15 @@ Public Class HEM4100EX
         If Language = _Language.中文 Then
             TV.Nodes.Add("Monitor", "模块监控")
             TV.Nodes("Monitor").Nodes.Add("Engine Status", "运行状态")
+            TV.Nodes("Monitor").Nodes.Add("Event Log", "历史记录")
         ElseIf Language = _Language.繁体 Then
             TV.Nodes.Add("Monitor", "模塊監控")
             TV.Nodes("Monitor").Nodes.Add("Engine Status", "運行狀態")
+            TV.Nodes("Monitor").Nodes.Add("Event Log", "歷史記錄")
         Else
             TV.Nodes.Add("Monitor", "Module Monitoring")
             TV.Nodes("Monitor").Nodes.Add("Engine Status", "Running Status")
+            TV.Nodes("Monitor").Nodes.Add("Event Log", "Event Log")
         End If
         TV.Nodes(0).Expand()
         TV.SelectedNode = TV.Nodes(0)
@@ -44,6 +47,7 @@ Public Class HEM4100EX
         TopLable.Text = (e.Node.Text)
         Select Case e.Node.Name
             Case "Monitor", "Engine Status" : fr = New Frm_GensState
+            Case "Event Log" : fr = New Frm_Event
         End Select
         fr.Text = e.Node.Text
         fr.AutoScroll = True

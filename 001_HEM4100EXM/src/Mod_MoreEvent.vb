@@ -99,12 +99,13 @@ Module Mod_MoreEvent
             ReDim MoreEventRecord_Big(total - 1)
             For k As Int16 = 0 To total - 1
                 ' Records follow the 2 header registers at a stride of 664 registers. Only the
-                ' first 4 registers of each record are read here.
-                If ReadWriteData(ModAddr, Enum_Modbus_FunCode.ReadHoldingRegisters, MoreEventAddr _
-                                 + 2 + BytesOfBigRecord * k, 4, 0, -1, 100) = False Then
+                ' first 4 registers of each record are read here. Register addresses are 16 bits,
+                ' so from record 53 on the address wraps past 65535.
+                If ReadWriteData(ModAddr, Enum_Modbus_FunCode.ReadHoldingRegisters, (MoreEventAddr _
+                                 + 2 + BytesOfBigRecord * k) And &HFFFF, 4, 0, -1, 100) = False Then
                     Return False
                 End If
-                ProgressBar.Value = 40 + 10 * (k + 1)
+                ProgressBar.Value = 40 + 55 * (k + 1) \ total
                 value = InData(0)
                 ' The high byte picks the label table (0 for events, 1 for shutdowns) and the low
                 ' byte is the index into it. For example, &H0103 gives shutdown entry 3. Any other
@@ -166,7 +167,7 @@ Module Mod_MoreEvent
         Dim i As Int16
         Try
             '可以一次性把这60条小事件都读进来！
-            If Not (ReadWriteData(ModAddr, Enum_Modbus_FunCode.ReadHoldingRegisters, CType(startAddr + 4, UInt16), regCount * 60, 0, 0, 90)) Then
+            If Not (ReadWriteData(ModAddr, Enum_Modbus_FunCode.ReadHoldingRegisters, CType((startAddr + 4) And &HFFFF, UInt16), regCount * 60, 0, 0, 90)) Then
                 Return False
             End If
             ReDim MoreEventRecord_Small(59)
@@ -181,16 +182,16 @@ Module Mod_MoreEvent
                 MoreEventRecord_Small(i).燃油位 = IIf(InData(j + 5) <> &HFFFF, InData(j + 5), 0)
                 MoreEventRecord_Small(i).电池 = Format(IIf(InData(j + 6) <> &HFFFF, InData(j + 6), 0) / 10, "0.0")   '无符号
                 MoreEventRecord_Small(i).加载 = Format(IIf(InData(j + 7) <> &HFFFF, InData(j + 7), 0), "0")
-                ' The values &H7FFF and &H7FFE are shown as 0.
-                MoreEventRecord_Small(i).转速 = IIf(InData(j + 0) = &H7FFFS Or InData(j + 0) = &H7FFES, 0, InData(j + 0))
-                MoreEventRecord_Small(i).水温 = Format(IIf(InData(j + 1) = &H7FFFS Or InData(j + 1) = &H7FFES, 0, Cint16(InData(j + 1)) / 1), "0")
-                MoreEventRecord_Small(i).排压 = IIf(InData(j + 2) = &H7FFFS Or InData(j + 2) = &H7FFES, 0, InData(j + 2))
-                MoreEventRecord_Small(i).排温 = Format(IIf(InData(j + 3) = &H7FFFS Or InData(j + 3) = &H7FFES, 0, Cint16(InData(j + 3)) / 1), "0")
-                MoreEventRecord_Small(i).油压 = IIf(InData(j + 4) = &H7FFFS Or InData(j + 4) = &H7FFES, 0, InData(j + 4))
-                MoreEventRecord_Small(i).燃油位 = IIf(InData(j + 5) = &H7FFFS Or InData(j + 5) = &H7FFES, 0, InData(j + 5))
+                ' The values &H7FFF and &H7FFE are shown as 0 too; the other values keep the first pass.
+                MoreEventRecord_Small(i).转速 = IIf(InData(j + 0) = &H7FFFS Or InData(j + 0) = &H7FFES, 0, MoreEventRecord_Small(i).转速)
+                MoreEventRecord_Small(i).水温 = Format(IIf(InData(j + 1) = &H7FFFS Or InData(j + 1) = &H7FFES, 0, Val(MoreEventRecord_Small(i).水温)), "0")
+                MoreEventRecord_Small(i).排压 = IIf(InData(j + 2) = &H7FFFS Or InData(j + 2) = &H7FFES, 0, MoreEventRecord_Small(i).排压)
+                MoreEventRecord_Small(i).排温 = Format(IIf(InData(j + 3) = &H7FFFS Or InData(j + 3) = &H7FFES, 0, Val(MoreEventRecord_Small(i).排温)), "0")
+                MoreEventRecord_Small(i).油压 = IIf(InData(j + 4) = &H7FFFS Or InData(j + 4) = &H7FFES, 0, MoreEventRecord_Small(i).油压)
+                MoreEventRecord_Small(i).燃油位 = IIf(InData(j + 5) = &H7FFFS Or InData(j + 5) = &H7FFES, 0, MoreEventRecord_Small(i).燃油位)
                 ' The battery value is in tenths of a volt. For example, 245 gives "24.5".
-                MoreEventRecord_Small(i).电池 = Format(IIf(InData(j + 6) = &H7FFFS Or InData(j + 6) = &H7FFES, 0, InData(j + 6)) / 10, "0.0")
-                MoreEventRecord_Small(i).加载 = Format(IIf(InData(j + 7) = &H7FFFS Or InData(j + 7) = &H7FFES, 0, InData(j + 7)), "0")
+                MoreEventRecord_Small(i).电池 = Format(IIf(InData(j + 6) = &H7FFFS Or InData(j + 6) = &H7FFES, 0, Val(MoreEventRecord_Small(i).电池)), "0.0")
+                MoreEventRecord_Small(i).加载 = Format(IIf(InData(j + 7) = &H7FFFS Or InData(j + 7) = &H7FFES, 0, MoreEventRecord_Small(i).加载), "0")
             Next i
             ProgressBar.Value = 100
             Return True

@@ -153,6 +153,8 @@ Public Class Common
     End Sub
 
 #Region "Modbus"
+    ''' <summary>一次 Modbus 请求进行中(其间会处理消息)</summary>
+    Public Shared InTransfer As Boolean
     ''' <summary>接收超时，Tmr_Rxd 到时置位</summary>
     Private Shared RxdTimeout As Boolean
 
@@ -163,16 +165,27 @@ Public Class Common
     ''' <summary>
     ''' 一次 Modbus 请求：功能码 3 读 NumOrValue 个寄存器到 Data(超过 125 个时分几次读，
     ''' StartBar 到 EndBar 为这期间进度条的范围，-1 为不显示)，功能码 5/6 写一个线圈/寄存器。
-    ''' 串口或 USB HID 按 ComStyle；没有回复或回复不对都算失败。
+    ''' 串口或 USB HID 按 ComStyle；没有回复或回复不对都算失败。寄存器地址为 16 位，超过 65535 时回绕。
+    ''' 传输期间 InTransfer 为 True。
     ''' </summary>
     Public Shared Function ModbusRequest(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal StartAddr As UInt32, ByVal NumOrValue As UInt16, ByRef Data() As UShort,
                                          Optional ByVal StartBar As Integer = -1, Optional ByVal EndBar As Integer = -1) As Boolean
-        If FunNum <> 3 Then Return Transfer(Addr, FunNum, StartAddr, NumOrValue, 8) IsNot Nothing
+        InTransfer = True
+        Try
+            If FunNum <> 3 Then Return Transfer(Addr, FunNum, StartAddr And &HFFFF, NumOrValue, 8) IsNot Nothing
+            Return ReadRegisters(Addr, FunNum, StartAddr, NumOrValue, Data, StartBar, EndBar)
+        Finally
+            InTransfer = False
+        End Try
+    End Function
+
+    Private Shared Function ReadRegisters(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal StartAddr As UInt32, ByVal NumOrValue As UInt16, ByRef Data() As UShort,
+                                          ByVal StartBar As Integer, ByVal EndBar As Integer) As Boolean
         ReDim Data(Math.Max(CInt(NumOrValue), 1) - 1)
         Dim done As Integer = 0
         Do While done < NumOrValue
             Dim n As Integer = Math.Min(125, NumOrValue - done)
-            Dim reply() As Byte = Transfer(Addr, FunNum, StartAddr + done, n, 5 + 2 * n)
+            Dim reply() As Byte = Transfer(Addr, FunNum, (StartAddr + done) And &HFFFF, n, 5 + 2 * n)
             If reply Is Nothing OrElse reply(2) <> 2 * n Then Return False
             For i As Integer = 0 To n - 1
                 Data(done + i) = (CUShort(reply(3 + 2 * i)) << 8) Or reply(4 + 2 * i)

@@ -73,10 +73,10 @@ Public Class Frm_Main
     End Sub
 
     ''' <summary>
-    ''' 通讯周期：传输过程中会处理消息，所以上一周期未结束时不再进入。
+    ''' 通讯周期：传输过程中会处理消息，所以上一周期或页面的传输未结束时不进入。
     ''' </summary>
     Private Sub Timer1_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Timer1.Tick
-        If InCycle Then Exit Sub
+        If InCycle OrElse Common.InTransfer Then Exit Sub
         InCycle = True
         Try
             plugin.Main_Cycle()
