@@ -1,7 +1,8 @@
 ''' <summary>
 ''' Closes the next modal dialog (a MsgBox, an InputBox or a form shown with ShowDialog) from a timer
 ''' that ticks inside its message loop, and keeps its caption and text so a test can check what it
-''' said. An InputBox gets Typed in its text box.
+''' said. An InputBox gets the given text in its text box; a form of the program's own goes to the given
+''' fill action instead.
 ''' </summary>
 Public Class Dialogs
     Public Shared Captions As New List(Of String)
@@ -10,9 +11,11 @@ Public Class Dialogs
     Private Shared WithEvents Tmr As New Timer With {.Interval = 100}
     Private Shared result As DialogResult
     Private Shared typed As String
+    Private Shared handler As Action(Of Form)
 
     ''' <summary>Answers every modal dialog that comes up with the given result.</summary>
-    Public Shared Sub Answer(ByVal reply As DialogResult, Optional ByVal text As String = "")
+    Public Shared Sub Answer(ByVal reply As DialogResult, Optional ByVal text As String = "", Optional ByVal fill As Action(Of Form) = Nothing)
+        handler = fill
         Captions.Clear()
         Texts.Clear()
         Forms.Clear()
@@ -30,6 +33,10 @@ Public Class Dialogs
             If f.Modal Then
                 Captions.Add(f.Text)
                 Forms.Add(f)
+                If handler IsNot Nothing AndAlso f.GetType.Namespace <> "System.Windows.Forms" Then
+                    handler(f)
+                    Exit For
+                End If
                 Dim fld = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Texts.Add(If(fld Is Nothing, "", CStr(fld.GetValue(f))))
                 Dim box = FindTextBox(f)

@@ -76,9 +76,20 @@ Module Common_HEM4100EX
     End Sub
 
     ''' <summary>
-    ''' 上传用户开机画面(见画面编辑器)
+    ''' 上传用户开机画面 PicDefine.PicData(8 页 × 132 列，按页依次)到闪存 &amp;H803F000：字库区
+    ''' (&amp;H803C800-&amp;H803E7FF)与其他字库区(&amp;H803E800 起 2 KB)之后的一个 2 KB 扇区。
+    ''' 与字库相同，先擦除(功能码 9，长度 0 后 1)，再写入(功能码 10)，最后结束(功能码 9，长度 2)。
     ''' </summary>
     Public Function WritePicture(ByVal startProgressBar As Integer, ByVal endProgressBar As Integer) As Boolean
-        Return False
+        Const PictureAddr As ULong = &H803F000
+        Dim bytes As New System.Text.StringBuilder
+        For page As Integer = 0 To 7
+            For col As Integer = 0 To 131
+                bytes.Append(Hex(NorleNix.PicDefine.PicData(page, col)).PadLeft(2, "0"c))
+            Next
+        Next
+        Return ReadWriteZiKu(STDLLCOMMON.ModAddr, 9, PictureAddr, 0) AndAlso ReadWriteZiKu(STDLLCOMMON.ModAddr, 9, PictureAddr, 1) AndAlso
+            ReadWriteZiKu(STDLLCOMMON.ModAddr, 10, PictureAddr, bytes.Length, bytes.ToString, startProgressBar, endProgressBar) AndAlso
+            ReadWriteZiKu(STDLLCOMMON.ModAddr, 9, PictureAddr, 2)
     End Function
 End Module

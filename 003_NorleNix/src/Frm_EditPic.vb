@@ -160,6 +160,18 @@ Public Class Frm_EditPic
             Next
         Next
         PicDefine.selectPic = myPic
+        ' 液晶按页存放：第 page 页第 col 列的字节，位 r 为第 page*8+r 行(位 0 在上)。
+        ' 下一次写入配置时上传。
+        For page As Integer = 0 To 7
+            For col As Integer = 0 To PointArr.GetLength(0) - 1
+                Dim b As Byte = 0
+                For r As Integer = 0 To 7
+                    If PointArr(col, page * 8 + r) Then b = b Or CByte(1 << r)
+                Next
+                PicDefine.PicData(page, col) = b
+            Next
+        Next
+        Common.ComCmd.WritePicture = True
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()
     End Sub
@@ -333,7 +345,7 @@ Public Class Frm_EditPic
     Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim myPic As Bitmap
         Dim saveFileDlg As New SaveFileDialog
-        saveFileDlg.Filter = "bmp files (*.bmp)|"
+        saveFileDlg.Filter = "bmp files (*.bmp)|*.bmp"
         saveFileDlg.RestoreDirectory = True
         myPic = New Bitmap(PointArr.GetLength(0), PointArr.GetLength(1))
         For cols = 0 To PointArr.GetLength(0) - 1
@@ -346,8 +358,8 @@ Public Class Frm_EditPic
             Next
         Next
         If saveFileDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
-            ' ".bmp" is appended to whatever name the dialog returns.
-            myPic.Save(saveFileDlg.FileName + ".bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+            ' The dialog adds ".bmp" to a name typed without it.
+            myPic.Save(saveFileDlg.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
 
     End Sub

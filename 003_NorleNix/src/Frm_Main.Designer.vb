@@ -25,6 +25,9 @@ Partial Class Frm_Main
         Me.MenuCom = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuRead = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuWrite = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuTools = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuCurve = New System.Windows.Forms.ToolStripMenuItem
+        Me.MenuPicture = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuLanguage = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuChinese = New System.Windows.Forms.ToolStripMenuItem
         Me.MenuTraditional = New System.Windows.Forms.ToolStripMenuItem
@@ -55,7 +58,7 @@ Partial Class Frm_Main
         '
         'MenuStrip1
         '
-        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuFile, Me.MenuCom, Me.MenuLanguage})
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuFile, Me.MenuCom, Me.MenuTools, Me.MenuLanguage})
         Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
         Me.MenuStrip1.Name = "MenuStrip1"
         Me.MenuStrip1.Size = New System.Drawing.Size(1000, 24)
@@ -67,6 +70,10 @@ Partial Class Frm_Main
         Me.MenuCom.Name = "MenuCom"
         Me.MenuRead.Name = "MenuRead"
         Me.MenuWrite.Name = "MenuWrite"
+        Me.MenuTools.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuCurve, Me.MenuPicture})
+        Me.MenuTools.Name = "MenuTools"
+        Me.MenuCurve.Name = "MenuCurve"
+        Me.MenuPicture.Name = "MenuPicture"
         Me.MenuLanguage.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.MenuChinese, Me.MenuTraditional, Me.MenuEnglish})
         Me.MenuLanguage.Name = "MenuLanguage"
         Me.MenuChinese.Name = "MenuChinese"
@@ -185,6 +192,9 @@ Partial Class Frm_Main
     Friend WithEvents MenuCom As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuRead As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuWrite As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuTools As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuCurve As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents MenuPicture As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuLanguage As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuChinese As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuTraditional As System.Windows.Forms.ToolStripMenuItem

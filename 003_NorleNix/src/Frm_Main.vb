@@ -132,6 +132,16 @@ Public Class Frm_Main
         End If
     End Sub
 
+    Private Sub MenuCurve_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuCurve.Click
+        Dim frm As New frm_SelectCurve
+        frm.ShowDialog()
+    End Sub
+
+    Private Sub MenuPicture_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuPicture.Click
+        Dim frm As New Frm_EditPic
+        frm.ShowDialog()
+    End Sub
+
     Private Sub MenuLanguage_Click(ByVal sender As Object, ByVal e As EventArgs) Handles MenuChinese.Click, MenuTraditional.Click, MenuEnglish.Click
         If sender Is MenuChinese Then
             Common.Language = Common._Language.简体中文
@@ -157,6 +167,9 @@ Public Class Frm_Main
             MenuRead.Text = "读取配置"
             MenuWrite.Text = "写入配置"
             MenuLanguage.Text = "语言"
+            MenuTools.Text = "工具"
+            MenuCurve.Text = "曲线库"
+            MenuPicture.Text = "画面编辑"
             LblPort.Text = "端口"
             LblBaud.Text = "波特率"
             LblParity.Text = "校验"
@@ -173,6 +186,9 @@ Public Class Frm_Main
             MenuRead.Text = "讀取配置"
             MenuWrite.Text = "寫入配置"
             MenuLanguage.Text = "語言"
+            MenuTools.Text = "工具"
+            MenuCurve.Text = "曲綫庫"
+            MenuPicture.Text = "畫面編輯"
             LblPort.Text = "端口"
             LblBaud.Text = "波特率"
             LblParity.Text = "校驗"
@@ -189,6 +205,9 @@ Public Class Frm_Main
             MenuRead.Text = "Read Configuration"
             MenuWrite.Text = "Write Configuration"
             MenuLanguage.Text = "Language"
+            MenuTools.Text = "Tools"
+            MenuCurve.Text = "Curve Library"
+            MenuPicture.Text = "Picture Editor"
             LblPort.Text = "Port"
             LblBaud.Text = "Baud"
             LblParity.Text = "Parity"

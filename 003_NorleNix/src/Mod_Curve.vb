@@ -91,6 +91,15 @@ Module Mod_Curve
         End If
     End Sub
     ''' <summary>
+    ''' Curve 下的曲线组(TempCurve、PressCurve、LevelCurve)，文件中没有时建立。
+    ''' </summary>
+    Public Function GetCurveGroup(ByVal GroupName As String) As XmlNode
+        Dim group As XmlNode = GetNode(xmlDoc, "Curve/" & GroupName)
+        If group Is Nothing Then group = GetNode(xmlDoc, "Curve").AppendChild(xmlDoc.CreateElement(GroupName))
+        Return group
+    End Function
+
+    ''' <summary>
     ''' 读取XML节点
     ''' </summary>
     ''' <param name="xmlD">XmlDocument控件</param>

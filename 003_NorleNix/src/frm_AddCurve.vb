@@ -46,10 +46,13 @@ Public Class frm_AddCurve
         Me.Close()
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+    ''' <summary>
+    ''' 名称不能为空，X 坐标不能小于前一点；不合格时提示并返回 False。
+    ''' </summary>
+    Protected Function CheckInput() As Boolean
         If TextBox1.Text = "" Then
             MsgBox(Mod_Define.Info(Mod_Define.info_Text.请输入曲线名称), MsgBoxStyle.Information, Mod_Define.Info(Mod_Define.info_Text.提示))
-            Exit Sub
+            Return False
         End If
         ' Starts at 1 so each X is compared with the one before it. Equal X values pass; only a
         ' decrease is rejected.
@@ -57,16 +60,16 @@ Public Class frm_AddCurve
             If numsX(i).Value < numsX(i - 1).Value Then
                 MsgBox(Mod_Define.Info(Mod_Define.info_Text.该点的坐标不能小于前一个坐标点), MsgBoxStyle.Information, Mod_Define.Info(Mod_Define.info_Text.提示))
                 numsX(i).Focus()
-                Exit Sub
+                Return False
             End If
         Next
-        '定义节点
-        Dim node As XmlNode = Mod_Curve.xmlDoc.CreateElement("CurveNode")
-        Dim CurveName As XmlElement = Mod_Curve.xmlDoc.CreateElement("Name")
-        Dim Point As XmlNode = Mod_Curve.xmlDoc.CreateElement("Point")
-        '填充数据
-        CurveName.InnerText = Trim(TextBox1.Text)
-        node.AppendChild(CurveName)
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' 曲线的 8 个点，写成 Item 元素 "(x,y)"
+    ''' </summary>
+    Protected Sub WritePoints(ByVal Point As XmlNode)
         For i As Byte = 0 To 7
             Dim item As XmlNode = Mod_Curve.xmlDoc.CreateElement("Item")
             ' Each point is written as "(x,y)" with whole numbers, for example "(10,200)". The
@@ -74,17 +77,27 @@ Public Class frm_AddCurve
             item.InnerText = "(" & CInt(numsX(i).Value) & "," & CInt(numsY(i).Value) & ")"
             Point.AppendChild(item)
         Next
+    End Sub
+
+    ''' <summary>
+    ''' 类型对应的曲线组：0、1、2 为温度、压力、液位，与 CurveType 列表的顺序相同。
+    ''' </summary>
+    Protected Function CurveGroup() As XmlNode
+        Return Mod_Curve.GetCurveGroup(New String() {"TempCurve", "PressCurve", "LevelCurve"}(ComboBox1.SelectedIndex))
+    End Function
+
+    Protected Overridable Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        If Not CheckInput() Then Exit Sub
+        '定义节点
+        Dim node As XmlNode = Mod_Curve.xmlDoc.CreateElement("CurveNode")
+        Dim CurveName As XmlElement = Mod_Curve.xmlDoc.CreateElement("Name")
+        Dim Point As XmlNode = Mod_Curve.xmlDoc.CreateElement("Point")
+        '填充数据
+        CurveName.InnerText = Trim(TextBox1.Text)
+        node.AppendChild(CurveName)
+        WritePoints(Point)
         node.AppendChild(Point)
-        ' Index 0, 1 and 2 map to the temperature, pressure and level groups. This must match the
-        ' order of the CurveType lists.
-        Select Case ComboBox1.SelectedIndex
-            Case 0
-                Mod_Curve.GetNode(Mod_Curve.xmlDoc, "Curve/TempCurve").AppendChild(node)
-            Case 1
-                Mod_Curve.GetNode(Mod_Curve.xmlDoc, "Curve/PressCurve").AppendChild(node)
-            Case 2
-                Mod_Curve.GetNode(Mod_Curve.xmlDoc, "Curve/LevelCurve").AppendChild(node)
-        End Select
+        CurveGroup().AppendChild(node)
         Me.DialogResult = DialogResult.Yes
         Mod_Curve.ifTipSave = True
         Me.Close()

@@ -33,9 +33,11 @@ Public Class frm_SelectCurve
             fileDlg.Filter = "xml files (*.xml)|*.xml|All files (*.*)|*.*"
             fileDlg.RestoreDirectory = True
             If fileDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                ' A file that cannot be read leaves the current document and file name in place.
+                Dim doc As New Xml.XmlDocument
+                doc.Load(fileDlg.FileName)
+                xmlDoc = doc
                 CurveFileName = fileDlg.FileName
-                xmlDoc = New Xml.XmlDocument
-                xmlDoc.Load(CurveFileName)
                 AddData(xmlDoc, DataGridView1)
                 ToolStripLabel2.Text = CurveFileName
             End If
@@ -58,9 +60,11 @@ Public Class frm_SelectCurve
             fileDlg.Filter = "xml files (*.xml)|*.xml|All files (*.*)|*.*"
             fileDlg.RestoreDirectory = True
             If fileDlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                ' CurveFileName and ifTipSave are left unchanged, so a later Save and the close
-                ' prompt still write to the file that was opened.
+                ' The new file becomes the current one, so a later Save writes to it.
                 xmlDoc.Save(fileDlg.FileName)
+                CurveFileName = fileDlg.FileName
+                ToolStripLabel2.Text = CurveFileName
+                ifTipSave = False
                 MsgBox(Info(info_Text.文件保存成功), MsgBoxStyle.Information, Info(info_Text.提示))
             End If
         End If
