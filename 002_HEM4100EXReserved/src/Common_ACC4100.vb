@@ -30,6 +30,13 @@ Module Common_ACC4100
     End Function
 
     ''' <summary>
+    ''' 按当前语言取三种文本之一
+    ''' </summary>
+    Public Function Lan(ByVal str_C As String, ByVal str_TW As String, ByVal str_E As String) As String
+        Return GetDisplayStr({str_C}, {str_TW}, {str_E}, 0)
+    End Function
+
+    ''' <summary>
     ''' 把文本截到 MaxByte 个字节以内，字节数按 string_Conversion_A 计：ASCII 1 个，其它 2 个。
     ''' </summary>
     Public Sub ChkTxtMaxByte(ByVal txt As TextBox, ByVal MaxByte As Integer)

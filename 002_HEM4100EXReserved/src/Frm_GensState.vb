@@ -126,10 +126,6 @@ Partial Public Class Frm_GensState
         Lbl_Alarm5.Text = Lan("指示", "指示", "Indication")
     End Sub
 
-    Private Function Lan(ByVal str_C As String, ByVal str_TW As String, ByVal str_E As String) As String
-        Return GetDisplayStr({str_C}, {str_TW}, {str_E}, 0)
-    End Function
-
     'Form overrides dispose to clean up the component list.
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
