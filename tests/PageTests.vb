@@ -8,11 +8,11 @@ Imports HEM4100EX_Reserved
 <Collection("UI")>
 Public Class PageTests
 
-    Private Shared Function Fc6(ByVal s As StandIn) As String()
+    Friend Shared Function Fc6(ByVal s As StandIn) As String()
         Return s.Log.Where(Function(l) l.StartsWith("fc6")).ToArray()
     End Function
 
-    Private Shared Function Open(ByVal w As Frm_Main, ByVal ParamArray path() As String) As Form
+    Friend Shared Function Open(ByVal w As Frm_Main, ByVal ParamArray path() As String) As Form
         Dim node As TreeNode = w.TreeView1.Nodes(path(0))
         For Each key As String In path.Skip(1)
             node = node.Nodes(key)
@@ -21,11 +21,21 @@ Public Class PageTests
         Return Common.fr
     End Function
 
-    Private Shared Function Find(Of T As Control)(ByVal page As Control, ByVal caption As String) As T
+    Friend Shared Function Find(Of T As Control)(ByVal page As Control, ByVal caption As String) As T
         For Each c As Control In page.Controls
             If TypeOf c Is T AndAlso (c.Text = caption OrElse (TypeOf c Is EditConfig_ AndAlso CType(CObj(c), EditConfig_).CName = caption)) Then Return c
             Dim inner As T = Find(Of T)(c, caption)
             If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    ''' <summary>The control of a row in the group box with the given caption.</summary>
+    Friend Shared Function Row(Of T As Control)(ByVal page As Control, ByVal group As String, ByVal caption As String) As T
+        Dim box As GroupBox = Find(Of GroupBox)(page, group)
+        For Each c As Control In box.Controls
+            If TypeOf c Is T AndAlso TypeOf c Is EditConfig_ AndAlso CType(CObj(c), EditConfig_).CName = caption Then Return c
+            If TypeOf c Is Panel AndAlso c.Controls(0).Text = caption Then Return c.Controls(1)
         Next
         Return Nothing
     End Function
@@ -81,6 +91,47 @@ Public Class PageTests
                 alt = Common.fr
                 Assert.Equal(2100L, Find(Of EditConfig_)(alt, "转速最高设置点").CValue)
                 Assert.True(Find(Of CheckBox)(alt, "启用曲轴箱压力与功率曲线").Checked)
+            Finally
+                Dialogs.Stop()
+                w.Close()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub InputAndOutputPages_WriteFunctionsAndLabelsAndRefuseADuplicate()
+        Using s As New StandIn("HEM4100EX_Reserved.dat", False)
+            Dim w As Frm_Main = Connected(s)
+            Try
+                Dim input As Form = Open(w, "Config", "Input")
+                Dim func2 As ComboBox = Row(Of ComboBox)(input, "输入口 2", "功能")
+                Assert.Equal(26, func2.SelectedIndex)
+                Dialogs.Answer(DialogResult.OK)
+                func2.SelectedIndex = 3
+                Assert.Equal({"同样的设置已经存在输入口1"}, Dialogs.Texts)
+                Assert.Equal(26, func2.SelectedIndex)
+                Dim func3 As ComboBox = Row(Of ComboBox)(input, "输入口 3", "功能")
+                Dim label3 As TextBox = Row(Of TextBox)(input, "输入口 3", "显示内容")
+                Assert.False(label3.Enabled)
+                func3.SelectedIndex = 0
+                Assert.True(label3.Enabled)
+                label3.Text = "Pump"
+                Dim output As Form = Open(w, "Config", "Output", "Relay Outputs")
+                Row(Of ComboBox)(output, "输出口 5", "功能").SelectedIndex = 24
+                Dim period As Form = Open(w, "Config", "Output", "Custom Period 2")
+                Row(Of EditConfig_)(period, "自定义时间段输出2", "参数 20").CValue = 7
+
+                s.ClearLog()
+                Dialogs.Answer(DialogResult.OK, "1234")
+                w.MenuWrite.PerformClick()
+                Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.WConfig))
+                Assert.Equal({"fc6 write 2030 = 0", "fc6 write 2035 = 30032", "fc6 write 2036 = 28781", "fc6 write 2509 = 24", "fc6 write 2520 = 7"}.OrderBy(Function(x) x),
+                             Fc6(s).OrderBy(Function(x) x))
+
+                ' the monitor names input 3 by its label and shows output 5's buttons
+                Dim monitor As Frm_GensState = Open(w, "Monitor", "Engine Status")
+                Assert.True(Dialogs.Pump(Function() monitor.LblC_43.Text = "3  Pump"))
+                Assert.True(monitor.Btn_51.Visible)
             Finally
                 Dialogs.Stop()
                 w.Close()
