@@ -138,4 +138,41 @@ Public Class PageTests
             End Try
         End Using
     End Sub
+
+    <Fact>
+    Public Sub SensorPages_WriteSettingsAndLabels()
+        Using s As New StandIn("HEM4100EX_Reserved.dat", False)
+            Dim w As Frm_Main = Connected(s)
+            Try
+                Dim sensor1 As Form = Open(w, "Config", "Sensor", "TemperatureSensor")
+                Assert.Equal(95L, Row(Of EditConfig_)(sensor1, "告警", "告警设置值").CValue)
+                Dim flex As Form = Open(w, "Config", "Sensor", "Flexible Sensor 2")
+                Dim type As ComboBox = Row(Of ComboBox)(flex, "传感器设置", "传感器类型")
+                Dim curve As ComboBox = Row(Of ComboBox)(flex, "传感器设置", "曲线")
+                Assert.Equal(0, curve.Items.Count)
+                type.SelectedIndex = 3
+                Assert.Equal(TemperatureCureTypeRIU_C.Length, curve.Items.Count)
+                curve.SelectedIndex = 2
+                Row(Of EditConfig_)(flex, "告警", "告警设置值").CValue = 123
+                Dim name As TextBox = Row(Of TextBox)(flex, "传感器设置", "传感器名称")
+                ' a label longer than 20 bytes is cut
+                name.Text = "Tank-B level sensor 2 long"
+                Assert.Equal("Tank-B level sensor ", name.Text)
+                name.Text = "Tank-B"
+                Dim correlate As Form = Open(w, "Config", "Sensor", "TempCorrelate")
+                Row(Of ComboBox)(correlate, "发动机温度关联设置", "关联传感器").SelectedIndex = 2
+
+                s.ClearLog()
+                Dialogs.Answer(DialogResult.OK, "1234")
+                w.MenuWrite.PerformClick()
+                Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.WConfig))
+                Assert.Equal({"fc6 write 1428 = 3", "fc6 write 1429 = 2", "fc6 write 1439 = 123", "fc6 write 1462 = 24916", "fc6 write 1463 = 27502", "fc6 write 1464 = 16941", "fc6 write 1560 = 2"}.OrderBy(Function(x) x),
+                             Fc6(s).OrderBy(Function(x) x))
+                Assert.Equal("Tank-B", Config_string.传感器6字符串)
+            Finally
+                Dialogs.Stop()
+                w.Close()
+            End Try
+        End Using
+    End Sub
 End Class

@@ -3,7 +3,8 @@ Imports NorleNix
 ''' <summary>
 ''' 配置页面的行：一个配置字一行，数值用 EditConfig_，选项表用 ComboBox，0/1 用 CheckBox，
 ''' 标签用 TextBox(最多 20 字节，空时显示灰色提示)。页面在 Load 时建立各行，ReadValue/WriteValue
-''' 在这些控件和 BigConfig 的 IndataValue 之间传值，与 Frm_Maintain 的做法相同。
+''' 在这些控件和 BigConfig 的 IndataValue 之间传值，与 Frm_Maintain 的做法相同；控件显示不了的值
+''' (超出范围或不在选项表中)在用户改动之前保持原样。
 ''' </summary>
 Friend Class ConfigRows
     Private ReadOnly Host As Control
@@ -51,8 +52,12 @@ Friend Class ConfigRows
         ec.CName = caption
         ec.Size = New Size(697, 29)
         Place(ec, 30)
-        Reads.Add(Sub() ec.CValue = table.ConfigList(index).IndataValue)
-        Writes.Add(Sub() table.ConfigList(index).IndataValue = ec.CValue)
+        Dim shown As Long
+        Reads.Add(Sub()
+                      ec.CValue = table.ConfigList(index).IndataValue
+                      shown = ec.CValue
+                  End Sub)
+        Writes.Add(Sub() If ec.CValue <> shown Then table.ConfigList(index).IndataValue = ec.CValue)
         Return ec
     End Function
 
@@ -71,16 +76,27 @@ Friend Class ConfigRows
         SharedFun.SetCombobox_DroplistWidth(box)
         row.Controls.Add(box)
         Place(row, 28)
-        Reads.Add(Sub() box.SelectedIndex = Math.Min(table.ConfigList(index).IndataValue, box.Items.Count - 1))
-        Writes.Add(Sub() table.ConfigList(index).IndataValue = Math.Max(box.SelectedIndex, 0))
+        Dim shown As Integer
+        Reads.Add(Sub()
+                      box.SelectedIndex = IIf(table.ConfigList(index).IndataValue < box.Items.Count, table.ConfigList(index).IndataValue, -1)
+                      shown = box.SelectedIndex
+                  End Sub)
+        Writes.Add(Sub() If box.SelectedIndex >= 0 AndAlso box.SelectedIndex <> shown Then table.ConfigList(index).IndataValue = box.SelectedIndex)
         Return box
     End Function
 
-    Public Function Check(ByVal table As BigConfig, ByVal index As Integer, ByVal caption As String) As CheckBox
+    ''' <summary>
+    ''' 开关：选中时存 OnValue(默认 1)，否则存 1-OnValue
+    ''' </summary>
+    Public Function Check(ByVal table As BigConfig, ByVal index As Integer, ByVal caption As String, Optional ByVal onValue As Integer = 1) As CheckBox
         Dim box As New CheckBox With {.Text = caption, .ForeColor = Color.Black, .Size = New Size(500, 22)}
         Place(box, 26)
-        Reads.Add(Sub() box.Checked = (table.ConfigList(index).IndataValue = 1))
-        Writes.Add(Sub() table.ConfigList(index).IndataValue = IIf(box.Checked, 1, 0))
+        Dim shown As Boolean
+        Reads.Add(Sub()
+                      box.Checked = (table.ConfigList(index).IndataValue = onValue)
+                      shown = box.Checked
+                  End Sub)
+        Writes.Add(Sub() If box.Checked <> shown Then table.ConfigList(index).IndataValue = IIf(box.Checked, onValue, 1 - onValue))
         Return box
     End Function
 

@@ -1,3 +1,39 @@
+''' <summary>
+''' 排气温度显示关联：Sensor 第 370 字(哪一路可编程传感器显示为排气温度)。
+''' </summary>
 Public Class Frm_11ExhaustTempCorrelate
-    Inherits System.Windows.Forms.Form
+    Private Rows As ConfigRows
+
+    Private Sub Frm_11ExhaustTempCorrelate_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
+        If Me.Enabled Then
+            If ReadValueFlag Then
+                ReadValue()
+            Else
+                WriteValue()
+            End If
+        End If
+    End Sub
+
+    Private Sub Frm_11ExhaustTempCorrelate_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+        WriteValue()
+    End Sub
+
+    Private Sub Frm_11ExhaustTempCorrelate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Linguister()
+        ReadValue()
+    End Sub
+
+    Private Sub ReadValue()
+        Rows.ReadValue()
+    End Sub
+
+    Private Sub WriteValue()
+        Rows.WriteValue()
+    End Sub
+
+    Private Sub Linguister()
+        Rows = New ConfigRows(Me)
+        Rows.NewGroup("排气温度显示关联设置", "排氣溫度顯示關聯設置", "Exhaust Temperature Correlation")
+        Rows.Combo(BigConfig_Sensor, 370, Lan("关联传感器", "關聯傳感器", "Correlated Sensor"), CorrelateSensorSet_C, CorrelateSensorSet_TW, CorrelateSensorSet_E)
+    End Sub
 End Class
