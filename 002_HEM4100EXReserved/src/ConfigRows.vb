@@ -52,12 +52,13 @@ Friend Class ConfigRows
         ec.CName = caption
         ec.Size = New Size(697, 29)
         Place(ec, 30)
-        Dim shown As Long
+        Dim raw As UShort, shown As Long
         Reads.Add(Sub()
-                      ec.CValue = table.ConfigList(index).IndataValue
+                      raw = table.ConfigList(index).IndataValue
+                      ec.CValue = raw
                       shown = ec.CValue
                   End Sub)
-        Writes.Add(Sub() If ec.CValue <> shown Then table.ConfigList(index).IndataValue = ec.CValue)
+        Writes.Add(Sub() table.ConfigList(index).IndataValue = IIf(ec.CValue <> shown, ec.CValue, raw))
         Return ec
     End Function
 
@@ -76,12 +77,13 @@ Friend Class ConfigRows
         SharedFun.SetCombobox_DroplistWidth(box)
         row.Controls.Add(box)
         Place(row, 28)
-        Dim shown As Integer
+        Dim raw As UShort, shown As Integer
         Reads.Add(Sub()
-                      box.SelectedIndex = IIf(table.ConfigList(index).IndataValue < box.Items.Count, table.ConfigList(index).IndataValue, -1)
+                      raw = table.ConfigList(index).IndataValue
+                      box.SelectedIndex = IIf(raw < box.Items.Count, raw, -1)
                       shown = box.SelectedIndex
                   End Sub)
-        Writes.Add(Sub() If box.SelectedIndex >= 0 AndAlso box.SelectedIndex <> shown Then table.ConfigList(index).IndataValue = box.SelectedIndex)
+        Writes.Add(Sub() table.ConfigList(index).IndataValue = IIf(box.SelectedIndex >= 0 AndAlso box.SelectedIndex <> shown, box.SelectedIndex, raw))
         Return box
     End Function
 
@@ -91,12 +93,13 @@ Friend Class ConfigRows
     Public Function Check(ByVal table As BigConfig, ByVal index As Integer, ByVal caption As String, Optional ByVal onValue As Integer = 1) As CheckBox
         Dim box As New CheckBox With {.Text = caption, .ForeColor = Color.Black, .Size = New Size(500, 22)}
         Place(box, 26)
-        Dim shown As Boolean
+        Dim raw As UShort, shown As Boolean
         Reads.Add(Sub()
-                      box.Checked = (table.ConfigList(index).IndataValue = onValue)
+                      raw = table.ConfigList(index).IndataValue
+                      box.Checked = (raw = onValue)
                       shown = box.Checked
                   End Sub)
-        Writes.Add(Sub() If box.Checked <> shown Then table.ConfigList(index).IndataValue = IIf(box.Checked, onValue, 1 - onValue))
+        Writes.Add(Sub() table.ConfigList(index).IndataValue = IIf(box.Checked <> shown, IIf(box.Checked, onValue, 1 - onValue), raw))
         Return box
     End Function
 
