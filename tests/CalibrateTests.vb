@@ -15,13 +15,8 @@ Public Class CalibrateTests
     <Fact>
     Public Sub Calibration_SetsTheClockAndWritesChangedCoefficients()
         Using s As New StandIn("HEM4100EX_Reserved.dat", False)
-            Common.Language = Common._Language.简体中文
-            Dim w As New Frm_Main(New ACC4100("HEM4100EX_Reserved"))
+            Dim w As Frm_Main = s.Connect(New ACC4100("HEM4100EX_Reserved"))
             Try
-                w.Show()
-                w.CmbPort.Text = s.Port
-                w.BtnConnect.PerformClick()
-                Assert.True(Dialogs.Pump(Function() s.Log.Contains("fc3 read 0 count 48")))
                 Dim adjust = w.TreeView1.Nodes("Adjust")
                 w.TreeView1.SelectedNode = adjust.Nodes("TimeAdjust")
                 Dim clock As Frm_Calibrate_DateTime = Common.fr

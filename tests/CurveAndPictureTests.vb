@@ -103,12 +103,8 @@ Public Class CurveAndPictureTests
         pic.SetPixel(131, 63, Color.Black)
         pic.SetPixel(0, 0, Color.Black)
         Using s As New StandIn("HEM4100EX_M.dat", False)
-            Dim w As New Frm_Main(New HEM4100EX_M.HEM4100EX("HEM4100EX_M"))
+            Dim w As Frm_Main = s.Connect(New HEM4100EX_M.HEM4100EX("HEM4100EX_M"))
             Try
-                w.Show()
-                w.CmbPort.Text = s.Port
-                w.BtnConnect.PerformClick()
-                Assert.True(Dialogs.Pump(Function() s.Log.Contains("fc3 read 0 count 19")))
                 PicDefine.selectPic = pic
                 Dialogs.Answer(DialogResult.OK, "", Sub(f) CType(f, Frm_EditPic).Button2.PerformClick())
                 w.MenuPicture.PerformClick()

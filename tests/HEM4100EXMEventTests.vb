@@ -11,13 +11,8 @@ Public Class HEM4100EXMEventTests
     <Fact>
     Public Sub EventLog_ListsOpensAndClears()
         Using s As New StandIn("HEM4100EX_M.dat", False)
-            Common.Language = Common._Language.简体中文
-            Dim w As New Frm_Main(New HEM4100EX("HEM4100EX_M"))
+            Dim w As Frm_Main = s.Connect(New HEM4100EX("HEM4100EX_M"))
             Try
-                w.Show()
-                w.CmbPort.Text = s.Port
-                w.BtnConnect.PerformClick()
-                Assert.True(Dialogs.Pump(Function() s.Log.Contains("fc3 read 0 count 19")))
                 w.TreeView1.SelectedNode = w.TreeView1.Nodes("Monitor").Nodes("Event Log")
                 Dim page As Frm_Event = Common.fr
                 Dialogs.Answer(DialogResult.OK)

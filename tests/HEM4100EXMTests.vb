@@ -12,21 +12,12 @@ Public Class HEM4100EXMTests
         pic.GetType.GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(pic, {EventArgs.Empty})
     End Sub
 
-    Private Shared Function Connect(ByVal s As StandIn, ByVal w As Frm_Main) As Frm_GensState
-        w.Show()
-        w.CmbPort.Text = s.Port
-        w.BtnConnect.PerformClick()
-        Assert.True(Dialogs.Pump(Function() s.Log.Contains("fc3 read 0 count 19")))
-        Return Common.fr
-    End Function
-
     <Fact>
     Public Sub Monitor_ShowsTheControllerAndSendsCommands()
         Using s As New StandIn("HEM4100EX_M.dat", False)
-            Common.Language = Common._Language.简体中文
-            Dim w As New Frm_Main(New HEM4100EX("HEM4100EX_M"))
+            Dim w As Frm_Main = s.Connect(New HEM4100EX("HEM4100EX_M"))
             Try
-                Dim page As Frm_GensState = Connect(s, w)
+                Dim page As Frm_GensState = Common.fr
                 ' the unit comes from the bypass block, read on the first poll
                 Assert.True(Dialogs.Pump(Function() page.LblV_11.Text = "12bar"))
                 Assert.Equal("-5℃ ", page.LblV_12.Text)
@@ -70,10 +61,8 @@ Public Class HEM4100EXMTests
     <Fact>
     Public Sub Configuration_ReadsFiveBlocksAndWritesNothingUnchanged()
         Using s As New StandIn("HEM4100EX_M.dat", False)
-            Common.Language = Common._Language.简体中文
-            Dim w As New Frm_Main(New HEM4100EX("HEM4100EX_M"))
+            Dim w As Frm_Main = s.Connect(New HEM4100EX("HEM4100EX_M"))
             Try
-                Connect(s, w)
                 Dialogs.Answer(DialogResult.OK, "318")
                 w.MenuRead.PerformClick()
                 Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.RConfig))

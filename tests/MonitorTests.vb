@@ -16,13 +16,8 @@ Public Class MonitorTests
     <Fact>
     Public Sub EngineStatus_ShowsTheControllerAndSendsCommands()
         Dim s As New StandIn("HEM4100EX_Reserved.dat", False)
-        Common.Language = Common._Language.简体中文
-        Dim w As New Frm_Main(New ACC4100("HEM4100EX_Reserved"))
+        Dim w As Frm_Main = s.Connect(New ACC4100("HEM4100EX_Reserved"))
         Try
-            w.Show()
-            w.CmbPort.Text = s.Port
-            w.BtnConnect.PerformClick()
-            Assert.True(Dialogs.Pump(Function() s.Log.Contains("fc3 read 0 count 48")))
             Dialogs.Answer(DialogResult.OK)
             w.MenuRead.PerformClick()
             Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.RConfig))

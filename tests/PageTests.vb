@@ -41,12 +41,7 @@ Public Class PageTests
     End Function
 
     Friend Shared Function Connected(ByVal s As StandIn) As Frm_Main
-        Common.Language = Common._Language.简体中文
-        Dim w As New Frm_Main(New ACC4100("HEM4100EX_Reserved"))
-        w.Show()
-        w.CmbPort.Text = s.Port
-        w.BtnConnect.PerformClick()
-        Assert.True(Dialogs.Pump(Function() s.Log.Contains("fc3 read 0 count 48")))
+        Dim w As Frm_Main = s.Connect(New ACC4100("HEM4100EX_Reserved"))
         Dialogs.Answer(DialogResult.OK)
         w.MenuRead.PerformClick()
         Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.RConfig))

@@ -102,13 +102,8 @@ Public Class ReservedTests
     <Fact>
     Public Sub MainWindow_WritesALabelWithItsNewCharacters()
         Using s As New StandIn("HEM4100EX_Reserved.dat", False)
-            Common.Language = Common._Language.简体中文
-            Dim w As New Frm_Main(New ACC4100("HEM4100EX_Reserved"))
+            Dim w As Frm_Main = s.Connect(New ACC4100("HEM4100EX_Reserved"))
             Try
-                w.Show()
-                w.CmbPort.Text = s.Port
-                w.BtnConnect.PerformClick()
-                Assert.True(Dialogs.Pump(Function() s.Log.Contains("fc3 read 0 count 48")))
                 w.TreeView1.SelectedNode = w.TreeView1.Nodes("Config").Nodes("Maintenance").Nodes("Maintenance8")
                 Dim page As Frm_Maintain = Common.fr
                 page.TextBox1.Text = "泵A"

@@ -35,6 +35,20 @@ Public Class StandIn
         NorleNix.Common.ModAddr = 1
     End Sub
 
+    ''' <summary>
+    ''' The program's main window with the plug-in, shown in Simplified Chinese and connected to the
+    ''' stand-in, once its first status poll has been answered.
+    ''' </summary>
+    Public Function Connect(ByVal plugin As NorleNix.Common) As NorleNix.Frm_Main
+        NorleNix.Common.Language = NorleNix.Common._Language.简体中文
+        Dim w As New NorleNix.Frm_Main(plugin)
+        w.Show()
+        w.CmbPort.Text = Port
+        w.BtnConnect.PerformClick()
+        Assert.True(Dialogs.Pump(Function() Log.Any(Function(l) l.StartsWith("fc3 read 0 count"))))
+        Return w
+    End Function
+
     ''' <summary>The stand-in's request log, one line a request.</summary>
     Public Function Log() As List(Of String)
         SyncLock lines
