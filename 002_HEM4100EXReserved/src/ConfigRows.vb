@@ -71,7 +71,7 @@ Friend Class ConfigRows
 
     Public Function Combo(ByVal table As BigConfig, ByVal index As Integer, ByVal caption As String, ByVal list_C() As String, ByVal list_TW() As String, ByVal list_E() As String) As ComboBox
         Dim row As New Panel With {.ForeColor = Color.Black, .Size = New Size(697, 26)}
-        row.Controls.Add(New Label With {.Text = caption, .Location = New Point(0, 5), .Size = New Size(250, 16)})
+        row.Controls.Add(New Label With {.Text = caption, .Location = New Point(0, 4), .Size = New Size(250, 20)})
         Dim box As New ComboBox With {.DropDownStyle = ComboBoxStyle.DropDownList, .Location = New Point(254, 1), .Size = New Size(260, 20)}
         Common_ACC4100.AddComboItem(box, list_C, list_TW, list_E)
         SharedFun.SetCombobox_DroplistWidth(box)
@@ -108,7 +108,7 @@ Friend Class ConfigRows
     ''' </summary>
     Public Function LabelText(ByVal caption As String, ByVal prompt As String, ByVal getValue As Func(Of String), ByVal setValue As Action(Of String)) As TextBox
         Dim row As New Panel With {.ForeColor = Color.Black, .Size = New Size(697, 26)}
-        row.Controls.Add(New Label With {.Text = caption, .Location = New Point(0, 5), .Size = New Size(250, 16)})
+        row.Controls.Add(New Label With {.Text = caption, .Location = New Point(0, 4), .Size = New Size(250, 20)})
         Dim box As New TextBox With {.Location = New Point(254, 1), .Size = New Size(300, 21)}
         row.Controls.Add(box)
         Place(row, 28)

@@ -49,14 +49,14 @@ Partial Class Frm_Calibrate_DateTime
         Me.LblC_Clock.ForeColor = System.Drawing.Color.Black
         Me.LblC_Clock.Location = New System.Drawing.Point(10, 28)
         Me.LblC_Clock.Name = "LblC_Clock"
-        Me.LblC_Clock.Size = New System.Drawing.Size(120, 16)
+        Me.LblC_Clock.Size = New System.Drawing.Size(120, 20)
         '
         'LblV_Clock
         '
         Me.LblV_Clock.ForeColor = System.Drawing.Color.Sienna
         Me.LblV_Clock.Location = New System.Drawing.Point(134, 28)
         Me.LblV_Clock.Name = "LblV_Clock"
-        Me.LblV_Clock.Size = New System.Drawing.Size(240, 16)
+        Me.LblV_Clock.Size = New System.Drawing.Size(240, 20)
         Me.LblV_Clock.Text = "- - -"
         '
         'DateTimePicker1

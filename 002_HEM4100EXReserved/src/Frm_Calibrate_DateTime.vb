@@ -10,8 +10,8 @@ Public Class Frm_Calibrate_DateTime
 
     Private Sub Frm_Calibrate_DateTime_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         For i As Integer = 0 To 13
-            LblC(i) = New Label With {.ForeColor = Color.Black, .Location = New Point(10, 24 + 24 * i), .Size = New Size(180, 16)}
-            LblV(i) = New Label With {.ForeColor = Color.Sienna, .Location = New Point(194, 24 + 24 * i), .Size = New Size(200, 16), .Text = "- - -"}
+            LblC(i) = New Label With {.ForeColor = Color.Black, .Location = New Point(10, 24 + 24 * i), .Size = New Size(180, 20)}
+            LblV(i) = New Label With {.ForeColor = Color.Sienna, .Location = New Point(194, 24 + 24 * i), .Size = New Size(200, 20), .Text = "- - -"}
             GroupBox2.Controls.Add(LblC(i))
             GroupBox2.Controls.Add(LblV(i))
         Next

@@ -16,8 +16,8 @@ Public Class Frm_Calibrate_VoltCurrent
         For i As Integer = 0 To 24
             Dim x As Integer = IIf(i < 13, 10, 325)
             Dim y As Integer = 24 + 24 * (i Mod 13)
-            LblC(i) = New Label With {.ForeColor = Color.Black, .Location = New Point(x, y + 3), .Size = New Size(90, 16)}
-            LblV(i) = New Label With {.ForeColor = Color.Sienna, .Location = New Point(x + 94, y + 3), .Size = New Size(60, 16), .Text = "- - -"}
+            LblC(i) = New Label With {.ForeColor = Color.Black, .Location = New Point(x, y + 1), .Size = New Size(90, 20)}
+            LblV(i) = New Label With {.ForeColor = Color.Sienna, .Location = New Point(x + 94, y + 1), .Size = New Size(60, 20), .Text = "- - -"}
             NumValue(i) = New NumericUpDown With {.Location = New Point(x + 158, y), .Size = New Size(80, 21), .Maximum = 65535}
             AddHandler NumValue(i).ValueChanged, Sub() Edited = Edited Or Not Filling
             GroupBox1.Controls.AddRange(New Control() {LblC(i), LblV(i), NumValue(i)})

@@ -108,10 +108,10 @@ Partial Class Frm_Event
         For i As Integer = 0 To 5
             captions(i).ForeColor = System.Drawing.Color.Black
             captions(i).Location = New System.Drawing.Point(10, 24 + 24 * i)
-            captions(i).Size = New System.Drawing.Size(110, 16)
+            captions(i).Size = New System.Drawing.Size(110, 20)
             values(i).ForeColor = System.Drawing.Color.Sienna
             values(i).Location = New System.Drawing.Point(124, 24 + 24 * i)
-            values(i).Size = New System.Drawing.Size(170, 16)
+            values(i).Size = New System.Drawing.Size(170, 20)
             values(i).Text = "- - -"
         Next
         '
