@@ -75,8 +75,7 @@ Partial Class Frm_Event
         '
         'Frm_Event
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(504, 444)
         Me.Controls.Add(Me.GroupBox1)
         Me.Font = New System.Drawing.Font("宋体", 9.0!)

@@ -31,8 +31,7 @@ Partial Class Frm_ReadLog
         '
         'Frm_ReadLog
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(800, 500)
         Me.Controls.Add(Me.PictureBox1)
         Me.Font = New System.Drawing.Font("宋体", 9.0!)

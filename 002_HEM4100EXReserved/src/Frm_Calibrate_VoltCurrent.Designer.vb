@@ -46,8 +46,7 @@ Partial Class Frm_Calibrate_VoltCurrent
         '
         'Frm_Calibrate_VoltCurrent
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.ClientSize = New System.Drawing.Size(664, 400)
         Me.Controls.Add(Me.GroupBox1)
         Me.Controls.Add(Me.Button1)

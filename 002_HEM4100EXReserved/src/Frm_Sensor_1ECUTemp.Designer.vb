@@ -24,8 +24,7 @@ Partial Class Frm_Sensor_1ECUTemp
         '
         'Frm_Sensor_1ECUTemp
         '
-        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 12.0!)
-        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.None
         Me.AutoScroll = True
         Me.ClientSize = New System.Drawing.Size(760, 480)
         Me.Font = New System.Drawing.Font("宋体", 9.0!)
