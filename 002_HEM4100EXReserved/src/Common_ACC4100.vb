@@ -79,7 +79,7 @@ Module Common_ACC4100
     Public Function ReadModulePassword() As ReadPWResult
         If Not ReadWriteData(STDLLCOMMON.ModAddr, 3, Mod_Enum_ACC4100.Addr_Config_Module + 3, 1, 0) Then Return ReadPWResult.通讯失败
         Define_ACC4100.ContrPassword = Define_ACC4100.InData(0)
-        Dim typed As String = InputBox(GetDisplayStr({"密码设置"}, {"密碼設置"}, {"Password"}, 0), STDLLCOMMON.ModName)
+        Dim typed As String = InputBox(Lan("密码设置", "密碼設置", "Password"), STDLLCOMMON.ModName)
         Define_ACC4100.SoftPassword = IIf(IsNumeric(typed) AndAlso Val(typed) >= 0 AndAlso Val(typed) <= 65535, Val(typed), 65535)
         If typed = "" OrElse Define_ACC4100.SoftPassword <> Define_ACC4100.ContrPassword Then
             MsgBox(Info(ParaSet_ACC4100.info_Text.密码错误或无权操作), MsgBoxStyle.Exclamation, STDLLCOMMON.ModName)
