@@ -34,6 +34,16 @@ Public Class ReservedTests
             Assert.True(Common.Com_Err)
             Assert.True(Common_ACC4100.ReadWriteData(1, 3, 0, 1, 0))
             Assert.False(Common.Com_Err)
+            ' a reply that came while a handler inside the wait held a message box open past the timeout is taken
+            Dim hold As New Timer With {.Interval = 1}
+            AddHandler hold.Tick, Sub()
+                                      hold.Stop()
+                                      Dialogs.Pump(Function() False, 2)
+                                  End Sub
+            hold.Start()
+            Threading.Thread.Sleep(50)
+            Assert.True(Common_ACC4100.ReadWriteData(1, 3, 3000, 1, 0))
+            Assert.Equal(9US, Define_ACC4100.InData(0))
         End Using
     End Sub
 

@@ -242,11 +242,12 @@ Public Class Common
             If USB_HID_ACC4100.WriteReport(R_Data) = 0 Then Return Nothing
             Tmr_Rxd.Interval = 300
             Tmr_Rxd.Enabled = True
-            Do While Not RxdTimeout
+            Do
                 If USB_HID_ACC4100.ReadReport(reply) Then
                     answered = True
                     Exit Do
                 End If
+                If RxdTimeout Then Exit Do
                 Application.DoEvents()
             Loop
         Else
@@ -254,12 +255,13 @@ Public Class Common
             COM.Write(R_Data, 0, R_Data.Length)
             Tmr_Rxd.Interval = 1000
             Tmr_Rxd.Enabled = True
-            Do While Not RxdTimeout
+            Do
                 If COM.BytesToRead >= ReplyLen Then
                     COM.Read(reply, 0, ReplyLen)
                     answered = True
                     Exit Do
                 End If
+                If RxdTimeout Then Exit Do
                 Application.DoEvents()
             Loop
         End If
