@@ -38,7 +38,6 @@ Public Class EventTests
                 Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.ClrEventLog))
                 Assert.Contains("清除历史记录成功", Dialogs.Texts)
                 Assert.Equal({"fc6 write 10000 = 0", "fc6 write 10001 = 0"}, s.Log.Where(Function(l) l.StartsWith("fc6")))
-                page.Button1.PerformClick()
                 Assert.True(Dialogs.Pump(Function() page.ListView1.Items.Count = 0))
                 Dialogs.Stop()
             Finally

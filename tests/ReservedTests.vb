@@ -131,6 +131,27 @@ Public Class ReservedTests
                 ' the label words: the table character (lead 250, index 0), then "A", then spaces
                 Assert.Contains("fc6 write 3350 = " & &HFA, log)
                 Assert.Contains("fc6 write 3351 = " & &H2041, log)
+
+                ' a second label with new characters in the same run is uploaded too
+                w.TreeView1.SelectedNode = w.TreeView1.Nodes("Config").Nodes("Maintenance").Nodes("Maintenance9")
+                CType(Common.fr, Frm_Maintain).TextBox1.Text = "空泵"
+                s.ClearLog()
+                Dialogs.Answer(DialogResult.OK, "1234")
+                w.MenuWrite.PerformClick()
+                Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.WConfig))
+                Assert.Contains("fc9 flash 0x803E000 op 1", s.Log)
+                w.BtnConnect.PerformClick()
+            Finally
+                Dialogs.Stop()
+                w.Close()
+            End Try
+            ' after a restart both labels read back whole
+            w = s.Connect(New ACC4100("HEM4100EX_Reserved"))
+            Try
+                Dialogs.Answer(DialogResult.OK)
+                w.MenuRead.PerformClick()
+                Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.RConfig))
+                Assert.Equal({"泵A", "空泵"}, {Define_ACC4100.Config_string.维护8标签.Trim, Define_ACC4100.Config_string.维护9标签.Trim})
             Finally
                 Dialogs.Stop()
                 w.Close()
@@ -150,6 +171,7 @@ Public Class ReservedTests
         w.MenuRead.PerformClick()
         Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.RConfig))
         Assert.Contains("读取配置完成!", Dialogs.Texts)
+        Assert.StartsWith("HEM4100EX_Reserved  V", w.Text)
         Dim page As Frm_Module = Common.fr
         Assert.Equal(7L, page.EditConfig_2.CValue)
 
@@ -159,6 +181,7 @@ Public Class ReservedTests
         w.MenuWrite.PerformClick()
         Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.WConfig))
         Assert.Contains("密码错误或无权操作!", Dialogs.Texts)
+        Assert.Contains("HEM4100EX_Reserved", Dialogs.Captions)
         Assert.Empty(Fc6(s))
         Dialogs.Answer(DialogResult.OK, "1234")
         w.MenuWrite.PerformClick()

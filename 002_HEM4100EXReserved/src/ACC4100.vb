@@ -11,6 +11,7 @@ Public Class ACC4100
     Public Sub New(ByVal _Name As String)
         ContrConfigName = _Name
         ContrMonitorName = ContrConfigName
+        ModName = _Name
         InitValue_ACC4100.SetInitvalue()
         RemoveHandler Tmr_Rxd.Tick, AddressOf Common_ACC4100.Tmr_Rxd_Tick
         AddHandler Tmr_Rxd.Tick, AddressOf Common_ACC4100.Tmr_Rxd_Tick

@@ -191,9 +191,11 @@ Module Common_ACC4100
     End Function
 
     ''' <summary>
-    ''' 清除事件记录：记录条数和写入位置写 0
+    ''' 清除事件记录：记录条数和写入位置写 0，成功后 EventRecord 为空
     ''' </summary>
     Public Function ClearEvent() As Boolean
-        Return ReadWriteData(0, 6, Define_ACC4100.EventAddr, 0, 0) AndAlso ReadWriteData(0, 6, Define_ACC4100.EventAddr + 1, 0, 0)
+        If Not (ReadWriteData(0, 6, Define_ACC4100.EventAddr, 0, 0) AndAlso ReadWriteData(0, 6, Define_ACC4100.EventAddr + 1, 0, 0)) Then Return False
+        Define_ACC4100.EventRecord = Nothing
+        Return True
     End Function
 End Module

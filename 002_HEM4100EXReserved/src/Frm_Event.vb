@@ -32,11 +32,12 @@ Public Class Frm_Event
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         If MsgBox(Info(ParaSet_ACC4100.info_Text.清除历史记录提示), MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, Info(ParaSet_ACC4100.info_Text.提示)) = MsgBoxResult.Ok Then
             ComCmd.ClrEventLog = True
+            Reading = True
         End If
     End Sub
 
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
-        If Reading AndAlso Not ComCmd.ReadEventLog Then
+        If Reading AndAlso Not ComCmd.ReadEventLog AndAlso Not ComCmd.ClrEventLog Then
             Reading = False
             ShowRecords()
         End If

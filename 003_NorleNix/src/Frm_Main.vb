@@ -108,6 +108,8 @@ Public Class Frm_Main
         End If
         If MsgBox(Info(info_Text.确认将配置写入模块_非专业人员请勿操作), MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, Info(info_Text.提示)) = MsgBoxResult.Ok Then
             Common.CancelFlag = False
+            ' 每次写入都上传控制器还没有的标签字符
+            Common.WriteZKFlag = True
             Common.ComCmd.WConfig = True
         End If
     End Sub
