@@ -26,7 +26,7 @@ Public Class HEM4100EXMEventTests
                 page.ListView1.GetType.GetMethod("OnDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(page.ListView1, {EventArgs.Empty})
                 Assert.True(Dialogs.Pump(Function() Dialogs.Forms.OfType(Of Frm_Data).Any()))
                 Dim data As Frm_Data = Dialogs.Forms.OfType(Of Frm_Data).First()
-                Assert.Equal(60, data.DataGridView1.RowCount)
+                Assert.Equal(60, data.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
                 ' &HFFFF in the record reads as 0
                 Assert.Equal("0", CStr(data.DataGridView1.Item(1, 0).Value))
                 Assert.Equal("1501", CStr(data.DataGridView1.Item(1, 1).Value))

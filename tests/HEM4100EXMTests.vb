@@ -59,9 +59,10 @@ Public Class HEM4100EXMTests
     End Sub
 
     <Fact>
-    Public Sub Configuration_ReadsFiveBlocksAndWritesNothingUnchanged()
+    Public Sub Configuration_ReadsFiveBlocksWritesNothingUnchangedAndKeepsAFile()
         Using s As New StandIn("HEM4100EX_M.dat", False)
-            Dim w As Frm_Main = s.Connect(New HEM4100EX("HEM4100EX_M"))
+            Dim plugin As New HEM4100EX("HEM4100EX_M")
+            Dim w As Frm_Main = s.Connect(plugin)
             Try
                 Dialogs.Answer(DialogResult.OK, "318")
                 w.MenuRead.PerformClick()
@@ -77,7 +78,30 @@ Public Class HEM4100EXMTests
                 Assert.Contains("模块配置写入完成!", Dialogs.Texts)
                 Assert.DoesNotContain(s.Log, Function(l) l.StartsWith("fc6"))
 
+                ' a saved file brings the configuration back to a controller that holds other values
+                Dim file As String = IO.Path.GetTempFileName() & ".hgm"
+                Define_HEM4100EX.Config_string.传感器6字符串 = "Tank"
+                Assert.True(plugin.SaveFile(file))
+                w.Timer1.Stop()
+                For Each word In {1003, 1108, 1210, 2503}
+                    Assert.True(Common_HEM4100EX.ReadWriteData(0, 6, word, 77, 0))
+                Next
+                w.Timer1.Start()
+                w.MenuRead.PerformClick()
+                Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.RConfig))
+                IO.File.WriteAllText(file & "2.hgm", IO.File.ReadAllText(file).Replace(">HEM4100EX_M<", ">HEM4100EX_Reserved<"))
+                Assert.False(plugin.LoadFile(file & "2.hgm"))
+                Assert.True(plugin.LoadFile(file))
+                Assert.Equal("Tank", Define_HEM4100EX.Config_string.传感器6字符串)
+                s.ClearLog()
+                w.MenuWrite.PerformClick()
+                Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.WConfig))
+                For Each line As String In {"fc6 write 1003 = 5", "fc6 write 1108 = 5", "fc6 write 1210 = 95", "fc6 write 2503 = 2"}
+                    Assert.Contains(line, s.Log)
+                Next
+
                 ' a new label character can only be written over USB
+                s.ClearLog()
                 Define_HEM4100EX.Config_string.传感器1字符串 = "温度A"
                 w.MenuWrite.PerformClick()
                 Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.WConfig))

@@ -75,6 +75,7 @@ Partial Class Frm_Data
         Me.DataGridView1.GridColor = System.Drawing.SystemColors.ActiveCaption
         Me.DataGridView1.Location = New System.Drawing.Point(2, 46)
         Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ReadOnly = True
         Me.DataGridView1.RowHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
         Me.DataGridView1.RowTemplate.Height = 23

@@ -58,6 +58,86 @@ Public Class HEM4100EX
     End Sub
 
     ''' <summary>
+    ''' 读写配置用到的组态块，也是配置文件中 Config 下的元素
+    ''' </summary>
+    Private Function Blocks() As BigConfig()
+        Return {BigConfig_Bypass, BigConfig_Module, BigConfig_Sensor, BigConfig_Input, BigConfig_Output}
+    End Function
+
+    ''' <summary>
+    ''' 保存为 .hgm 文件，格式同 HEM4100EX_Reserved：Info(Version、ConName、IFWriteContrPassword)，
+    ''' Config 下每个组态块一个元素(N0001 起，Value 为 IndataValue)，Strs 下为传感器 1-6 的标签。
+    ''' 不是 .hgm 结尾时不保存，返回 False。
+    ''' </summary>
+    Public Overrides Function SaveFile(ByVal FileName As String) As Boolean
+        If Len(FileName) < 5 OrElse LCase(Right(FileName, 4)) <> ".hgm" Then Return False
+        Dim labels() As String = {Config_string.传感器1字符串, Config_string.传感器2字符串, Config_string.传感器3字符串,
+                                  Config_string.传感器4字符串, Config_string.传感器5字符串, Config_string.传感器6字符串}
+        Using write As System.Xml.XmlWriter = System.Xml.XmlWriter.Create(FileName, New System.Xml.XmlWriterSettings With {.Indent = True})
+            write.WriteStartElement("Controller")
+            write.WriteStartElement("Info")
+            write.WriteElementString("Version", Application.ProductVersion)
+            write.WriteElementString("ConName", ContrConfigName)
+            write.WriteElementString("IFWriteContrPassword", IIf(IFWriteContrPassword, 1, 0))
+            write.WriteEndElement()
+            write.WriteStartElement("Config")
+            For Each big As BigConfig In Blocks()
+                write.WriteStartElement(big.Name)
+                For i As Integer = 0 To big.ConfigList.Count - 1
+                    write.WriteStartElement("N" + Format(i + 1, "0000"))
+                    write.WriteAttributeString("Value", CUInt(big.ConfigList(i).IndataValue))
+                    write.WriteEndElement()
+                Next
+                write.WriteEndElement()
+            Next
+            write.WriteStartElement("Strs")
+            For i As Integer = 0 To 5
+                write.WriteStartElement("Sensor" & (i + 1) & "Str")
+                write.WriteAttributeString("Value", labels(i))
+                write.WriteEndElement()
+            Next
+            write.WriteEndElement()
+            write.WriteEndElement()
+            write.WriteEndElement()
+        End Using
+        Return True
+    End Function
+
+    ''' <summary>
+    ''' 读入 SaveFile 保存的文件。ConName 不是本控制器时不改动任何值，返回 False；
+    ''' 缺少的组态块不变，标签读到第一个缺少的为止。
+    ''' </summary>
+    Public Overrides Function LoadFile(ByVal FileName As String) As Boolean
+        Dim xmlDoc As New System.Xml.XmlDocument With {.XmlResolver = Nothing}
+        Try
+            xmlDoc.Load(FileName)
+            If xmlDoc.SelectSingleNode("//ConName").InnerText <> ContrConfigName Then Return False
+            IFWriteContrPassword = (Val(xmlDoc.SelectSingleNode("//IFWriteContrPassword").InnerText) = 1)
+            For Each big As BigConfig In Blocks()
+                Dim node As System.Xml.XmlNode = xmlDoc.SelectSingleNode("//Config/" & big.Name)
+                If node Is Nothing Then Continue For
+                For i As Integer = 0 To Math.Min(node.ChildNodes.Count, big.ConfigList.Count) - 1
+                    big.ConfigList(i).IndataValue = CUShort(Val(node.ChildNodes(i).Attributes("Value").Value))
+                Next
+            Next
+            Try
+                Config_string.传感器1字符串 = xmlDoc.SelectSingleNode("//Sensor1Str").Attributes("Value").Value
+                Config_string.传感器2字符串 = xmlDoc.SelectSingleNode("//Sensor2Str").Attributes("Value").Value
+                Config_string.传感器3字符串 = xmlDoc.SelectSingleNode("//Sensor3Str").Attributes("Value").Value
+                Config_string.传感器4字符串 = xmlDoc.SelectSingleNode("//Sensor4Str").Attributes("Value").Value
+                Config_string.传感器5字符串 = xmlDoc.SelectSingleNode("//Sensor5Str").Attributes("Value").Value
+                Config_string.传感器6字符串 = xmlDoc.SelectSingleNode("//Sensor6Str").Attributes("Value").Value
+            Catch ex As Exception
+            End Try
+            ReadOrNot = True
+            frmMain.Text = ModName & "  V" & Application.ProductVersion
+            Return True
+        Catch ex As Exception
+            Return False
+        End Try
+    End Function
+
+    ''' <summary>
     ''' 共用的周期先运行，再运行本控制器的周期。
     ''' </summary>
     Public Overrides Sub Main_Cycle()
