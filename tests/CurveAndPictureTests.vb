@@ -106,8 +106,14 @@ Public Class CurveAndPictureTests
             Dim w As Frm_Main = s.Connect(New HEM4100EX_M.HEM4100EX("HEM4100EX_M"))
             Try
                 PicDefine.selectPic = pic
-                Dialogs.Answer(DialogResult.OK, "", Sub(f) CType(f, Frm_EditPic).Button2.PerformClick())
+                Dim grid As Size
+                Dialogs.Answer(DialogResult.OK, "", Sub(f)
+                                                        ' the picture box is the 132×64-cell grid, so every click in it is a cell
+                                                        grid = CType(f, Frm_EditPic).PictureBox1.Size
+                                                        CType(f, Frm_EditPic).Button2.PerformClick()
+                                                    End Sub)
                 w.MenuPicture.PerformClick()
+                Assert.Equal(New Size(1056, 512), grid)
                 Assert.Equal(1, PicDefine.PicData(0, 0))
                 Assert.Equal(4, PicDefine.PicData(1, 5))
                 Assert.Equal(&H80, PicDefine.PicData(7, 131))

@@ -157,4 +157,25 @@ Public Class NorleNixTests
         Assert.Equal({"Test", "Test"}, Dialogs.Captions)
         Assert.Equal("192.168.3.4", ip.IpAddress)
     End Sub
+
+    <Fact>
+    Public Sub IpAddr_TypedWithDotsGivesWhatWasTyped()
+        Dim ip As New IpAddr
+        Dim f As New Form
+        f.Controls.Add(ip)
+        f.Show()
+        For Each typed As String In {"192.168.100.200", "10.0.5.77"}
+            ip.txtIp1.Focus()
+            ip.txtIp1.SelectAll()
+            For Each ch As Char In typed
+                Dim box As TextBox = ip.ActiveControl
+                Dim press As New KeyPressEventArgs(ch)
+                box.GetType.GetMethod("OnKeyPress", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {press})
+                If Not press.Handled Then box.SelectedText = ch
+                box.GetType.GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {New KeyEventArgs(If(ch = "."c, Keys.OemPeriod, Keys.D0 + AscW(ch) - 48))})
+            Next
+            Assert.Equal(typed, ip.IpAddress)
+        Next
+        f.Close()
+    End Sub
 End Class

@@ -135,6 +135,37 @@ Public Class PageTests
     End Sub
 
     <Fact>
+    Public Sub ConfigurationPages_ShowWholeCaptionsAndRanges()
+        For Each language In {Common._Language.English, Common._Language.简体中文, Common._Language.繁体中文}
+            Common.Language = language
+            Dim w As New Frm_Main(New ACC4100("HEM4100EX_Reserved"))
+            w.Show()
+            Try
+                For Each node As TreeNode In w.TreeView1.Nodes("Config").Nodes.Cast(Of TreeNode).SelectMany(Function(n) {n}.Concat(n.Nodes.Cast(Of TreeNode)))
+                    w.TreeView1.SelectedNode = node
+                    ' the pages built row by row; the designed pages place their own rows
+                    If TypeOf Common.fr Is Frm_Module OrElse TypeOf Common.fr Is Frm_Engine OrElse TypeOf Common.fr Is Frm_Maintain Then Continue For
+                    Dim rows As New List(Of EditConfig_)
+                    Dim collect As Action(Of Control) = Sub(c)
+                                                            If TypeOf c Is EditConfig_ Then rows.Add(c)
+                                                            For Each child As Control In c.Controls
+                                                                collect(child)
+                                                            Next
+                                                        End Sub
+                    collect(Common.fr)
+                    For Each ec In rows
+                        Assert.True(ec.Label1.Left + ec.Label1.PreferredWidth <= ec.Panel2.Left, node.Name & ": " & ec.CName)
+                        Assert.True(ec.Label4.Left + ec.Label4.PreferredWidth <= ec.Panel2.Width, node.Name & ": " & ec.CRange)
+                    Next
+                Next
+            Finally
+                w.Close()
+            End Try
+        Next
+        Common.Language = Common._Language.简体中文
+    End Sub
+
+    <Fact>
     Public Sub SensorPages_WriteSettingsAndLabels()
         Using s As New StandIn("HEM4100EX_Reserved.dat", False)
             Dim w As Frm_Main = Connected(s)

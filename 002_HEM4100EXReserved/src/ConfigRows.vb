@@ -12,6 +12,8 @@ Friend Class ConfigRows
     Private NextTop As Integer = 8
     Private ReadOnly Reads As New List(Of Action)
     Private ReadOnly Writes As New List(Of Action)
+    ''' <summary>数值行的数值框右移到 264，最长的标题(告警依据)也不被遮住；行和分组框加宽同样多</summary>
+    Private Const NumberMove As Integer = 140
 
     Public Sub New(ByVal page As Control)
         Host = page
@@ -23,7 +25,7 @@ Friend Class ConfigRows
     ''' </summary>
     Public Function NewGroup(ByVal str_C As String, ByVal str_TW As String, ByVal str_E As String) As GroupBox
         If Group IsNot Host Then NextTop = Group.Bottom + 8
-        Dim box As New GroupBox With {.Text = Lan(str_C, str_TW, str_E), .ForeColor = Color.Blue, .Location = New Point(12, NextTop), .Size = New Size(730, 24)}
+        Dim box As New GroupBox With {.Text = Lan(str_C, str_TW, str_E), .ForeColor = Color.Blue, .Location = New Point(12, NextTop), .Size = New Size(730 + NumberMove, 24)}
         Host.Controls.Add(box)
         Group = box
         NextTop = 20
@@ -50,7 +52,8 @@ Friend Class ConfigRows
         ec.CUnit = unit
         ec.CRange = "(" & min / ec.CNTScale & "-" & max / ec.CNTScale & ")" & unit
         ec.CName = caption
-        ec.Size = New Size(697, 29)
+        ec.CNumRightMove = NumberMove
+        ec.Size = New Size(697 + NumberMove, 29)
         Place(ec, 30)
         Dim raw As UShort, shown As Long
         Reads.Add(Sub()

@@ -77,11 +77,17 @@ Public Class IpAddr
         txtIp4.Text = _Addr4
     End Sub
 
+    ''' <summary>第三位数字后焦点已自动移到下一格，紧接着输入的 "." 不再移动</summary>
+    Private AutoMoved As Boolean
+
     Private Sub txtIp1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtIp1.KeyPress, txtIp2.KeyPress, txtIp3.KeyPress, txtIp4.KeyPress
         ' Enter or "." jumps to the next box. It is marked handled first so "." is never typed and
         ' Enter makes no sound.
+        Dim moved As Boolean = AutoMoved
+        AutoMoved = False
         If e.KeyChar = Chr(13) Or e.KeyChar = "." Then
             e.Handled = True '点击回车后,不会发出咚的声音
+            If moved And e.KeyChar = "." Then Return
             Select Case sender.name
                 Case txtIp1.Name
                     txtIp2.Focus()
@@ -109,6 +115,7 @@ Public Class IpAddr
         ' focus on.
         If (e.KeyValue >= 96 And e.KeyValue <= 105) Or (e.KeyValue >= 48 And e.KeyValue <= 57) Then
             If Len(sender.text) >= 3 And Not (e.KeyValue = 8) Then
+                AutoMoved = True
                 Select Case sender.name
                     Case txtIp1.Name
                         txtIp2.Focus()
