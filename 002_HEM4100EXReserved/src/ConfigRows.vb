@@ -2,9 +2,9 @@ Imports NorleNix
 
 ''' <summary>
 ''' 配置页面的行：一个配置字一行，数值用 EditConfig_，选项表用 ComboBox，0/1 用 CheckBox，
-''' 标签用 TextBox(最多 20 字节，空时显示灰色提示)。页面在 Load 时建立各行，ReadValue/WriteValue
-''' 在这些控件和 BigConfig 的 IndataValue 之间传值，与 Frm_Maintain 的做法相同；控件显示不了的值
-''' (超出范围或不在选项表中)在用户改动之前保持原样。
+''' 标签用 TextBox(最多 20 字节，空时显示灰色提示)。页面在 Load 时建立各行并 ReadValue；ReadValue/WriteValue
+''' 在这些控件和 BigConfig 的 IndataValue 之间传值，页面的 EnabledChanged、FormClosed 由这里接好，与 Frm_Maintain
+''' 的做法相同；控件显示不了的值(超出范围或不在选项表中)在用户改动之前保持原样。
 ''' </summary>
 Friend Class ConfigRows
     Private ReadOnly Host As Control
@@ -15,9 +15,20 @@ Friend Class ConfigRows
     ''' <summary>数值行的数值框右移到 264，最长的标题(告警依据)也不被遮住；行和分组框加宽同样多</summary>
     Private Const NumberMove As Integer = 140
 
-    Public Sub New(ByVal page As Control)
+    ''' <summary>ReadValue 进行中(控件的改动来自读入，不是用户)</summary>
+    Public Reading As Boolean
+
+    ''' <summary>
+    ''' 页面变为可用时：ReadValueFlag 为真则读入，否则写回；关闭时写回
+    ''' </summary>
+    Public Sub New(ByVal page As Form)
         Host = page
         Group = page
+        AddHandler page.EnabledChanged, Sub()
+                                            If Not page.Enabled Then Return
+                                            If ReadValueFlag Then ReadValue() Else WriteValue()
+                                        End Sub
+        AddHandler page.FormClosed, Sub() WriteValue()
     End Sub
 
     ''' <summary>
@@ -141,9 +152,11 @@ Friend Class ConfigRows
     End Function
 
     Public Sub ReadValue()
+        Reading = True
         For Each r In Reads
             r()
         Next
+        Reading = False
     End Sub
 
     Public Sub WriteValue()

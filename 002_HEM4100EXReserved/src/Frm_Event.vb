@@ -5,6 +5,7 @@ Imports NorleNix.Common
 ''' (型号 65、软件版本 66、硬件版本 67、发布日期 68-70、记录条数 72、时钟 73-79)。
 ''' </summary>
 Public Class Frm_Event
+    ''' <summary>读取或清除已交给通讯周期，完成后按 EventRecord 重新列出</summary>
     Private Reading As Boolean
 
     Private Sub Frm_Event_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

@@ -4,37 +4,12 @@
 Public Class Frm_Input
     Private Rows As ConfigRows
 
-    Private Sub Frm_Input_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
-        If Me.Enabled Then
-            If ReadValueFlag Then
-                ReadValue()
-            Else
-                WriteValue()
-            End If
-        End If
-    End Sub
-
-    Private Sub Frm_Input_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        WriteValue()
-    End Sub
-
     Private Sub Frm_Input_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
-        ReadValue()
-    End Sub
-
-    Private Sub ReadValue()
-        Loading = True
         Rows.ReadValue()
-        Loading = False
-    End Sub
-
-    Private Sub WriteValue()
-        Rows.WriteValue()
     End Sub
 
     Private Functions(4) As ComboBox
-    Private Loading As Boolean
 
     Private Sub Linguister()
         Dim t As BigConfig = BigConfig_Input
@@ -61,7 +36,7 @@ Public Class Frm_Input
     ''' 用户自定义的输入口才有标签和动作；其他输入口已有的功能被拒绝并恢复原来的选择。
     ''' </summary>
     Private Sub FunctionChanged(ByVal func As ComboBox, ByVal action As ComboBox, ByVal text As TextBox)
-        If Not Loading AndAlso func.SelectedIndex > 0 Then
+        If Not Rows.Reading AndAlso func.SelectedIndex > 0 Then
             For n As Integer = 0 To 4
                 If Functions(n) IsNot func AndAlso Functions(n).SelectedIndex = func.SelectedIndex Then
                     MsgBox(Info(ParaSet_ACC4100.info_Text.同样的设置已经存在输入口) & (n + 1), MsgBoxStyle.Information, Info(ParaSet_ACC4100.info_Text.提示))

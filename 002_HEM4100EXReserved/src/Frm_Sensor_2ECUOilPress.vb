@@ -4,31 +4,9 @@
 Public Class Frm_Sensor_2ECUOilPress
     Private Rows As ConfigRows
 
-    Private Sub Frm_Sensor_2ECUOilPress_EnabledChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.EnabledChanged
-        If Me.Enabled Then
-            If ReadValueFlag Then
-                ReadValue()
-            Else
-                WriteValue()
-            End If
-        End If
-    End Sub
-
-    Private Sub Frm_Sensor_2ECUOilPress_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        WriteValue()
-    End Sub
-
     Private Sub Frm_Sensor_2ECUOilPress_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Linguister()
-        ReadValue()
-    End Sub
-
-    Private Sub ReadValue()
         Rows.ReadValue()
-    End Sub
-
-    Private Sub WriteValue()
-        Rows.WriteValue()
     End Sub
 
     Private Sub Linguister()
