@@ -31,6 +31,7 @@ Public Class HEM4100EXMEventTests
                 Assert.Equal("0", CStr(data.DataGridView1.Item(1, 0).Value))
                 Assert.Equal("1501", CStr(data.DataGridView1.Item(1, 1).Value))
                 Assert.Equal("24.5", CStr(data.DataGridView1.Item(7, 1).Value))
+                Assert.Equal("OnLoad", CStr(data.DataGridView1.Item(8, 1).Value))
                 Assert.Contains("fc3 read 30006 count 125", s.Log)
 
                 ' the curve view gets the eight series and draws them
@@ -41,6 +42,7 @@ Public Class HEM4100EXMEventTests
                 Dim curve As Frm_ReadLog = Dialogs.Forms.OfType(Of Frm_ReadLog).First()
                 Dim points(,) As Double = curve.Tag
                 Assert.Equal(1540.0, points(0, 40))
+                Assert.Equal(1.0, points(7, 40))
                 Using bmp As New Bitmap(curve.PictureBox1.Width, curve.PictureBox1.Height)
                     curve.PictureBox1.DrawToBitmap(bmp, New Rectangle(0, 0, bmp.Width, bmp.Height))
                     Dim red As Boolean = False

@@ -191,7 +191,7 @@ Module Mod_MoreEvent
                 MoreEventRecord_Small(i).燃油位 = IIf(InData(j + 5) = &H7FFFS Or InData(j + 5) = &H7FFES, 0, MoreEventRecord_Small(i).燃油位)
                 ' The battery value is in tenths of a volt. For example, 245 gives "24.5".
                 MoreEventRecord_Small(i).电池 = Format(IIf(InData(j + 6) = &H7FFFS Or InData(j + 6) = &H7FFES, 0, Val(MoreEventRecord_Small(i).电池)), "0.0")
-                MoreEventRecord_Small(i).加载 = Format(IIf(InData(j + 7) = &H7FFFS Or InData(j + 7) = &H7FFES, 0, MoreEventRecord_Small(i).加载), "0")
+                MoreEventRecord_Small(i).加载 = Format(IIf(InData(j + 7) = &H7FFFS Or InData(j + 7) = &H7FFES, 0, Val(MoreEventRecord_Small(i).加载)), "0")
             Next i
             ProgressBar.Value = 100
             Return True
