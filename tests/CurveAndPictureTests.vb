@@ -86,6 +86,18 @@ Public Class CurveAndPictureTests
             sel.ToolStripButton10.PerformClick()
             Assert.Equal("P1b", Common.selectCurve.CurveNameNode.InnerText)
             Assert.Equal(CurveType.液位, Common.selectCurve.CurveType)
+
+            ' an edit closed with Cancel at the save prompt is gone when the library opens again
+            sel = New frm_SelectCurve
+            sel.Show()
+            Dialogs.Answer(DialogResult.OK, "", Sub(f) FillCurve(f, "X9", 0, 1))
+            sel.ToolStripButton4.PerformClick()
+            Assert.Contains(sel.DataGridView1.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(2).Value) = "X9")
+            Dialogs.Answer(DialogResult.Cancel)
+            sel.Close()
+            sel = New frm_SelectCurve
+            sel.Show()
+            Assert.DoesNotContain(sel.DataGridView1.Rows.Cast(Of DataGridViewRow), Function(r) CStr(r.Cells(2).Value) = "X9")
         Finally
             Dialogs.Stop()
             sel.Close()
@@ -109,13 +121,22 @@ Public Class CurveAndPictureTests
                 Dim grid As Size
                 Dialogs.Answer(DialogResult.OK, "", Sub(f)
                                                         ' the picture box is the 132×64-cell grid, so every click in it is a cell
-                                                        grid = CType(f, Frm_EditPic).PictureBox1.Size
-                                                        CType(f, Frm_EditPic).Button2.PerformClick()
+                                                        Dim ed As Frm_EditPic = f
+                                                        grid = ed.PictureBox1.Size
+                                                        ' cell (2,2) drawn, undone and redone; then an invert undone
+                                                        Dim down As New MouseEventArgs(MouseButtons.Left, 1, 19, 19, 0)
+                                                        For Each handler As String In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
+                                                            ed.PictureBox1.GetType.GetMethod(handler, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(ed.PictureBox1, {down})
+                                                        Next
+                                                        For Each b As Button In {ed.Button8, ed.Button9, ed.Button10, ed.Button8, ed.Button2}
+                                                            b.PerformClick()
+                                                        Next
                                                     End Sub)
                 w.MenuPicture.PerformClick()
                 Assert.Equal(New Size(1056, 512), grid)
                 Assert.Equal(1, PicDefine.PicData(0, 0))
                 Assert.Equal(4, PicDefine.PicData(1, 5))
+                Assert.Equal(4, PicDefine.PicData(0, 2))
                 Assert.Equal(&H80, PicDefine.PicData(7, 131))
                 Assert.Equal(0, PicDefine.PicData(1, 6))
                 Assert.True(Common.ComCmd.WritePicture)

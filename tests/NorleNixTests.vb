@@ -33,6 +33,7 @@ Public Class NorleNixTests
         Assert.Equal("####", SharedFun.GetMonitorValue(32766, 2))
         Assert.Equal("100kPa , 1.00 bar , 14.50 Psi", SharedFun.GetPressValue(100))
         Assert.Equal("100kPa , 1.0 bar , 14.5 Psi", SharedFun.GetPressValue(100, 0, True))
+        Assert.Equal("-20kPa , -0.20 bar , -2.90 Psi", SharedFun.GetPressValue(65516))
         Assert.Equal("55 %", SharedFun.GetLevelValue(55))
     End Sub
 
@@ -119,6 +120,12 @@ Public Class NorleNixTests
         Assert.Equal(123L, ec.CValue)
         ec.CRange = "(0-100)V"
         Assert.Equal("(0-100)V", ec.Label4.Text)
+        ' a scale set after the track range brings both limits of the box along
+        Dim m As New EditConfig_
+        m.CTrackMax = 1000
+        m.CTrackMin = 100
+        m.CNTScale = 10
+        Assert.Equal({10D, 100D}, {m.NumericUpDown1.Minimum, m.NumericUpDown1.Maximum})
 
         Dim t As New EditConfig_
         t.CTrackMax = 100000

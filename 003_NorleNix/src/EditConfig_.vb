@@ -34,7 +34,11 @@ Public Class EditConfig_
         Set(ByVal value As String)
             _cUnit = value
             Me.Label2.Text = _cUnit
-            Me.Label3.Text = Me.NumericUpDown1.Value & _cUnit
+            If _cViewStyle = CVType.正常显示 Then
+                Me.Label3.Text = Format(Me.NumericUpDown1.Value, _strFomat) & _cUnit
+            Else
+                Me.Label3.Text = DisTime(CUInt(Me.NumericUpDown1.Value), 1)
+            End If
         End Set
     End Property
 
@@ -198,10 +202,9 @@ Public Class EditConfig_
                 _ntScale = 1
             Else
                 _ntScale = value
-                ' Only the maximum is recomputed here. CNumMin keeps the limit derived from the
-                ' earlier scale.
-                Me.CNumMax = _trackMax / _ntScale
             End If
+            Me.CNumMax = _trackMax / _ntScale
+            Me.CNumMin = _trackMin / _ntScale
         End Set
     End Property
 

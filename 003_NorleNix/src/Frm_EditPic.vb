@@ -65,6 +65,7 @@ Public Class Frm_EditPic
         ' During a drag the mouse can leave the box, giving indices past 131 or 63, which are
         ' PointArr's bounds.
         If IndexX > 131 Or Yindex > 63 Then
+            g.Dispose()
             Exit Sub
         End If
         Dim SB As New SolidBrush(SBColor)
@@ -72,6 +73,8 @@ Public Class Frm_EditPic
         ' untouched, so the dotted grid survives. For example, cell 2 fills x 17 to 23, and the
         ' grid line stays at x 16.
         g.FillRectangle(SB, CellSize * IndexX + 1, CellSize * Yindex + 1, CellSize - 1, CellSize - 1)
+        SB.Dispose()
+        g.Dispose()
         PictureBox1.Image = BMP
         If SBColor = Color.Black Then
             PointArr(IndexX, Yindex) = True
@@ -97,8 +100,10 @@ Public Class Frm_EditPic
                 End If
                 Dim SB As New SolidBrush(SBColor)
                 g.FillRectangle(SB, CellSize * cols + 1, CellSize * rows + 1, CellSize - 1, CellSize - 1)
+                SB.Dispose()
             Next
         Next
+        g.Dispose()
         PictureBox1.Image = BMP
     End Sub
 
@@ -114,6 +119,8 @@ Public Class Frm_EditPic
         For i = CellSize To PicWidthCell Step CellSize
             g.DrawLine(p, i, 1, i, PicHeightCell)
         Next
+        p.Dispose()
+        g.Dispose()
         PictureBox1.Image = BMP
     End Sub
 
@@ -287,8 +294,10 @@ Public Class Frm_EditPic
     End Sub
 
     Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
-        ' Undo moves toward older snapshots. From -1 it goes to 0, the newest one. The button is
-        ' disabled at Count-1, so the index stays in range.
+        ' Undo moves toward older snapshots. From -1 the picture as it is now is recorded first,
+        ' so redo can come back to it, and undo goes on to the snapshot taken before the edit. The
+        ' button is disabled at Count-1, so the index stays in range.
+        If CurrIndex = -1 Then AddRecord() : CurrIndex = 0
         CurrIndex += 1
 
         CopyArr(TempArrList(CurrIndex), PointArr)
@@ -330,6 +339,10 @@ Public Class Frm_EditPic
     End Sub
 
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        CurrIndex = -1
+        AddRecord()
+        Button8.Enabled = True
+        Button9.Enabled = False
         For cols = 0 To PointArr.GetLength(0) - 1
             For rows = 0 To PointArr.GetLength(1) - 1
                 If PointArr(cols, rows) = True Then
@@ -361,6 +374,8 @@ Public Class Frm_EditPic
             ' The dialog adds ".bmp" to a name typed without it.
             myPic.Save(saveFileDlg.FileName, System.Drawing.Imaging.ImageFormat.Bmp)
         End If
+        myPic.Dispose()
+        saveFileDlg.Dispose()
 
     End Sub
     Public Sub Linguister()

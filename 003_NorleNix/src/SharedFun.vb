@@ -35,6 +35,7 @@ Public Class SharedFun
             ' On failure, the widest width measured so far is still applied.
             Com.DropDownWidth = CInt(max)
         End Try
+        g.Dispose()
     End Sub
 
 
@@ -123,12 +124,12 @@ Public Class SharedFun
                 Return SharedFun.GetMonitorValue(PressValue) & "kPa" & " , " & SharedFun.GetMonitorValue(PressValue) & " bar" & " , " & SharedFun.GetMonitorValue(PressValue) & " Psi"
             Else
                 If ShortFlag = True Then
-                    ' bar is kPa / 100 and psi is kPa × 0.145, both taken from the unsigned
-                    ' register. 100 kPa gives "1.0 bar , 14.5 Psi" here and "1.00 bar , 14.50 Psi"
+                    ' bar is kPa / 100 and psi is kPa × 0.145, both taken from the signed
+                    ' register like kPa. 100 kPa gives "1.0 bar , 14.5 Psi" here and "1.00 bar , 14.50 Psi"
                     ' below.
-                    Return SharedFun.GetMonitorValue(PressValue) & "kPa" & " , " & Format((PressValue / 100), "0.0") & " bar" & " , " & Format((PressValue * 0.145), "0.0") & " Psi"
+                    Return SharedFun.GetMonitorValue(PressValue) & "kPa" & " , " & Format((SharedFun.Cint16(PressValue) / 100), "0.0") & " bar" & " , " & Format((SharedFun.Cint16(PressValue) * 0.145), "0.0") & " Psi"
                 End If
-                Return SharedFun.GetMonitorValue(PressValue) & "kPa" & " , " & Format((PressValue / 100), "0.00") & " bar" & " , " & Format((PressValue * 0.145), "0.00") & " Psi"
+                Return SharedFun.GetMonitorValue(PressValue) & "kPa" & " , " & Format((SharedFun.Cint16(PressValue) / 100), "0.00") & " bar" & " , " & Format((SharedFun.Cint16(PressValue) * 0.145), "0.00") & " Psi"
             End If
         End If
     End Function

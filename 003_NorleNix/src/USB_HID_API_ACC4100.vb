@@ -48,7 +48,7 @@ Public Module USB_HID_API_ACC4100
 	''' Releases the block from HidD_GetPreparsedData. PreparsedData must not be used afterwards.
 	''' </summary>
 	Declare Function HidD_FreePreparsedData Lib "hid.dll" _
-   	(ByRef PreparsedData As Integer) As Integer
+   	(ByVal PreparsedData As Integer) As Integer
 
 	Declare Function HidD_GetAttributes Lib "hid.dll" _
    	(ByVal HidDeviceObject As Integer, _

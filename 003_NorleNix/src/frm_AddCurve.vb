@@ -50,7 +50,7 @@ Public Class frm_AddCurve
     ''' 名称不能为空，X 坐标不能小于前一点；不合格时提示并返回 False。
     ''' </summary>
     Protected Function CheckInput() As Boolean
-        If TextBox1.Text = "" Then
+        If Trim(TextBox1.Text) = "" Then
             MsgBox(Mod_Define.Info(Mod_Define.info_Text.请输入曲线名称), MsgBoxStyle.Information, Mod_Define.Info(Mod_Define.info_Text.提示))
             Return False
         End If

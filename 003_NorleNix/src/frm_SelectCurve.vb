@@ -1,10 +1,12 @@
 Public Class frm_SelectCurve
     Private Sub frm_SelectCurve_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
-        ' FormClosed cannot stop the close, so Cancel throws away the unsaved edits. ifTipSave is
-        ' cleared either way.
+        ' FormClosed cannot stop the close, so Cancel throws away the unsaved edits by reading the
+        ' file back. ifTipSave is cleared either way.
         If ifTipSave Then
             If MsgBox(Info(info_Text.曲线已更改是否保存), MsgBoxStyle.OkCancel Or MsgBoxStyle.Critical Or MsgBoxStyle.Question, Info(info_Text.警告)) = MsgBoxResult.Ok Then
                 xmlDoc.Save(CurveFileName)
+            Else
+                xmlDoc.Load(CurveFileName)
             End If
             ifTipSave = False
         End If
