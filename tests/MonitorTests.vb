@@ -58,6 +58,14 @@ Public Class MonitorTests
             Assert.Equal({"fc5 coil 0 = FF00", "fc5 coil 1 = FF00", "fc5 coil 3 = FF00", "fc5 coil 4 = FF00", "fc5 coil 5 = FF00", "fc5 coil 23 = FF00", "fc5 coil 23 = 0000"},
                          s.Log.Where(Function(l) l.StartsWith("fc5")))
 
+            ' 32 shutdowns, warnings and indications at once are all listed
+            w.Timer1.Stop()
+            For Each word In {1, 2, 20, 21, 32, 33}
+                Assert.True(Common_ACC4100.ReadWriteData(0, 6, word, &HFFFF, 0))
+            Next
+            w.Timer1.Start()
+            Assert.True(Dialogs.Pump(Function() page.ListBox1.Items.Count = 32 AndAlso page.ListBox4.Items.Count = 32 AndAlso page.ListBox5.Items.Count = 32))
+
             ' the link goes down: the page clears its values and locks the commands
             s.Dispose()
             Assert.True(Dialogs.Pump(Function() page.LblV_11.Text = "- - -"))

@@ -48,8 +48,37 @@ Public Class ReservedTests
     End Sub
 
     <Fact>
-    Public Sub ConfigurationFile_SavesAndLoadsAndRefusesOtherControllers()
+    Public Sub Labels_FillAllTenWordsAndKeepTheTables()
         Dim p As New ACC4100("HEM4100EX_Reserved")
+        Dim maintain As BigConfig = Define_ACC4100.BigConfig_Maintain
+        Define_ACC4100.ZK.StrWord = "泵"
+        Define_ACC4100.ZK.OtherStrWord = "甲"
+        Define_ACC4100.ZK.LabelStrWord = ""
+        Try
+            ' one table character and one ASCII character: the words after them are all spaces
+            maintain.ConfigList(159).IndataValue = &H5453
+            RWWords_ACC4100.string_Conversion_A("泵A", maintain, 150)
+            Assert.Equal({&HFAUS, &H2041US, &H2020US}, {150, 151, 159}.Select(Function(i) maintain.ConfigList(i).IndataValue))
+            ' a character in no table is stored as two spaces
+            RWWords_ACC4100.string_Conversion_A("ü", maintain, 150)
+            Assert.Equal(&H2020US, maintain.ConfigList(150).IndataValue)
+            ' a wide character with no room left in the 22 slots becomes a space, not a table entry
+            Define_ACC4100.ZK.MenuString = ""
+            RWWords_ACC4100.WriteZiKu(New String("A"c, 21) & "中")
+            Assert.Equal("甲", Define_ACC4100.ZK.OtherStrWord)
+            Assert.EndsWith("4120", Define_ACC4100.ZK.MenuString)
+        Finally
+            Define_ACC4100.ZK.StrWord = ""
+            Define_ACC4100.ZK.OtherStrWord = ""
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub ConfigurationFile_SavesAndLoadsAndRefusesOtherControllers()
+        ' the defaults are restored whole, the correlated-sensor word too
+        InitValue_ACC4100.InitValue_Config_Sensor(367) = 3
+        Dim p As New ACC4100("HEM4100EX_Reserved")
+        Assert.Equal(0US, Define_ACC4100.BigConfig_Sensor.ConfigList(367).InitValue)
         Common.fr = New Form
         Common.frmMain = New Form
         Dim file As String = IO.Path.GetTempFileName() & ".hgm"
@@ -140,6 +169,9 @@ Public Class ReservedTests
                 w.MenuWrite.PerformClick()
                 Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.WConfig))
                 Assert.Contains("fc9 flash 0x803E000 op 1", s.Log)
+                ' a flash command that gets no answer fails
+                w.Timer1.Stop()
+                Assert.False(RWWords_ACC4100.ReadWriteZiKu(5, 9, &H803E000UL, 0))
                 w.BtnConnect.PerformClick()
             Finally
                 Dialogs.Stop()

@@ -657,11 +657,11 @@ tingji:
 
             ' These hold the shutdown, warning and indication lists, and each one is created new
             ' on every tick.
-            Dim Y_Son(0 To 20) As String 'First  Shut Down Alarms 20
+            Dim Y_Son(0 To 95) As String 'First  Shut Down Alarms 20
             Dim R_Str(0 To 20) As String
             Dim D_Str(0 To 20) As String
-            Dim b_Str(0 To 20) As String 'Warning Alarms
-            Dim a_Str(0 To 20) As String
+            Dim b_Str(0 To 95) As String 'Warning Alarms
+            Dim a_Str(0 To 63) As String
             InitUserCustomStringInArray()
             Dim i, n As UShort
             Dim YS1_Num As Byte = 0

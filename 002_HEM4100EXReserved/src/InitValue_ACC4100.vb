@@ -531,6 +531,7 @@ Module InitValue_ACC4100
         InitValue_Config_Sensor(364) = 60
         InitValue_Config_Sensor(365) = 0
         InitValue_Config_Sensor(366) = 1000
+        InitValue_Config_Sensor(367) = 0
         InitValue_Config_Sensor(368) = 0
         InitValue_Config_Sensor(369) = 0
         InitValue_Config_Sensor(370) = 0

@@ -102,7 +102,7 @@ Public Class BigConfig
           If Not Common_ACC4100.ReadWriteData(0, 6, ConfigList(i).Address, ConfigList.Item(i).IndataValue, 0) Then
             If MsgBox(Common_ACC4100.Info(ParaSet_ACC4100.info_Text.写入数据失败), vbExclamation + vbRetryCancel) = MsgBoxResult.Retry Then
               ' Stepping back one makes the loop's Next retry the same register.
-              i = i - 1
+              i = i - 1 : Continue For
             Else
               Return False
             End If

@@ -197,7 +197,7 @@ Retry:
             End If
             ' A character starting in the last slot would have no room for its second byte, so it
             ' becomes a space.
-            If L = 22 Then RWCh = " "
+            If L = 22 Then RWCh = " " : GoTo WriteZiKuEnd
             L = L + 1
             ' A label character already in StrWord or OtherStrWord reuses that entry.
             If InStr(ZK.StrWord, RWCh) = 0 And InStr(ZK.OtherStrWord, RWCh) = 0 Then
@@ -271,6 +271,7 @@ WriteZiKuEnd:
                     ' OtherStrWord.
                     If SCode = Len(ZK.StrWord) Then
                         SCode = InStr(ZK.LabelStrWord, LW) + Len(ZK.StrWord) + Len(ZK.OtherStrWord)
+                        If SCode = Len(ZK.StrWord) + Len(ZK.OtherStrWord) Then SCode = 0
                     End If
                 End If
 
@@ -301,7 +302,7 @@ WriteZiKuEnd:
             If SCode <> &H1FF Then
                 ' In the last word a lead byte would lose its second byte, so a space takes its
                 ' place.
-                If KK = 9 And SCode >= 250 Then SCode = &H20 '如果超过了11个码，后面的则不进行处理了
+                If KK = 9 And SCode >= 250 And FCode <> &H1FF Then SCode = &H20 '如果超过了11个码，后面的则不进行处理了
                 RWcon.ConfigList(N + KK).IndataValue = (SCode << 8) + StrNum '将当前码写入
                 If KK >= 9 Then
                     Exit Sub
@@ -323,7 +324,7 @@ WriteZiKuEnd:
         ' character with S = 0 leaves one byte pending, and the even K3 values 2 to 20 write words
         ' 0 to 9. This is not reached when the tenth word was already written.
         For K3 = K + S To 20 '将后面的都补空格
-            If (K3 + S - 1) Mod 2 = 1 Then  '最后一个补空格
+            If (K3 - 1) Mod 2 = 1 Then  '最后一个补空格
                 RWcon.ConfigList(N + KK).IndataValue = (SCode << 8) + StrNum
                 KK = KK + 1
                 StrNum = &H20
@@ -471,6 +472,7 @@ RetryCom:
                 Application.DoEvents()
             Loop
             Tmr_Rxd.Enabled = False
+            If Tmr_Rxd_Flag Then GoTo ReadWriteZiKuErr
         Else
             Tmr_Rxd_Flag = False
             Tmr_Rxd.Interval = 1000
@@ -487,6 +489,7 @@ RetryCom:
                 COM.DiscardInBuffer()
             Else
                 debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Com口没有回数据", False)
+                GoTo ReadWriteZiKuErr
             End If
             debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu收到数据" & vbTab & Common_ACC4100.ByteArray2HexString(R_Data), False)
         End If

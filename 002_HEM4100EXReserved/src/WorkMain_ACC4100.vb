@@ -239,6 +239,7 @@ Module WorkMain_ACC4100
                         Define_ACC4100.WorkNum = 0
                         STDLLCOMMON.ComCmd.RConfig = False
                         STDLLCOMMON.ProgressBar.Visible = False
+                        RestoreInitPassword()
                         MsgBox(Common_ACC4100.Info(ParaSet_ACC4100.info_Text.读取数据失败), MsgBoxStyle.Information, Common_ACC4100.Info(ParaSet_ACC4100.info_Text.提示))
                         Exit Sub
                     End If
@@ -249,6 +250,7 @@ Module WorkMain_ACC4100
                         Define_ACC4100.WorkNum = 0
                         STDLLCOMMON.ComCmd.RConfig = False
                         STDLLCOMMON.ProgressBar.Visible = False
+                        RestoreInitPassword()
                         MsgBox(Common_ACC4100.Info(ParaSet_ACC4100.info_Text.读取数据失败), MsgBoxStyle.Information, Common_ACC4100.Info(ParaSet_ACC4100.info_Text.提示))
                         Exit Sub
                     End If
@@ -484,6 +486,7 @@ Module WorkMain_ACC4100
                         Define_ACC4100.WorkNum = 0
                         STDLLCOMMON.ComCmd.WConfig = False
                         STDLLCOMMON.ProgressBar.Visible = False
+                        STDLLCOMMON.BtnCancel.Visible = False
                         '还原初始密码
                         RestoreInitPassword()
                         MsgBox(Common_ACC4100.Info(ParaSet_ACC4100.info_Text.写入数据失败), MsgBoxStyle.Information, Common_ACC4100.Info(ParaSet_ACC4100.info_Text.提示))
