@@ -61,6 +61,14 @@ Public Class HEM4100EXMEventTests
                 Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.ClrEventLog))
                 Assert.Equal({"fc6 write 30000 = 0", "fc6 write 30001 = 0"}, s.Log.Where(Function(l) l.StartsWith("fc6")))
                 Assert.Equal(0, page.ListView1.Items.Count)
+
+                ' more than six records are all read
+                w.Timer1.Stop()
+                Assert.True(Common_HEM4100EX.ReadWriteData(0, 6, 30000, 7, 0))
+                w.Timer1.Start()
+                Dialogs.Answer(DialogResult.OK)
+                page.Button1.PerformClick()
+                Assert.True(Dialogs.Pump(Function() page.ListView1.Items.Count = 7))
             Finally
                 Dialogs.Stop()
                 w.Close()

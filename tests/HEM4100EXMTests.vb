@@ -107,6 +107,11 @@ Public Class HEM4100EXMTests
                 Assert.True(Dialogs.Pump(Function() Not Common.ComCmd.WConfig))
                 Assert.Contains(Dialogs.Texts, Function(t) t.StartsWith("用户自定义标签中存在新的字符"))
                 Assert.DoesNotContain(s.Log, Function(l) l.StartsWith("fc6") OrElse l.StartsWith("fc10"))
+
+                ' a flash command that gets no answer fails
+                w.Timer1.Stop()
+                Assert.False(RWWords_HEM4100EX.ReadWriteZiKu(5, 9, &H803F000UL, 0))
+                w.Timer1.Start()
             Finally
                 Dialogs.Stop()
                 w.Close()

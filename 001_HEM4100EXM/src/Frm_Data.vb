@@ -140,7 +140,7 @@ Public Class Frm_Data
             FileClose(filenum)
             MsgBox(Info(info_Text.保存历史记录成功), MsgBoxStyle.Information, Info(info_Text.提示))
         Catch err As Exception
-
+            FileClose()
             MsgBox(err.ToString)
 
         End Try

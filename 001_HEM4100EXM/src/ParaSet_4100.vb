@@ -102,7 +102,7 @@ Public Class BigConfig
           If Not Common_HEM4100EX.ReadWriteData(0, 6, ConfigList(i).Address, ConfigList.Item(i).IndataValue, 0) Then
             If MsgBox(Common_HEM4100EX.Info(ParaSet_HEM4100EX.info_Text.写入数据失败), vbExclamation + vbRetryCancel) = MsgBoxResult.Retry Then
               ' Stepping back one makes the loop's Next retry the same register.
-              i = i - 1
+              i = i - 1 : Continue For
             Else
               Return False
             End If

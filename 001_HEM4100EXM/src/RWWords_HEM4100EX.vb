@@ -181,9 +181,9 @@ Module RWWords_HEM4100EX
                 ElseIf InStr(ZK.OtherStrWord, Ch) > 0 Then
                     ZK.MenuString &= Hex(InStr(ZK.OtherStrWord, Ch) + 64000 + Len(ZK.StrWord) - 1)
                 ElseIf InStr(ZK.OtherStrAsc, Ch) > 0 Then
-                    ZK.MenuString &= Hex(InStr(ZK.OtherStrAsc, Ch) + 64000 + Len(ZK.StrWord) + Len(ZK.OtherStrAsc) - 1)
+                    ZK.MenuString &= Hex(InStr(ZK.OtherStrAsc, Ch) + 64000 + Len(ZK.StrWord) + Len(ZK.OtherStrWord) - 1)
                 ElseIf InStr(ZK.LabelStrWord, Ch) > 0 Then
-                    ZK.MenuString &= Hex(InStr(ZK.LabelStrWord, Ch) + 64000 + Len(ZK.StrWord) + Len(ZK.OtherStrAsc) + Len(ZK.LabelStrWord) - 1)
+                    ZK.MenuString &= Hex(InStr(ZK.LabelStrWord, Ch) + 64000 + Len(ZK.StrWord) + Len(ZK.OtherStrWord) + Len(ZK.OtherStrAsc) - 1)
                 Else
                     ZK.MenuString &= Hex(Asc(Ch))
                 End If
@@ -242,7 +242,7 @@ Module RWWords_HEM4100EX
                 If ByteH <> 511 Then
                     ' In the last word a lead byte in the high half would lose its second byte, so
                     ' it is replaced by a space.
-                    If WordIndex = 9 AndAlso ByteH >= 250 Then
+                    If WordIndex = 9 AndAlso ByteH >= 250 AndAlso ByteNext <> 511 Then
                         ByteH = 32
                     End If
                     ' The first byte goes in the low half, matching the swap in
@@ -426,6 +426,7 @@ Module RWWords_HEM4100EX
                     System.Windows.Forms.Application.DoEvents()
                 Loop
                 Tmr_Rxd.Enabled = False
+                If Tmr_Rxd_Flag Then GoTo LocalErr
             Else
                 Tmr_Rxd_Flag = False
                 Tmr_Rxd.Interval = 1000
@@ -441,6 +442,7 @@ Module RWWords_HEM4100EX
                 Else
                     debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString &
                    "数据失败Com口没有回数据")
+                    GoTo LocalErr
                 End If
                 debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString &
                "ReadWriteZiKu" & "收到数据" & vbTab & ByteArray2HexString(DataByte))
@@ -458,7 +460,7 @@ Module RWWords_HEM4100EX
                 Exit Do
             End If
         Loop
-        ' Reached only after the last frame has been sent.
+        ' Reached only after every frame has been answered.
         ErrFlag = True
 LocalErr:
         If ErrFlag = False Then

@@ -115,9 +115,8 @@ Module WorkMain_HEM4100EX
                                 WorkNum = 0
                                 Exit Select
                             End If
-                            ' comFlag is refreshed from module item 7 on every poll only while
-                            ' ReadCommConfig is set. Otherwise it only changes on the periodic
-                            ' reread below.
+                            ' comFlag is refreshed from module item 7 on every poll while
+                            ' ReadCommConfig is set, and on the periodic reread below.
                             comFlag = BigConfig_Module.ConfigList(7).ModValue
                         End If
                         ' The full configuration blocks are reread once every 15 polling passes.
@@ -129,6 +128,7 @@ Module WorkMain_HEM4100EX
                                 WorkNum = 0
                                 Exit Select
                             End If
+                            comFlag = BigConfig_Module.ConfigList(7).ModValue
                             If BigConfig_Bypass.ReadModValue() = False Then
                                 WorkNum = 0
                                 Exit Select
@@ -437,6 +437,7 @@ Module WorkMain_HEM4100EX
                             WorkNum = 0
                             ComCmd.WConfig = False
                             ProgressBar.Visible = False
+                            BtnCancel.Visible = False
                             RestoreInitPassword()
                             MsgBox(Info(写入数据失败), MsgBoxStyle.Information, Info(提示))
                             Exit Select
@@ -549,10 +550,12 @@ Module WorkMain_HEM4100EX
                 Dim iResult As ReadPWResult = ReadModulePassword() ''读取控制密码
                 Select Case iResult
                     Case ReadPWResult.通讯失败
+                        JZFFFFEnable = False
                         ComCmd.WriteJZData = 0
                         MsgBox(Info(写入数据失败), MsgBoxStyle.Information, Info(提示))
                         Exit Sub
                     Case ReadPWResult.密码错误
+                        JZFFFFEnable = False
                         ComCmd.WriteJZData = 0
                         ProgressBar.Visible = False
                         Exit Sub
@@ -568,6 +571,7 @@ Module WorkMain_HEM4100EX
                             Else
                                 If ReadWriteData(ModAddr, 6, (ComCmd.WriteJZData And &HFFFF&) + i, JZDataBuf(i), 0, -1, 100) = False Then
                                     WorkNum = 0
+                                    JZFFFFEnable = False
                                     ComCmd.WriteJZData = 0
                                     Exit Sub
                                 End If
