@@ -154,7 +154,7 @@ Module RWWords_HEM4100EX
                     End If
                     ' Under Option Compare Text these InStr calls use text comparison, so a
                     ' character that compares equal to an existing entry is not added again.
-                    If InStr(ZK.StrWord, Ch) = 0 And InStr(ZK.OtherStrWord, Ch) = 0 And InStr(ZK.OtherStrAsc, Ch) = 0 And InStr(ZK.LabelStrWord, Ch) = 0 Then
+                    If Ch <> " " And InStr(ZK.StrWord, Ch) = 0 And InStr(ZK.OtherStrWord, Ch) = 0 And InStr(ZK.OtherStrAsc, Ch) = 0 And InStr(ZK.LabelStrWord, Ch) = 0 Then
                         If Not LabelStr Then
                             ZK.OtherStrWord &= Ch
                             ' Stores the code point as four hex digits. Adding 65536 forces a

@@ -240,6 +240,7 @@ Module WorkMain_HEM4100EX
                     WorkNum = 0
                     ComCmd.RConfig = False
                     ProgressBar.Visible = False
+                    RestoreInitPassword()
                     MsgBox(Info(读取数据失败), MsgBoxStyle.Information, Info(提示))
                     Exit Select
                 End If
