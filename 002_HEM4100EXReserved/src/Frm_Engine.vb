@@ -141,17 +141,16 @@ Public Class Frm_Engine
         EditConfig_4.CView = CStr(CLng(EditConfig_4.CValue)) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_4.CValue / 100)) & "r/min)"
     End Sub
     ''' <summary>
-    ''' A change to the rated speed refreshes the rpm text of the speed, idle and unload-speed fields.
+    ''' A change to the rated speed refreshes the rpm text of the speed and idle fields.
     ''' </summary>
     Private Sub EditConfig_1_myTrackBar1_ValueChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditConfig_3.CValueChange, EditConfig_1.CValueChange, EditConfig_2.CValueChange
         EditConfig_4.CView = CStr(CLng(EditConfig_4.CValue)) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_4.CValue / 100)) & "r/min)"
         EditConfig_6.CView = CStr(CLng(EditConfig_6.CValue)) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_6.CValue / 100)) & "r/min)"
-        EditConfig_7.CView = CStr(CLng(EditConfig_7.CValue)) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_7.CValue / 100)) & "r/min)"
     End Sub
     Private Sub EditConfig_6_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_6.CValueChange
         EditConfig_6.CView = CStr(CLng(EditConfig_6.CValue)) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_6.CValue / 100)) & "r/min)"
     End Sub
-    Private Sub EditConfig_7_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_7.CValueChange
+    Private Sub EditConfig_7_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_7.CValueChange, EditConfig_1.CValueChange
         EditConfig_7.CView = CStr(CLng(EditConfig_7.CValue)) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_7.CValue / 100)) & "r/min)"
     End Sub
     ''' <summary>
