@@ -1,9 +1,3 @@
-Imports NorleNix.HEM4100_EX_Reserved.Modbus.Commands
-Imports NorleNix.HEM4100_EX_Reserved.Modbus.Data
-Imports NorleNix.HEM4100_EX_Reserved.Common
-Imports System.Threading
-Imports System.IO.Ports
-
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class Frm_GensState
     Inherits System.Windows.Forms.Form

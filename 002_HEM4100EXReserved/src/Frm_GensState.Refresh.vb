@@ -1,4 +1,3 @@
-Imports NorleNix.Frm_VirtualKeyBoard
 Imports NorleNix.Common
 Partial Public Class Frm_GensState
 

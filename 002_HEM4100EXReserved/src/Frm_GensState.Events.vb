@@ -1,6 +1,5 @@
 Imports NorleNix.Common
 Partial Public Class Frm_GensState
-    Inherits System.Windows.Forms.Form
 
     Private Function GetInputString(ByVal Index As Config_Input, ByVal MonitorStr As String, ByVal ID As Byte) As String
         Dim StrTem As String
