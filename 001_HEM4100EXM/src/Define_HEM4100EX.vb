@@ -119,7 +119,7 @@ Module Define_HEM4100EX
     Public Curve_曲线标题 As String
 
     Public Curve_CommBox As ComboBox
-    Public RemoteContorlFlag As Byte = 1 '远方控制标志
+    Public RemoteControlFlag As Byte = 1 '远方控制标志
     Structure _EventRecord
         Dim EventType As String
         Dim EventItem As String

@@ -482,30 +482,30 @@ Public Class Frm_GensState
         Try
             btn = CType(sender, Button)
 
-            RemoteContorlFlag = 1
+            RemoteControlFlag = 1
             ' A WorkNum of 4 is left unchanged; any other value becomes 3.
             If WorkNum <> 4 Then WorkNum = 3
-            ' Btn_x1 and Btn_x2 of each pair send the same command code. Only RemoteContorlFlag
+            ' Btn_x1 and Btn_x2 of each pair send the same command code. Only RemoteControlFlag
             ' tells them apart (1 for the first, 0 for the second), so it must be set before the
             ' code.
             Select Case btn.Name
                 Case Btn_11.Name
                     ComCmd.RemoteControl = 18
                 Case Btn_12.Name
-                    RemoteContorlFlag = 0
+                    RemoteControlFlag = 0
                     ComCmd.RemoteControl = 18
 
                 Case Btn_21.Name
                     ComCmd.RemoteControl = 19
 
                 Case Btn_22.Name
-                    RemoteContorlFlag = 0
+                    RemoteControlFlag = 0
                     ComCmd.RemoteControl = 19
 
                 Case Btn_31.Name
                     ComCmd.RemoteControl = 20
                 Case Btn_32.Name
-                    RemoteContorlFlag = 0
+                    RemoteControlFlag = 0
                     ComCmd.RemoteControl = 20
 
             End Select
@@ -596,7 +596,7 @@ Public Class Frm_GensState
         pic.BackColor = Color.FromArgb(50, 172, 0, 247)
     End Sub
 
-    Private Sub Frm_GenStatus_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub Frm_GensState_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.Width > Panel1.Width Then
             ' Centres the panel when the form is wider, e.g. widths 1000 and 800 give Left 100;
             ' otherwise the panel is pinned at 10.

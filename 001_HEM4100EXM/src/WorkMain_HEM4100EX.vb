@@ -84,7 +84,7 @@ Module WorkMain_HEM4100EX
                         If RealTimeData(56) <> 17100 Then
                             ''机组中没有该配置,请重新选择配置!
                         End If
-                        SetMmonitorName(RealTimeData(56))
+                        SetMonitorName(RealTimeData(56))
                         MonitorVersion = RealTimeData(57)
                         '遥控
                         If BitByteN(BitData(0), 0) = True Then
@@ -188,12 +188,12 @@ Module WorkMain_HEM4100EX
                     ' configuration writes, event-log clearing and Case 9 writes.
                     If comFlag = 1 Or comFlag = 3 Then
                         MsgBox(Info(IIf(comFlag = 3, 遥调遥控不使能, 遥控不使能)), MsgBoxStyle.Information, Info(提示))
-                        RemoteContorlFlag = 1
+                        RemoteControlFlag = 1
                         ComCmd.RemoteControl = 0
                     Else
-                        If RemoteContorlFlag = 0 Then
+                        If RemoteControlFlag = 0 Then
                             ' Coil address is RemoteControl - 1, because 0 means no command.
-                            ' Function 5 writes 0 while RemoteContorlFlag is 0, and &HFF00 once
+                            ' Function 5 writes 0 while RemoteControlFlag is 0, and &HFF00 once
                             ' any command has set it to 1.
                             If ReadWriteData(ModAddr, 5, ComCmd.RemoteControl - 1, 0, 0, -1, 100) = False Then
                                 WorkNum = 0
@@ -205,7 +205,7 @@ Module WorkMain_HEM4100EX
                                 Exit Select
                             End If
                         End If
-                        RemoteContorlFlag = 1
+                        RemoteControlFlag = 1
                         ComCmd.RemoteControl = 0
                     End If
                   

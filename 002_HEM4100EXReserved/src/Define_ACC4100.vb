@@ -65,7 +65,7 @@ Module Define_ACC4100
 
     Public PressureUnit As Pressure_Unit = Pressure_Unit.kPa
 
-    Public RemoteContorlFlag As Byte = 1
+    Public RemoteControlFlag As Byte = 1
 
     Public Curve_Type As Byte
     Public Curve_Caption As String

@@ -1,5 +1,5 @@
 Public Class Frm_Engine
-    Dim sucessIndex As Byte
+    Dim successIndex As Byte
     ''' <summary>
     ''' When the form is re-enabled, ReadValueFlag decides the direction: reload the controls from
     ''' the configuration, or push the current edits into it.
@@ -78,15 +78,15 @@ Public Class Frm_Engine
         ' both. The field keeps its last value if neither box is checked. The click handlers below
         ' never leave both unchecked.
         If CheckBox2.Checked = True And CheckBox3.Checked = False Then
-            sucessIndex = 0
+            successIndex = 0
         End If
         If CheckBox2.Checked = False And CheckBox3.Checked = True Then
-            sucessIndex = 1
+            successIndex = 1
         End If
         If CheckBox2.Checked = True And CheckBox3.Checked = True Then
-            sucessIndex = 2
+            successIndex = 2
         End If
-        BigConfig_Engine.ConfigList(35).IndataValue = sucessIndex
+        BigConfig_Engine.ConfigList(35).IndataValue = successIndex
         BigConfig_Engine.ConfigList(46).IndataValue = IIf(CheckBox5.Checked = True, 1, 0)
         BigConfig_Engine.ConfigList(49).IndataValue = EditConfig_3.CValue
         BigConfig_Engine.ConfigList(50).IndataValue = EditConfig_2.CValue
@@ -95,7 +95,7 @@ Public Class Frm_Engine
     End Sub
     Private Sub selectCheck()
         ' Any stored value other than 0, 1 or 2 leaves both checkboxes unchanged.
-        Select Case Val(BigConfig_Engine.ConfigList(35).IndataValue)
+        Select Case BigConfig_Engine.ConfigList(35).IndataValue
             Case 0
                 CheckBox2.Checked = True
                 CheckBox3.Checked = False
@@ -135,23 +135,23 @@ Public Class Frm_Engine
             Label11.Text = CStr(RealTimeData(5))
         End If
     End Sub
-    Private Sub EditConfig_4_myTrackBar1_ValueChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditConfig_4.CValueChange
+    Private Sub EditConfig_4_CValueChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditConfig_4.CValueChange
         ' The value is shown as a percent of rated speed plus the resulting rpm. For example, 30%
         ' of 1500 r/min displays as "30%(450r/min)".
-        EditConfig_4.CView = CStr(CLng(EditConfig_4.CValue)) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_4.CValue / 100)) & "r/min)"
+        EditConfig_4.CView = CStr(EditConfig_4.CValue) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_4.CValue / 100)) & "r/min)"
     End Sub
     ''' <summary>
     ''' A change to the rated speed refreshes the rpm text of the speed and idle fields.
     ''' </summary>
-    Private Sub EditConfig_1_myTrackBar1_ValueChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditConfig_3.CValueChange, EditConfig_1.CValueChange, EditConfig_2.CValueChange
-        EditConfig_4.CView = CStr(CLng(EditConfig_4.CValue)) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_4.CValue / 100)) & "r/min)"
-        EditConfig_6.CView = CStr(CLng(EditConfig_6.CValue)) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_6.CValue / 100)) & "r/min)"
+    Private Sub EditConfig_1_CValueChange(ByVal sender As Object, ByVal e As System.EventArgs) Handles EditConfig_3.CValueChange, EditConfig_1.CValueChange, EditConfig_2.CValueChange
+        EditConfig_4.CView = CStr(EditConfig_4.CValue) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_4.CValue / 100)) & "r/min)"
+        EditConfig_6.CView = CStr(EditConfig_6.CValue) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_6.CValue / 100)) & "r/min)"
     End Sub
     Private Sub EditConfig_6_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_6.CValueChange
-        EditConfig_6.CView = CStr(CLng(EditConfig_6.CValue)) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_6.CValue / 100)) & "r/min)"
+        EditConfig_6.CView = CStr(EditConfig_6.CValue) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_6.CValue / 100)) & "r/min)"
     End Sub
     Private Sub EditConfig_7_CValueChange(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditConfig_7.CValueChange, EditConfig_1.CValueChange
-        EditConfig_7.CView = CStr(CLng(EditConfig_7.CValue)) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_7.CValue / 100)) & "r/min)"
+        EditConfig_7.CView = CStr(EditConfig_7.CValue) & "%" & "(" & CStr(CLng(EditConfig_1.CValue * EditConfig_7.CValue / 100)) & "r/min)"
     End Sub
     ''' <summary>
     ''' Click fires after the box has already toggled. If the oil-pressure box is off, this box is

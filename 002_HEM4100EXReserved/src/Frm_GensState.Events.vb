@@ -19,8 +19,8 @@ Partial Public Class Frm_GensState
 
 
         ' A function value of 0 means the operator's own name (MonitorStr) is shown, unless it is
-        ' blank. In that case the plain configured name is used. "0 + Index" is just Index.
-        If BigConfig_Input.ConfigList(0 + Index).ModValue = 0 Then
+        ' blank. In that case the plain configured name is used.
+        If BigConfig_Input.ConfigList(Index).ModValue = 0 Then
             Return IIf(Trim(MonitorStr) = "", StrTem, ID & "  " & MonitorStr)
         Else
             Return StrTem
@@ -296,13 +296,13 @@ Partial Public Class Frm_GensState
 
     ''' <summary>
     ''' One handler serves all twelve output buttons. Btn_n1 and Btn_n2 send the same code (21 for n
-    ''' = 1 up to 26 for n = 6). Only RemoteContorlFlag tells them apart: 1 for the first button and
+    ''' = 1 up to 26 for n = 6). Only RemoteControlFlag tells them apart: 1 for the first button and
     ''' 0 for the second.
     ''' </summary>
     Private Sub Btn_11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_11.Click, Btn_61.Click, Btn_51.Click, Btn_41.Click, Btn_31.Click, Btn_21.Click, Btn_22.Click, Btn_32.Click, Btn_42.Click, Btn_52.Click, Btn_62.Click, Btn_12.Click
         Try
             Dim btn As Button = sender
-            RemoteContorlFlag = 1
+            RemoteControlFlag = 1
             ' A WorkNum of 4 is kept as it is. Any other value is replaced by 3.
             If WorkNum <> 4 Then
                 WorkNum = 3
@@ -311,32 +311,32 @@ Partial Public Class Frm_GensState
                 Case Btn_11.Name
                     ComCmd.RemoteControl = 21
                 Case Btn_12.Name
-                    RemoteContorlFlag = 0
+                    RemoteControlFlag = 0
                     ComCmd.RemoteControl = 21
                 Case Btn_21.Name
                     ComCmd.RemoteControl = 22
                 Case Btn_22.Name
-                    RemoteContorlFlag = 0
+                    RemoteControlFlag = 0
                     ComCmd.RemoteControl = 22
                 Case Btn_31.Name
                     ComCmd.RemoteControl = 23
                 Case Btn_32.Name
-                    RemoteContorlFlag = 0
+                    RemoteControlFlag = 0
                     ComCmd.RemoteControl = 23
                 Case Btn_41.Name
                     ComCmd.RemoteControl = 24
                 Case Btn_42.Name
-                    RemoteContorlFlag = 0
+                    RemoteControlFlag = 0
                     ComCmd.RemoteControl = 24
                 Case Btn_51.Name
                     ComCmd.RemoteControl = 25
                 Case Btn_52.Name
-                    RemoteContorlFlag = 0
+                    RemoteControlFlag = 0
                     ComCmd.RemoteControl = 25
                 Case Btn_61.Name
                     ComCmd.RemoteControl = 26
                 Case Btn_62.Name
-                    RemoteContorlFlag = 0
+                    RemoteControlFlag = 0
                     ComCmd.RemoteControl = 26
             End Select
 
@@ -417,7 +417,7 @@ Partial Public Class Frm_GensState
 
     End Sub
 
-    Private Sub Frm_GenStatus_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
+    Private Sub Frm_GensState_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Resize
         If Me.Width > Panel1.Width Then
             ' Panel1 is centred when the form is wider than it, and pinned 10 px from the left
             ' otherwise. For a 1000 px form and an 800 px panel, Left = 100. The Double result is

@@ -656,35 +656,32 @@ tingji:
 
             ' These hold the shutdown, warning and indication lists, and each one is created new
             ' on every tick.
-            Dim Y_Son(0 To 95) As String 'First  Shut Down Alarms 20
-            Dim R_Str(0 To 20) As String
-            Dim D_Str(0 To 20) As String
-            Dim b_Str(0 To 95) As String 'Warning Alarms
-            Dim a_Str(0 To 63) As String
+            Dim shutdownAlarms(0 To 95) As String
+            Dim warningAlarms(0 To 95) As String
+            Dim indications(0 To 63) As String
             InitUserCustomStringInArray()
             Dim i, n As UShort
-            Dim YS1_Num As Byte = 0
-            Dim YS4_Num As Byte = 0
-            Dim YS5_Num As Byte = 0
+            Dim shutdownCount As Byte = 0
+            Dim warningCount As Byte = 0
+            Dim indicationCount As Byte = 0
 
             '关机报警
-            Dim YsTpList(0 To 95) As String
+            Dim alarmTexts(0 To 95) As String
             ' The table is copied from the array for the current language, so a language change
             ' shows on the next tick. The 96 texts match six 16-bit words.
             If Language = _Language.中文 Then
-                For i = 0 To UBound(YsTpList)
-                    YsTpList(i) = ShutDown_C_real(i)
+                For i = 0 To UBound(alarmTexts)
+                    alarmTexts(i) = ShutDown_C_real(i)
                 Next
             ElseIf Language = _Language.繁体 Then
-                For i = 0 To UBound(YsTpList)
-                    YsTpList(i) = ShutDown_TW_real(i)
+                For i = 0 To UBound(alarmTexts)
+                    alarmTexts(i) = ShutDown_TW_real(i)
                 Next
             Else
-                For i = 0 To UBound(YsTpList)
-                    YsTpList(i) = ShutDown_E_real(i)
+                For i = 0 To UBound(alarmTexts)
+                    alarmTexts(i) = ShutDown_E_real(i)
                 Next
             End If
-            BitDataN(BitData(0), 1)
             ' This clears bits 11 to 15 of the sixth shutdown word in the shared BitData array
             ' itself. Only shutdown texts 80 to 90 can come from that word.
             BitData(6) = BitData(6) And &H7FF
@@ -694,16 +691,16 @@ tingji:
             For i = 0 To 5
                 For n = 0 To 15
                     If BitDataN(BitData(1 + i), n) = True Then
-                        Y_Son(YS1_Num) = YsTpList(i * 16 + n)
-                        YS1_Num += 1
+                        shutdownAlarms(shutdownCount) = alarmTexts(i * 16 + n)
+                        shutdownCount += 1
                     End If
                 Next
             Next
 
-            If YS1_Num > 0 Then
+            If shutdownCount > 0 Then
                 ListBox1.Visible = True
                 Lbl_Alarm1.Visible = True
-                Lbl_Alarm1.Text = AlarmLbl(0) & "(" & YS1_Num & ")"
+                Lbl_Alarm1.Text = AlarmLbl(0) & "(" & shutdownCount & ")"
                 ' Swapping the two colours on each tick makes the header blink at the timer
                 ' interval while any shutdown alarm is present.
                 If Lbl_Alarm1.BackColor = Color.Red Then
@@ -714,14 +711,14 @@ tingji:
                     Lbl_Alarm1.ForeColor = Color.White
                 End If
                 ' Only the first 20 entries are compared with the stored copy. The list is cleared
-                ' and refilled only when one of them differs, not on every tick. Y_Son is a new
-                ' array each tick, so keeping its reference keeps this tick's list.
+                ' and refilled only when one of them differs, not on every tick. shutdownAlarms is a
+                ' new array each tick, so keeping its reference keeps this tick's list.
                 For n = 0 To 19
-                    If Alarms1Str(n) <> Y_Son(n) Then
+                    If Alarms1Str(n) <> shutdownAlarms(n) Then
                         ListBox1.Items.Clear()
-                        Alarms1Str = Y_Son
-                        For i = 1 To YS1_Num
-                            ListBox1.Items.Add(Y_Son(i - 1))
+                        Alarms1Str = shutdownAlarms
+                        For i = 1 To shutdownCount
+                            ListBox1.Items.Add(shutdownAlarms(i - 1))
                         Next
                         Exit For
                     End If
@@ -733,18 +730,18 @@ tingji:
             End If
 
             '警告报警
-            YsTpList = New String(0 To 95) {}
+            alarmTexts = New String(0 To 95) {}
             If Language = _Language.中文 Then
-                For i = 0 To UBound(YsTpList)
-                    YsTpList(i) = Warn_C_real(i)
+                For i = 0 To UBound(alarmTexts)
+                    alarmTexts(i) = Warn_C_real(i)
                 Next
             ElseIf Language = _Language.繁体 Then
-                For i = 0 To UBound(YsTpList)
-                    YsTpList(i) = Warn_TW_real(i)
+                For i = 0 To UBound(alarmTexts)
+                    alarmTexts(i) = Warn_TW_real(i)
                 Next
             Else
-                For i = 0 To UBound(YsTpList)
-                    YsTpList(i) = Warn_E_real(i)
+                For i = 0 To UBound(alarmTexts)
+                    alarmTexts(i) = Warn_E_real(i)
                 Next
             End If
             ' Warnings come from BitData(20) to BitData(24), which give texts 0 to 79, and then
@@ -752,8 +749,8 @@ tingji:
             For i = 0 To 4
                 For n = 0 To 15
                     If BitDataN(BitData(20 + i), n) = True Then
-                        b_Str(YS4_Num) = YsTpList(i * 16 + n)
-                        YS4_Num += 1
+                        warningAlarms(warningCount) = alarmTexts(i * 16 + n)
+                        warningCount += 1
                     End If
                 Next
             Next
@@ -761,15 +758,15 @@ tingji:
                 If BitDataN(BitData(25), n) = True Then
                     ' After the loop above, i is 5, so bit n of BitData(25) selects warning text
                     ' 80 + n. Bits 0 to 10 give entries 80 to 90.
-                    b_Str(YS4_Num) = YsTpList(i * 16 + n)
-                    YS4_Num += 1
+                    warningAlarms(warningCount) = alarmTexts(i * 16 + n)
+                    warningCount += 1
                 End If
             Next
 
-            If YS4_Num > 0 Then
+            If warningCount > 0 Then
                 ListBox4.Visible = True
                 Lbl_Alarm4.Visible = True
-                Lbl_Alarm4.Text = AlarmLbl(3) & "(" & YS4_Num & ")"
+                Lbl_Alarm4.Text = AlarmLbl(3) & "(" & warningCount & ")"
                 ' The warning header blinks between yellow and white. Unlike the other two
                 ' headers, only its background changes.
                 If Lbl_Alarm4.BackColor = Color.Yellow Then
@@ -780,11 +777,11 @@ tingji:
 
                 For n = 0 To 19
 
-                    If Alarms4Str(n) <> b_Str(n) Then
+                    If Alarms4Str(n) <> warningAlarms(n) Then
                         ListBox4.Items.Clear()
-                        Alarms4Str = b_Str
-                        For i = 1 To YS4_Num
-                            ListBox4.Items.Add(b_Str(i - 1))
+                        Alarms4Str = warningAlarms
+                        For i = 1 To warningCount
+                            ListBox4.Items.Add(warningAlarms(i - 1))
                         Next
                         Exit For
                     End If
@@ -796,18 +793,18 @@ tingji:
             End If
 
             '自定义导入
-            YsTpList = New String(0 To 63) {}
+            alarmTexts = New String(0 To 63) {}
             If Language = _Language.中文 Then
-                For i = 0 To UBound(YsTpList)
-                    YsTpList(i) = Indicate_C_real(i)
+                For i = 0 To UBound(alarmTexts)
+                    alarmTexts(i) = Indicate_C_real(i)
                 Next
             ElseIf Language = _Language.繁体 Then
-                For i = 0 To UBound(YsTpList)
-                    YsTpList(i) = Indicate_TW_real(i)
+                For i = 0 To UBound(alarmTexts)
+                    alarmTexts(i) = Indicate_TW_real(i)
                 Next
             Else
-                For i = 0 To UBound(YsTpList)
-                    YsTpList(i) = Indicate_E_real(i)
+                For i = 0 To UBound(alarmTexts)
+                    alarmTexts(i) = Indicate_E_real(i)
                 Next
             End If
             ' The fourth indication word is masked the same way: only bits 0 to 10 of BitData(34),
@@ -818,16 +815,16 @@ tingji:
             For i = 0 To 3
                 For n = 0 To 15
                     If BitDataN(BitData(31 + i), n) = True Then
-                        a_Str(YS5_Num) = YsTpList(i * 16 + n)
-                        YS5_Num += 1
+                        indications(indicationCount) = alarmTexts(i * 16 + n)
+                        indicationCount += 1
                     End If
                 Next
             Next
 
-            If YS5_Num > 0 Then
+            If indicationCount > 0 Then
                 ListBox5.Visible = True
                 Lbl_Alarm5.Visible = True
-                Lbl_Alarm5.Text = AlarmLbl(4) & "(" & YS5_Num & ")"
+                Lbl_Alarm5.Text = AlarmLbl(4) & "(" & indicationCount & ")"
                 If Lbl_Alarm5.BackColor = Color.LimeGreen Then
                     Lbl_Alarm5.BackColor = Color.White
                     Lbl_Alarm5.ForeColor = Color.LimeGreen
@@ -836,11 +833,11 @@ tingji:
                     Lbl_Alarm5.ForeColor = Color.White
                 End If
                 For n = 0 To 19
-                    If Alarms5Str(n) <> a_Str(n) Then
+                    If Alarms5Str(n) <> indications(n) Then
                         ListBox5.Items.Clear()
-                        Alarms5Str = a_Str
-                        For i = 1 To YS5_Num
-                            ListBox5.Items.Add(a_Str(i - 1))
+                        Alarms5Str = indications
+                        For i = 1 To indicationCount
+                            ListBox5.Items.Add(indications(i - 1))
                         Next
                         Exit For
                     End If

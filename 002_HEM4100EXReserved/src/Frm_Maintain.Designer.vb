@@ -238,7 +238,7 @@ Partial Class Frm_Maintain
         Me.ClientSize = New System.Drawing.Size(825, 379)
         Me.Controls.Add(Me.Panel1)
         Me.Name = "Frm_Maintain"
-        Me.Text = "Frm_Alt"
+        Me.Text = "Frm_Maintain"
         Me.Panel1.ResumeLayout(False)
         Me.Panel1.PerformLayout()
         Me.GroupBox1.ResumeLayout(False)

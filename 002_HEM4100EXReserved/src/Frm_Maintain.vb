@@ -1,7 +1,7 @@
 Public Class Frm_Maintain
     Dim index As UShort = 0
     Dim frmLoad As Boolean = False
-    Private Sub Frm_Alt_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged
+    Private Sub Frm_Maintain_EnabledChanged(sender As Object, e As EventArgs) Handles Me.EnabledChanged
         ' On re-enable, ReadValueFlag decides whether the controls reload from the shared config
         ' or push their values into it.
         If Me.Enabled Then
@@ -16,14 +16,14 @@ Public Class Frm_Maintain
     ''' <summary>
     ''' Closing the form always writes the controls back to the shared config.
     ''' </summary>
-    Private Sub Frm_Alt_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub Frm_Maintain_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         Call WriteValue()
     End Sub
 
     ''' <summary>
     ''' The combos must be filled before ReadValue, or setting SelectedIndex would be out of range.
     ''' </summary>
-    Private Sub Frm_Alt_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub Frm_Maintain_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         index = Me.Tag
         Common_ACC4100.AddComboItem(ComboBox1, ParaSet_ACC4100.MaintainActionType_C, ParaSet_ACC4100.MaintainActionType_TW, ParaSet_ACC4100.MaintainActionType_E)
         Common_ACC4100.AddComboItem(ComboBox3, ParaSet_ACC4100.ClockType_C, ParaSet_ACC4100.ClockType_TW, ParaSet_ACC4100.ClockType_E)

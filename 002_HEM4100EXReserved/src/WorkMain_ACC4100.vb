@@ -75,7 +75,7 @@ Module WorkMain_ACC4100
                 For i = 0 To 126
                     Define_ACC4100.RealTimeData(i) = Define_ACC4100.InData(i)
                 Next i
-                STDLLCOMMON.SetMmonitorName(Define_ACC4100.RealTimeData(65))
+                STDLLCOMMON.SetMonitorName(Define_ACC4100.RealTimeData(65))
 
                 ' The alarm flags are tested in this order, and the first set one wins. For
                 ' example, a warning together with a shutdown is shown as WarningAlarm.
@@ -193,7 +193,7 @@ Module WorkMain_ACC4100
                 End If
             Case 4
                 If STDLLCOMMON.ComCmd.RemoteControl <> 0 Then
-                    If Define_ACC4100.RemoteContorlFlag = 0 Then
+                    If Define_ACC4100.RemoteControlFlag = 0 Then
                         ' RemoteControl holds the coil number plus one, so 0 means no command.
                         ' Function 5 with 65280 (&HFF00) and 0 are the on and off values for a
                         ' single coil write.
@@ -210,7 +210,7 @@ Module WorkMain_ACC4100
                     ' The flag is set after the first command and is not cleared in this
                     ' module. Only the first command after it was cleared writes 0; later ones
                     ' write 65280.
-                    Define_ACC4100.RemoteContorlFlag = 1
+                    Define_ACC4100.RemoteControlFlag = 1
                     STDLLCOMMON.ComCmd.RemoteControl = 0
                 End If
             Case 5

@@ -148,7 +148,7 @@ Public Class Common
     ''' <summary>
     ''' 记录控制器报告的型号代码
     ''' </summary>
-    Public Shared Sub SetMmonitorName(ByVal code As UInt16)
+    Public Shared Sub SetMonitorName(ByVal code As UInt16)
         ContrMonitorName = CStr(code)
     End Sub
 
