@@ -340,17 +340,12 @@ WriteZiKuEnd:
     ''' </summary>
     Function ReadWriteZiKu(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal StartAddr As UInt64, ByVal DataLeng As UInt16, Optional ByVal ByteNum As String = "0") As Boolean
         debugPrint("#######字库操作", False)
-        debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & DataLeng & "内容" & ByteNum, False)
+        debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteZiKu功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & DataLeng & "内容" & ByteNum, False)
 
         Dim R_Data(0) As Byte
-        Dim Acount As UInt16
-        Dim Order_Length, Order_BNum, i, Increase, ch_para_B_ACC As UInt16
-        Dim ytjcode, NewYzCode As Byte
-        Acount = 0
-        NewYzCode = 3
-        ytjcode = 3
+        Dim Order_Length, Order_BNum, i, Increase, TotalLength As UInt16
         Increase = 0
-        ch_para_B_ACC = DataLeng
+        TotalLength = DataLeng
         On Error GoTo ReadWriteZiKuErr
         ' Com_Hold stays True for the whole multi-frame transfer and is cleared on every exit,
         ' including errors.
@@ -407,14 +402,14 @@ RetryCom:
             R_Data(6) = Order_Length / 2
 
 
-            If ZK.WritingZK = True AndAlso ch_para_B_ACC \ Order_BNum > 0 Then
+            If ZK.WritingZK = True AndAlso TotalLength \ Order_BNum > 0 Then
                 If ZK.WritingLang = True Then
                     ' Progress runs from 15 to 45 for a language write and from 30 to 70
                     ' otherwise, by frames sent. With 10 frames in total and 7 left, 30 + 3 * 40 /
                     ' 10 = 42.
-                    ProgressBar.Value = 15 + ((ch_para_B_ACC \ Order_BNum - DataLeng \ Order_BNum) * 30) / (ch_para_B_ACC \ Order_BNum)
+                    ProgressBar.Value = 15 + ((TotalLength \ Order_BNum - DataLeng \ Order_BNum) * 30) / (TotalLength \ Order_BNum)
                 Else
-                    ProgressBar.Value = 30 + ((ch_para_B_ACC \ Order_BNum - DataLeng \ Order_BNum) * 40) / (ch_para_B_ACC \ Order_BNum)
+                    ProgressBar.Value = 30 + ((TotalLength \ Order_BNum - DataLeng \ Order_BNum) * 40) / (TotalLength \ Order_BNum)
                 End If
 
             End If
@@ -438,10 +433,10 @@ RetryCom:
             R_Data(8 + Order_Length / 2) = CRCH
 
         End If
-        debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu" & IIf(USB_Com, "USB", "COM") & "发送数据" & vbTab & Common_ACC4100.ByteArray2HexString(R_Data), False)
+        debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteZiKu" & IIf(USB_Com, "USB", "COM") & "发送数据" & vbTab & Common_ACC4100.ByteArray2HexString(R_Data), False)
         If ComStyle = _ComType.HIDUSB Then
             If USB_HID_ACC4100.WriteReport(R_Data) = 0 Then
-                debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKuUSB发送数据失败", False)
+                debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteZiKuUSB发送数据失败", False)
                 GoTo ReadWriteZiKuErr
             End If
         Else
@@ -451,11 +446,9 @@ RetryCom:
             COM.DiscardInBuffer()
             COM.Write(R_Data, 0, R_Data.Length())
         End If
-        ' The expected reply is 10 bytes, or 9 for function 10, because the second ReDim replaces
-        ' the first.
+        ' The expected reply is 10 bytes, or 9 for function 10.
         ReDim R_Data(9)
         If FunNum = &HA Then
-            ReDim R_Data(6 + Order_Length + 1 + 1)
             ReDim R_Data(8)
         End If
         If ComStyle = _ComType.HIDUSB Then
@@ -488,10 +481,10 @@ RetryCom:
                 COM.Read(R_Data, 0, R_Data.Length)
                 COM.DiscardInBuffer()
             Else
-                debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "数据失败Com口没有回数据", False)
+                debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff") & "数据失败Com口没有回数据", False)
                 GoTo ReadWriteZiKuErr
             End If
-            debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "ReadWriteZiKu收到数据" & vbTab & Common_ACC4100.ByteArray2HexString(R_Data), False)
+            debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff") & "ReadWriteZiKu收到数据" & vbTab & Common_ACC4100.ByteArray2HexString(R_Data), False)
         End If
 
         If DataLeng > Order_BNum Then
@@ -588,10 +581,10 @@ ReadWriteZiKuErr:
 
     Sub WriteUcode() '准备一份Ucode转换好的码
         Dim Ta_Len_UcodeLen As UInt16
-        debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "StrWordWriteUcode: " & ZK.StrWord.Length & vbTab & ZK.StrWord, False)
-        debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "LabelStrWordWriteUcode: " & ZK.LabelStrWord.Length & vbTab & ZK.LabelStrWord, False)
-        debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "OtherStrWordWriteUcode: " & ZK.OtherStrWord.Length & vbTab & ZK.OtherStrWord, False)
-        debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "OtherStrAscWriteUcode: " & ZK.OtherStrAsc.Length & vbTab & ZK.OtherStrAsc, False)
+        debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff") & "StrWordWriteUcode: " & ZK.StrWord.Length & vbTab & ZK.StrWord, False)
+        debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff") & "LabelStrWordWriteUcode: " & ZK.LabelStrWord.Length & vbTab & ZK.LabelStrWord, False)
+        debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff") & "OtherStrWordWriteUcode: " & ZK.OtherStrWord.Length & vbTab & ZK.OtherStrWord, False)
+        debugPrint(Format$(Now, "yyyy-MM-dd HH:mm:ss.fff") & "OtherStrAscWriteUcode: " & ZK.OtherStrAsc.Length & vbTab & ZK.OtherStrAsc, False)
         ' StrWord plus LabelStrWord is capped at 341 characters by cutting LabelStrWord, so 300
         ' and 60 leaves 41 label characters. This requires Len(StrWord) to be at most 341,
         ' otherwise Remove gets a negative index and throws.
@@ -674,8 +667,8 @@ ReadWriteZiKuErr:
                 If ReadWriteZiKu(0, &H9, (&H8000000UL + &H38000) + K_B * 2048, 1) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
                 ProgressBar.Value = 50 + CInt((K_B * 5) / K_M)
             Next
-            If ReadWriteZiKu(0, &H9, (&H8000000UL + &H38000) + (K_M - 0) * 2048, 0) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
-            If ReadWriteZiKu(0, &H9, (&H8000000UL + &H38000) + (K_M - 0) * 2048, 1) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
+            If ReadWriteZiKu(0, &H9, (&H8000000UL + &H38000) + K_M * 2048, 0) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
+            If ReadWriteZiKu(0, &H9, (&H8000000UL + &H38000) + K_M * 2048, 1) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
         End If
         If Len(ZK.ByteNum) / 2 Mod 2048 = 0 Then
             For M_B = 0 To K_M - 1 '写入菜单内容，注意不达4096时 补齐空格或0取消操作
@@ -691,7 +684,7 @@ ReadWriteZiKuErr:
                 End If
                 ProgressBar.Value = 57 + CInt(M_B * 40 / K_M)
             Next M_B
-            If ReadWriteZiKu(0, &HA, (&H8000000UL + &H38000) + (K_M - 0) * 2048, Len(ZK.ByteNum) Mod 4096, ZK.ByteNum.Substring((K_M - 0) * 4096, Len(ZK.ByteNum) - (K_M - 0) * 4096)) = False Then
+            If ReadWriteZiKu(0, &HA, (&H8000000UL + &H38000) + K_M * 2048, Len(ZK.ByteNum) Mod 4096, ZK.ByteNum.Substring(K_M * 4096, Len(ZK.ByteNum) - K_M * 4096)) = False Then
                 MsgBox(Info(ParaSet_ACC4100.info_Text.写入数据失败), MsgBoxStyle.Information, ModName) : WorkNum = 0 : Exit Sub
             End If
         End If
@@ -712,18 +705,14 @@ ReadWriteZiKuErr:
     Function GetZiku(ByVal StrUcode As UInt16) As String
         Dim RDate(23), HZK1() As Byte
         Dim HZKFile As String
-        Dim StringCode(47), OutString(47) As String
         Dim i, j As Integer
         Dim HZKAdd As UInt32
-        Dim L1, L2 As Byte
         Dim filelength As Int64
         Dim Bbuf() As Byte
         Dim HZLib As Text.StringBuilder = New System.Text.StringBuilder
 
         i = 0
         j = 0
-        L1 = ((StrUcode And &HFF00) / 256) And &HFF
-        L2 = StrUcode And &HFF
         If StrUcode < &H3000 Then
             Return "000000000000000000000000000000000000000000000000"
         Else

@@ -597,7 +597,7 @@ Module WorkMain_ACC4100
 
             Case 9
                 If Not STDLLCOMMON.ComCmd.WriteJZData = 0 Then
-                    Dim bregin As Integer
+                    Dim offset As Integer
                     Select Case ReadModulePassword()
                         Case Common_ACC4100.ReadPWResult.通讯失败
                             STDLLCOMMON.ComCmd.WriteJZData = 0
@@ -613,9 +613,9 @@ Module WorkMain_ACC4100
 
                     ' Entries equal to 65535 are skipped unless JZFFFFEnable is set. That
                     ' enable lasts for one complete pass only and is cleared after the loop.
-                    For bregin = 0 To UBound(Define_ACC4100.JZDataBuf)
+                    For offset = 0 To UBound(Define_ACC4100.JZDataBuf)
                         '数据为：ffff
-                        If Define_ACC4100.JZDataBuf(bregin) = 65535 And
+                        If Define_ACC4100.JZDataBuf(offset) = 65535 And
                             Not Define_ACC4100.JZFFFFEnable Then
                             Continue For
                         End If
@@ -623,12 +623,12 @@ Module WorkMain_ACC4100
                         ' buffer entry goes to the following one. For example, WriteJZData =
                         ' &H10100 gives base 256, so entry 3 is written to register 259. This
                         ' write goes to address 0, not ModAddr.
-                        If Not ReadWriteData(0, 6, CUShort((STDLLCOMMON.ComCmd.WriteJZData And 65535) + bregin), CUShort(Define_ACC4100.JZDataBuf(bregin)), 0) Then
+                        If Not ReadWriteData(0, 6, CUShort((STDLLCOMMON.ComCmd.WriteJZData And 65535) + offset), CUShort(Define_ACC4100.JZDataBuf(offset)), 0) Then
                             Define_ACC4100.WorkNum = 0
                             STDLLCOMMON.ComCmd.WriteJZData = 0
                             Exit Sub
                         End If
-                    Next bregin
+                    Next offset
                     Define_ACC4100.JZFFFFEnable = False
                     STDLLCOMMON.ComCmd.WriteJZData = 0
                 End If
