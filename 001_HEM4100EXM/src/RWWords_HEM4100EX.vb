@@ -484,11 +484,11 @@ LocalErr:
         K = 0
         Do Until K > MaxK
             '*****清除1020字库
-            If ReadWriteZiKu(ModAddr, &H9, &H803C800 + (2048 * K), 0) = False Then
+            If ReadWriteZiKu(ModAddr, &H9, ZK.Chinese_Addr + (2048 * K), 0) = False Then
                 WorkNum = 0
                 Exit Sub
             End If
-            If ReadWriteZiKu(ModAddr, &H9, &H803C800 + (2048 * K), 1) = False Then
+            If ReadWriteZiKu(ModAddr, &H9, ZK.Chinese_Addr + (2048 * K), 1) = False Then
                 WorkNum = 0
                 Exit Sub
             End If
@@ -515,7 +515,7 @@ LocalErr:
                 ZK.ByteNum = ZK.ByteNum & GetZiku(AscW(Mid(ZK.LabelStrWord, i, 1)))
             Next
             ZK.WritingZK = True
-            If ReadWriteZiKu(ModAddr, &HA, &H803C800, Len(ZK.ByteNum), ZK.ByteNum, startProgressBar, endProgressBar) = False Then
+            If ReadWriteZiKu(ModAddr, &HA, ZK.Chinese_Addr, Len(ZK.ByteNum), ZK.ByteNum, startProgressBar, endProgressBar) = False Then
                 MsgBox(Info(ParaSet_HEM4100EX.info_Text.写入数据失败), vbInformation, ModName)
                 ZK.WriteChineseFail = True
                 ZK.WritingZK = False
@@ -523,17 +523,17 @@ LocalErr:
                 Exit Sub
             End If
             ZK.WritingZK = False
-            If ReadWriteZiKu(ModAddr, &H9, &H803C800, &H2) = False Then
+            If ReadWriteZiKu(ModAddr, &H9, ZK.Chinese_Addr, &H2) = False Then
                 WorkNum = 0
                 Exit Sub
             End If
         ElseIf ZK.WriteOther Then
-            If ReadWriteZiKu(ModAddr, &HA, &H803E800, Len(ZK.ByteNum), ZK.ByteNum, startProgressBar, endProgressBar) = False Then
+            If ReadWriteZiKu(ModAddr, &HA, ZK.Other_Addr, Len(ZK.ByteNum), ZK.ByteNum, startProgressBar, endProgressBar) = False Then
                 MsgBox(Info(ParaSet_HEM4100EX.info_Text.写入数据失败), vbInformation, ModName)
                 WorkNum = 0
                 Exit Sub
             End If
-            If ReadWriteZiKu(ModAddr, &H9, &H803E800, &H2) = False Then
+            If ReadWriteZiKu(ModAddr, &H9, ZK.Other_Addr, &H2) = False Then
                 WorkNum = 0
                 Exit Sub
             End If
@@ -555,12 +555,12 @@ LocalErr:
         ZK.ByteNum = Mid(Hex(Len(ZK.OtherStrWord) + &H10000), 2, 4) & Mid(Hex(Len(ZK.OtherStrAsc) + &H10000), 2, 4) & Mid(Hex(Len(ZK.LabelStrWord) + &H10000), 2, 4)
         If ZK.WStrWordUcodeFlag = True Then
             StartAddrOffset = 2
-            ReadWriteData(0, 6, &H4E20, Len(ZK.StrWord), 0, -1, 100)
+            ReadWriteData(0, 6, ZK.ChineseUcode_Addr, Len(ZK.StrWord), 0, -1, 100)
         Else
             StartAddrOffset = 2
         End If
         '----------值、单位、标签
-        If ReadWriteZiKu(ModAddr, &HA, &H4E20 + StartAddrOffset, Len(ZK.ByteNum), ZK.ByteNum) = False Then
+        If ReadWriteZiKu(ModAddr, &HA, ZK.ChineseUcode_Addr + StartAddrOffset, Len(ZK.ByteNum), ZK.ByteNum) = False Then
             MsgBox(Info(ParaSet_HEM4100EX.info_Text.写入数据失败), vbInformation, ModName)
             WorkNum = 0
             Exit Sub
@@ -576,7 +576,7 @@ LocalErr:
         End If
 
         If Len(ZK.ByteNum) > 0 Then
-            If ReadWriteZiKu(ModAddr, &HA, &H4E20 + StartAddrOffset, Len(ZK.ByteNum), ZK.ByteNum) = False Then
+            If ReadWriteZiKu(ModAddr, &HA, ZK.ChineseUcode_Addr + StartAddrOffset, Len(ZK.ByteNum), ZK.ByteNum) = False Then
                 MsgBox(Info(ParaSet_HEM4100EX.info_Text.写入数据失败), vbInformation, ModName)
                 WorkNum = 0
                 Exit Sub

@@ -6,9 +6,6 @@ Module Define_ACC4100
     Public IFWriteContrPassword As Boolean
     Public ContrPassword As UShort
 
-    ''' <summary>
-    ''' This is Nothing until ReDim'd, so it must be sized before any element is read or written.
-    ''' </summary>
     Public InData() As UShort         '发送接收数据包 
     Public Tmr_Rxd_Flag As Boolean    '接收数据包完成时，置1
 
@@ -31,9 +28,6 @@ Module Define_ACC4100
     Public Class Config_Other_struct
     End Class
 
-    ''' <summary>
-    ''' The upper bound is 126, so this holds 127 words, indexed 0 to 126.
-    ''' </summary>
     Public RealTimeData(126) As UShort         '控制系统传上来的实时数据
     ''' <summary>
     ''' There are 48 words here (0 to 47), which is 768 status bits at 16 per word.
@@ -41,10 +35,7 @@ Module Define_ACC4100
     Public BitData(47) As UShort
 
     Public Const EventAddr As UInt32 = 10000        '事件起始地址
-    Public WorkNum As Byte               'remote contorl
-    ''' <summary>
-    ''' This holds 25 words, indexed 0 to 24.
-    ''' </summary>
+    Public WorkNum As Byte               'remote control
     Public JZSJData(24) As UShort      '记忆数据
 
     Public ReadModdataCount As Integer     '读取记录数据指针
@@ -69,9 +60,6 @@ Module Define_ACC4100
 
     Public Curve_Type As Byte
     Public Curve_Caption As String
-    ''' <summary>
-    ''' This keeps a reference to a form control for as long as the field is set.
-    ''' </summary>
     Public Curve_CommBox As System.Windows.Forms.ComboBox
 
     Public CurveDefine As _CurveDefine
@@ -89,10 +77,6 @@ Module Define_ACC4100
         油压 = 1
         液位 = 2
     End Enum
-    ''' <summary>
-    ''' This is a value type, so assigning CurveDefine to a local copies it, and changing the copy
-    ''' leaves the module field as it was.
-    ''' </summary>
     Public Structure _CurveDefine
         Public Sensor_Type As _Sensor_Type             '1--温度;2--油压;3--液位
         Public Sensor_Type_Specific As _Sensor_Type         '改动2013.03.29 2转4，预留，不做任何操作

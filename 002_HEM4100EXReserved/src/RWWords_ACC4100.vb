@@ -519,8 +519,8 @@ ReadWriteZiKuErr:
                 ProgressBar.Value = 15
             End If
         ElseIf ZK.WriteOther Then
-            If ReadWriteZiKu(0, &H9, &H803E800, 0) = False Then WorkNum = 0 : Exit Sub '清除其他字库
-            If ReadWriteZiKu(0, &H9, &H803E800, 1) = False Then WorkNum = 0 : Exit Sub
+            If ReadWriteZiKu(0, &H9, ZK.Other_Addr, 0) = False Then WorkNum = 0 : Exit Sub '清除其他字库
+            If ReadWriteZiKu(0, &H9, ZK.Other_Addr, 1) = False Then WorkNum = 0 : Exit Sub
         End If
 
     End Sub
@@ -568,13 +568,13 @@ ReadWriteZiKuErr:
             End If
         ElseIf ZK.WriteOther Then
 
-            If ReadWriteZiKu(0, &HA, &H803E800, Len(ZK.ByteNum), ZK.ByteNum) = False Then '写入其它字段
+            If ReadWriteZiKu(0, &HA, ZK.Other_Addr, Len(ZK.ByteNum), ZK.ByteNum) = False Then '写入其它字段
                 MsgBox(Info(ParaSet_ACC4100.info_Text.写入数据失败), MsgBoxStyle.Information, ModName)
                 WorkNum = 0
                 Exit Sub
             End If
 
-            If ReadWriteZiKu(0, &H9, &H803E800, 2) = False Then WorkNum = 0 : Exit Sub   '检验写入效果
+            If ReadWriteZiKu(0, &H9, ZK.Other_Addr, 2) = False Then WorkNum = 0 : Exit Sub   '检验写入效果
         End If
         ZK.ByteNum = ""
     End Sub
@@ -595,7 +595,7 @@ ReadWriteZiKuErr:
         ZK.ByteNum = Mid$(Hex(Len(ZK.OtherStrWord) + 65536), 2, 4) & Mid$(Hex(Len(ZK.OtherStrAsc) + 65536), 2, 4) & Mid$(Hex(Len(ZK.LabelStrWord) + 65536), 2, 4)
         If ZK.WStrWordUcodeFlag Then
             Ta_Len_UcodeLen = 2
-            ReadWriteData(0, 6, &H4E20, Len(ZK.StrWord), 0)
+            ReadWriteData(0, 6, ZK.ChineseUcode_Addr, Len(ZK.StrWord), 0)
         Else
             Ta_Len_UcodeLen = 2
         End If
@@ -606,7 +606,7 @@ ReadWriteZiKuErr:
             ProgressBar.Value = 80
         End If
 
-        If ReadWriteZiKu(0, 10, &H4E20 + Ta_Len_UcodeLen, Len(ZK.ByteNum), ZK.ByteNum) = False Then '写入FF18且起始地址 写入UCODE表
+        If ReadWriteZiKu(0, 10, ZK.ChineseUcode_Addr + Ta_Len_UcodeLen, Len(ZK.ByteNum), ZK.ByteNum) = False Then '写入FF18且起始地址 写入UCODE表
             MsgBox(Info(ParaSet_ACC4100.info_Text.写入数据失败), MsgBoxStyle.Information, ModName)
             WorkNum = 0
             Exit Sub
@@ -629,7 +629,7 @@ ReadWriteZiKuErr:
             Ta_Len_UcodeLen = Len(ZK.StrWord) * 2 + 8
         End If
 
-        If Len(ZK.ByteNum) > 0 AndAlso ReadWriteZiKu(0, 10, &H4E20 + Ta_Len_UcodeLen, Len(ZK.ByteNum), ZK.ByteNum) = False Then '写入FF18且起始地址 写入UCODE表
+        If Len(ZK.ByteNum) > 0 AndAlso ReadWriteZiKu(0, 10, ZK.ChineseUcode_Addr + Ta_Len_UcodeLen, Len(ZK.ByteNum), ZK.ByteNum) = False Then '写入FF18且起始地址 写入UCODE表
             MsgBox(Info(ParaSet_ACC4100.info_Text.写入数据失败), MsgBoxStyle.Information, ModName)
             WorkNum = 0
             Exit Sub
@@ -657,34 +657,34 @@ ReadWriteZiKuErr:
         K_M = Len(ZK.ByteNum) / 2 \ 2048 '计算写入的次数
         If Len(ZK.ByteNum) / 2 Mod 2048 = 0 Then
             For K_B = 0 To K_M - 1  '清除相应的段
-                If ReadWriteZiKu(0, &H9, (&H8000000UL + &H38000) + K_B * 2048, 0) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
-                If ReadWriteZiKu(0, &H9, (&H8000000UL + &H38000) + K_B * 2048, 1) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
+                If ReadWriteZiKu(0, &H9, ZK.MainotherString_Addr + K_B * 2048, 0) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
+                If ReadWriteZiKu(0, &H9, ZK.MainotherString_Addr + K_B * 2048, 1) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
                 ProgressBar.Value = 50 + CInt((K_B * 5) / K_M)
             Next
         Else
             For K_B = 0 To K_M - 1
-                If ReadWriteZiKu(0, &H9, (&H8000000UL + &H38000) + K_B * 2048, 0) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
-                If ReadWriteZiKu(0, &H9, (&H8000000UL + &H38000) + K_B * 2048, 1) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
+                If ReadWriteZiKu(0, &H9, ZK.MainotherString_Addr + K_B * 2048, 0) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
+                If ReadWriteZiKu(0, &H9, ZK.MainotherString_Addr + K_B * 2048, 1) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
                 ProgressBar.Value = 50 + CInt((K_B * 5) / K_M)
             Next
-            If ReadWriteZiKu(0, &H9, (&H8000000UL + &H38000) + K_M * 2048, 0) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
-            If ReadWriteZiKu(0, &H9, (&H8000000UL + &H38000) + K_M * 2048, 1) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
+            If ReadWriteZiKu(0, &H9, ZK.MainotherString_Addr + K_M * 2048, 0) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
+            If ReadWriteZiKu(0, &H9, ZK.MainotherString_Addr + K_M * 2048, 1) = False Then WorkNum = 0 : Exit Sub '清除主菜单字库
         End If
         If Len(ZK.ByteNum) / 2 Mod 2048 = 0 Then
             For M_B = 0 To K_M - 1 '写入菜单内容，注意不达4096时 补齐空格或0取消操作
-                If ReadWriteZiKu(0, &HA, (&H8000000UL + &H38000) + M_B * 2048, 4096, ZK.ByteNum.Substring(M_B * 4096, 4096)) = False Then
+                If ReadWriteZiKu(0, &HA, ZK.MainotherString_Addr + M_B * 2048, 4096, ZK.ByteNum.Substring(M_B * 4096, 4096)) = False Then
                     MsgBox(Info(ParaSet_ACC4100.info_Text.写入数据失败), MsgBoxStyle.Information, ModName) : WorkNum = 0 : Exit Sub
                 End If
                 ProgressBar.Value = 57 + CInt(M_B * 40 / K_M)
             Next M_B
         Else
             For M_B = 0 To K_M - 1 '写入菜单内容，注意不达4096时 补齐空格或0取消操作
-                If ReadWriteZiKu(0, &HA, (&H8000000UL + &H38000) + M_B * 2048, 4096, ZK.ByteNum.Substring(M_B * 4096, 4096)) = False Then
+                If ReadWriteZiKu(0, &HA, ZK.MainotherString_Addr + M_B * 2048, 4096, ZK.ByteNum.Substring(M_B * 4096, 4096)) = False Then
                     MsgBox(Info(ParaSet_ACC4100.info_Text.写入数据失败), MsgBoxStyle.Information, ModName) : WorkNum = 0 : Exit Sub
                 End If
                 ProgressBar.Value = 57 + CInt(M_B * 40 / K_M)
             Next M_B
-            If ReadWriteZiKu(0, &HA, (&H8000000UL + &H38000) + K_M * 2048, Len(ZK.ByteNum) Mod 4096, ZK.ByteNum.Substring(K_M * 4096, Len(ZK.ByteNum) - K_M * 4096)) = False Then
+            If ReadWriteZiKu(0, &HA, ZK.MainotherString_Addr + K_M * 2048, Len(ZK.ByteNum) Mod 4096, ZK.ByteNum.Substring(K_M * 4096, Len(ZK.ByteNum) - K_M * 4096)) = False Then
                 MsgBox(Info(ParaSet_ACC4100.info_Text.写入数据失败), MsgBoxStyle.Information, ModName) : WorkNum = 0 : Exit Sub
             End If
         End If
