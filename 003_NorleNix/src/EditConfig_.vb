@@ -35,7 +35,7 @@ Public Class EditConfig_
             _cUnit = value
             Me.Label2.Text = _cUnit
             If _cViewStyle = CVType.正常显示 Then
-                Me.Label3.Text = Format(Me.NumericUpDown1.Value, _strFomat) & _cUnit
+                Me.Label3.Text = Format(Me.NumericUpDown1.Value, _strFormat) & _cUnit
             Else
                 Me.Label3.Text = DisTime(CUInt(Me.NumericUpDown1.Value), 1)
             End If
@@ -129,7 +129,7 @@ Public Class EditConfig_
     End Property
 
     Private _numPoint As Byte = 0
-    Private _strFomat As String = "0"
+    Private _strFormat As String = "0"
     <Description("NumericUpDown1控件小数点位数")> _
     Public Property CNumPoint() As Double
         Get
@@ -141,13 +141,13 @@ Public Class EditConfig_
             _numPoint = value
             Me.NumericUpDown1.DecimalPlaces = _numPoint
             If _numPoint > 0 Then
-                _strFomat = ""
+                _strFormat = ""
                 For i As Byte = 1 To _numPoint Step 1
-                    _strFomat = Trim(_strFomat & "0")
+                    _strFormat = Trim(_strFormat & "0")
                 Next
-                _strFomat = "0." & _strFomat
+                _strFormat = "0." & _strFormat
             Else
-                _strFomat = "0"
+                _strFormat = "0"
             End If
         End Set
     End Property
@@ -227,7 +227,7 @@ Public Class EditConfig_
             End If
             Me.NumericUpDown1.Value = CDec(Me.TrackBar1.Value / _ntScale)
             If _cViewStyle = CVType.正常显示 Then
-                Me.Label3.Text = Format(Me.NumericUpDown1.Value, _strFomat) & _cUnit
+                Me.Label3.Text = Format(Me.NumericUpDown1.Value, _strFormat) & _cUnit
             Else
                 ' CUInt rounds the box value to whole seconds, and a negative value cannot
                 ' convert.
@@ -304,8 +304,7 @@ Public Class EditConfig_
         ' the designer maximum of 1 becomes 1000.
         Me.SuspendLayout()
         ' 在 InitializeComponent() 调用之后添加任何初始化。
-        Dim fot As New Font("宋体", "9", FontStyle.Regular, GraphicsUnit.Point)
-        Me.Font = fot
+        Me.Font = New Font("宋体", 9, FontStyle.Regular, GraphicsUnit.Point)
         Me.Label1.Text = _cName
         Me.Label2.Text = _cUnit
         Me.Label3.Text = _cView
@@ -326,7 +325,7 @@ Public Class EditConfig_
         Me.ResumeLayout()
     End Sub
 
-    Private Sub MyControl_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub EditConfig__Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     End Sub
 
@@ -336,7 +335,7 @@ Public Class EditConfig_
         If Not IfInit Then Exit Sub
         Try
             If _cViewStyle = CVType.正常显示 Then
-                Me.Label3.Text = Format(Me.NumericUpDown1.Value, _strFomat) & _cUnit
+                Me.Label3.Text = Format(Me.NumericUpDown1.Value, _strFormat) & _cUnit
             Else
                 Me.Label3.Text = DisTime(CUInt(Me.NumericUpDown1.Value), 1)
             End If

@@ -1,9 +1,9 @@
 Public Class Frm_EditPic
     Private CellSize As Integer = 8
-    Private PointArr(131, 63) As Boolean
+    Private PointArr(PicDefine.picWidth - 1, PicDefine.picHeight - 1) As Boolean
     Private CurrIndex As Integer = -1
-    Private PicWidthCell As Integer = 132 * CellSize
-    Private PicHeightCell As Integer = 64 * CellSize
+    Private PicWidthCell As Integer = PicDefine.picWidth * CellSize
+    Private PicHeightCell As Integer = PicDefine.picHeight * CellSize
     Private SBColor As Color
     Private IfDraw As Boolean = False
     Private BMP As Bitmap
@@ -124,7 +124,7 @@ Public Class Frm_EditPic
         PictureBox1.Image = BMP
     End Sub
 
-    Private Sub Form2_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub Frm_EditPic_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Linguister()
         ' selectPic must be at least 132×64. Only pixels whose ARGB equals opaque black count as
         ' set.
@@ -142,7 +142,7 @@ Public Class Frm_EditPic
             Next
         Else
             ' Starts from a fresh all-clear picture.
-            ReDim PointArr(131, 63)
+            ReDim PointArr(PicDefine.picWidth - 1, PicDefine.picHeight - 1)
         End If
         ' The drawing surface matches the box size, so the grid and cells fill it exactly.
         BMP = New Bitmap(PictureBox1.Width, PictureBox1.Height)
@@ -184,10 +184,7 @@ Public Class Frm_EditPic
     End Sub
     Private Enum Direction
         top
-        ''' <summary>
-        ''' button is the downward shift, used by Button7.
-        ''' </summary>
-        button
+        bottom
         left
         right
     End Enum
@@ -208,7 +205,7 @@ Public Class Frm_EditPic
                 PointArr(cols, 63) = False
             Next
             DrawPic()
-        ElseIf direc = Direction.button Then
+        ElseIf direc = Direction.bottom Then
             For cols As Integer = 0 To 131
                 For rows As Integer = 1 To 63
                     ' The rows run from 63 downward, so each source row is read before it is
@@ -281,7 +278,7 @@ Public Class Frm_EditPic
 
 
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
-        MovePic(Direction.button)
+        MovePic(Direction.bottom)
     End Sub
 
     Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
@@ -324,20 +321,6 @@ Public Class Frm_EditPic
 
     End Sub
 
-    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim myPic As New Bitmap(PointArr.GetLength(0), PointArr.GetLength(0))
-        For cols = 0 To PointArr.GetLength(0) - 1
-            For rows = 0 To PointArr.GetLength(1) - 1
-                If PointArr(cols, rows) = True Then
-                    myPic.SetPixel(cols, rows, Color.Black)
-                Else
-                    myPic.SetPixel(cols, rows, Color.White)
-                End If
-            Next
-        Next
-
-    End Sub
-
     Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
         CurrIndex = -1
         AddRecord()
@@ -355,7 +338,7 @@ Public Class Frm_EditPic
         DrawPic()
     End Sub
 
-    Private Sub Button3_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         Dim myPic As Bitmap
         Dim saveFileDlg As New SaveFileDialog
         saveFileDlg.Filter = "bmp files (*.bmp)|*.bmp"

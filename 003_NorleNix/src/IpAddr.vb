@@ -85,7 +85,7 @@ Public Class IpAddr
         ' Enter makes no sound.
         Dim moved As Boolean = AutoMoved
         AutoMoved = False
-        If e.KeyChar = Chr(13) Or e.KeyChar = "." Then
+        If e.KeyChar = vbCr Or e.KeyChar = "." Then
             e.Handled = True '点击回车后,不会发出咚的声音
             If moved And e.KeyChar = "." Then Return
             Select Case sender.name
@@ -103,7 +103,7 @@ Public Class IpAddr
             End Select
         Else
             Select Case e.KeyChar
-                Case "0" To "9", Chr(8), "."
+                Case "0" To "9", vbBack, "."
                 Case Else
                     e.Handled = True
             End Select
@@ -111,10 +111,9 @@ Public Class IpAddr
     End Sub
 
     Private Sub txtIp1_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtIp1.KeyUp, txtIp2.KeyUp, txtIp3.KeyUp, txtIp4.KeyUp
-        ' Codes 96-105 are keypad digits and 48-57 are top-row digits. A third digit moves the
-        ' focus on.
-        If (e.KeyValue >= 96 And e.KeyValue <= 105) Or (e.KeyValue >= 48 And e.KeyValue <= 57) Then
-            If Len(sender.text) >= 3 And Not (e.KeyValue = 8) Then
+        ' A third digit, from the keypad or the top row, moves the focus on.
+        If (e.KeyValue >= Keys.NumPad0 And e.KeyValue <= Keys.NumPad9) Or (e.KeyValue >= Keys.D0 And e.KeyValue <= Keys.D9) Then
+            If Len(sender.text) >= 3 And Not (e.KeyValue = Keys.Back) Then
                 AutoMoved = True
                 Select Case sender.name
                     Case txtIp1.Name
@@ -134,10 +133,9 @@ Public Class IpAddr
     End Sub
 
     Private Sub txtIp1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtIp1.KeyDown, txtIp2.KeyDown, txtIp3.KeyDown, txtIp4.KeyDown
-        ' Backspace (8) or Left (37) at the start of a box moves back to the end of the previous
-        ' one.
-        If (e.KeyValue >= 96 And e.KeyValue <= 105) Or e.KeyValue = 8 Or e.KeyValue = 37 Then
-            If (Len(sender.text) = 0 Or sender.SelectionStart = 0) And (e.KeyValue = 8 Or e.KeyValue = 37) Then
+        ' Backspace or Left at the start of a box moves back to the end of the previous one.
+        If (e.KeyValue >= Keys.NumPad0 And e.KeyValue <= Keys.NumPad9) Or e.KeyValue = Keys.Back Or e.KeyValue = Keys.Left Then
+            If (Len(sender.text) = 0 Or sender.SelectionStart = 0) And (e.KeyValue = Keys.Back Or e.KeyValue = Keys.Left) Then
                 Select Case sender.name
                     Case txtIp2.Name
                         txtIp1.Focus()

@@ -61,18 +61,18 @@ Module Mod_Curve
                     ' stay at (0,0), and the check below skips any beyond the eighth.
                     Cinfo.PointXY = New System.Drawing.Point(7) {}
 
-                    Dim itmv() As String
+                    Dim xy() As String
 
-                    Dim iii As Byte = 0
+                    Dim pointIndex As Byte = 0
                     For Each _nodev As XmlNode In _nodec.Item("Point").ChildNodes
-                        If iii > 7 Then Exit For
+                        If pointIndex > 7 Then Exit For
                         ' A point reads as "(x,y)". For example, "(20,150)" splits into "(20" and
                         ' "150)", giving X = 20 and Y = 150. CInt throws on text that is not a
                         ' number.
-                        itmv = _nodev.InnerText.Split(","c)
-                        Cinfo.PointXY(iii).X = CInt(itmv(0).Replace("(", ""))
-                        Cinfo.PointXY(iii).Y = CInt(itmv(1).Replace(")", ""))
-                        iii += 1
+                        xy = _nodev.InnerText.Split(","c)
+                        Cinfo.PointXY(pointIndex).X = CInt(xy(0).Replace("(", ""))
+                        Cinfo.PointXY(pointIndex).Y = CInt(xy(1).Replace(")", ""))
+                        pointIndex += 1
                     Next
 
                     Cinfo.CurveNode = _nodec

@@ -155,15 +155,12 @@ Module Mod_Define
     ''' </summary>
     Public Function Info(ByVal inftxt As info_Text) As String
         If Language = _Language.简体中文 Then
-
-            ' Converting the enum to Integer gives its ordinal. For example, 确定删除吗 is member 69
-            ' and returns "确定删除吗?".
-            Return info_Text_C(CType(inftxt, Integer))
+            Return info_Text_C(inftxt)
         ElseIf Language = _Language.繁体中文 Then
-            Return info_Text_TW(CType(inftxt, Integer))
+            Return info_Text_TW(inftxt)
 
         Else
-            Return info_Text_E(CType(inftxt, Integer))
+            Return info_Text_E(inftxt)
 
         End If
 

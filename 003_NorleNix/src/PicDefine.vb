@@ -1,4 +1,3 @@
-Imports System.Drawing.Bitmap
 Imports System.Drawing
 
 Public Class PicDefine

@@ -13,7 +13,7 @@ Public Class SharedFun
         Dim fo As Font
         Dim q As Short
         Dim s As String
-        Dim maxdropdownitems As Integer
+        Dim scrollBarWidth As Integer
         Dim max As Short
         ' The width starts from the current DropDownWidth, so it only ever grows.
         max = Com.DropDownWidth
@@ -22,11 +22,11 @@ Public Class SharedFun
         g = Com.CreateGraphics()
         ' The scroll-bar width is added only when there are more items than MaxDropDownItems,
         ' because only then is a scroll bar shown.
-        maxdropdownitems = IIf(Com.Items.Count > Com.MaxDropDownItems, SystemInformation.VerticalScrollBarWidth, 0)
+        scrollBarWidth = IIf(Com.Items.Count > Com.MaxDropDownItems, SystemInformation.VerticalScrollBarWidth, 0)
         Try
             For Each s In Com.Items
                 If Not s Is Nothing Then
-                    q = CShort(g.MeasureString(s.ToString.Trim, fo).Width + maxdropdownitems)
+                    q = CShort(g.MeasureString(s.ToString.Trim, fo).Width + scrollBarWidth)
                     If max < q Then max = q
                 End If
             Next
@@ -75,16 +75,14 @@ Public Class SharedFun
         ElseIf monitorValue = 32766 Then
             Return "####"
         Else
-            Dim dp As Integer = Point
-
-            If dp = 1 Then
+            If Point = 1 Then
                 ' Cint16 reads the register as signed, so raw 65526 with Point 1 gives "-1.0".
                 Return Format(SharedFun.Cint16(monitorValue) / 10, "0.0")
-            ElseIf dp = 2 Then
+            ElseIf Point = 2 Then
                 Return Format(SharedFun.Cint16(monitorValue) / 100, "0.00")
             Else
                 ' Any other Point, including the default -1, gives the signed whole number.
-                Return CInt(SharedFun.Cint16(monitorValue))
+                Return SharedFun.Cint16(monitorValue)
             End If
         End If
     End Function

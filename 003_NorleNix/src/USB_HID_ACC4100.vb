@@ -35,7 +35,7 @@ Public Module USB_HID_ACC4100
     ''' Set to True only on a match. Once set, ReadReport and WriteReport retry FindTheHid instead
     ''' of reporting failure.
     ''' </summary>
-    Dim DriveContion As Boolean
+    Dim DeviceWasFound As Boolean
 
 
     ''' <summary>
@@ -217,7 +217,7 @@ Public Module USB_HID_ACC4100
                 'Is it the desired device?
                 If (DeviceAttributes.VendorID = MyVendorID) And (DeviceAttributes.ProductID = MyProductID) Then
                     MyDeviceDetected = True
-                    DriveContion = True
+                    DeviceWasFound = True
                 Else
                     'If it's not a match, close the handle and continue.
                     MyDeviceDetected = False
@@ -349,17 +349,17 @@ Public Module USB_HID_ACC4100
         Dim InputReport() As Byte
         Dim readover As Boolean = False
 
-        If Not MyDeviceDetected And Not DriveContion Then
+        If Not MyDeviceDetected And Not DeviceWasFound Then
             FindTheHid()
-        ElseIf Not MyDeviceDetected And DriveContion Then
+        ElseIf Not MyDeviceDetected And DeviceWasFound Then
             MyDeviceDetected = FindTheHid()
         End If
 
 
-        If Not MyDeviceDetected And Not DriveContion Then
+        If Not MyDeviceDetected And Not DeviceWasFound Then
             MsgBox(Mod_Define.Info(Mod_Define.info_Text.通讯失败), MsgBoxStyle.Exclamation, Mod_Define.Info(Mod_Define.info_Text.错误))
         Else
-            If Not MyDeviceDetected And DriveContion Then
+            If Not MyDeviceDetected And DeviceWasFound Then
                 MyDeviceDetected = FindTheHid()
             End If
 
@@ -416,18 +416,18 @@ Public Module USB_HID_ACC4100
 
         Dim writeResult As Byte = 0
 
-        If Not MyDeviceDetected And Not DriveContion Then
+        If Not MyDeviceDetected And Not DeviceWasFound Then
             MyDeviceDetected = FindTheHid()
-        ElseIf Not MyDeviceDetected And DriveContion Then
+        ElseIf Not MyDeviceDetected And DeviceWasFound Then
             MyDeviceDetected = FindTheHid()
         End If
 
-        If Not MyDeviceDetected And Not DriveContion Then
+        If Not MyDeviceDetected And Not DeviceWasFound Then
             Return writeResult
 
         Else
 
-            If Not MyDeviceDetected And DriveContion Then
+            If Not MyDeviceDetected And DeviceWasFound Then
                 MyDeviceDetected = FindTheHid()
             End If
 
