@@ -1,10 +1,5 @@
 Option Strict Off
 Option Explicit On
-Imports VB = Microsoft.VisualBasic
-''' <summary>
-''' Module members are shared by the whole program, so every form reads and writes this one copy of
-''' the communication, configuration and display state.
-''' </summary>
 Module Define_HEM4100EX
 
     '   通信数据定义
@@ -19,19 +14,12 @@ Module Define_HEM4100EX
     ''' </summary>
     Public SoftLockPassword As UInt16 = 318
 
-    ''' <summary>
-    ''' Nothing until it is sized, as are JZDataBuf and EventRecord, so reading it before allocation
-    ''' throws.
-    ''' </summary>
     Public InData() As UInt16
     Public Tmr_Rxd_Flag As Boolean
 
     Public WorkNum As Byte
     Public ReadModdataCount As Integer   '读刷新寄存器指令的计数。轮流读3个寄存器组，每个寄存器组读完至少1秒
     Public JZDataBuf() As Long
-    ''' <summary>
-    ''' An upper bound of &amp;H5F gives 96 words, indexes 0 to 95.
-    ''' </summary>
     Public RealTimeData(&H5F) As UInt16
     Public BitData(18) As UInt16
     Public FlowUnit As Integer ' 运行时流量单位

@@ -151,11 +151,12 @@ Public Class Frm_GensState
                 ' The delay is shown only while RealTimeData(37) is 1 or 2.
                 If (RealTimeData(37) = 1) Or (RealTimeData(37) = 2) Then LblV_114.Text = RealTimeData(38) & "s" Else LblV_114.Text = "- - -"
 
-                ' Language 0 selects the _C tables, 2 the _TW tables and any other value the _E
-                ' tables. Every language lookup on this form follows this rule.
-                If Language = 0 Then
+                ' Simplified Chinese selects the _C tables, Traditional Chinese the _TW tables and
+                ' any other language the _E tables. Every language lookup on this form follows this
+                ' rule.
+                If Language = _Language.中文 Then
                     BypassStatus = BypassStatus_C
-                ElseIf Language = 2 Then
+                ElseIf Language = _Language.繁体 Then
                     BypassStatus = BypassStatus_TW
                 Else
                     BypassStatus = BypassStatus_E
@@ -269,9 +270,9 @@ Public Class Frm_GensState
     Private Function GetInputString(ByVal Index As Mod_Enum_HEM4100EX.Config_Input, ByVal MonitorStr As String, ByVal ID As Byte) As String
         Dim Value As String
 
-        If Language = 0 Then
+        If Language = _Language.中文 Then
             Value = Input_C(BigConfig_Input.ConfigList(Index).ModValue)
-        ElseIf Language = 2 Then
+        ElseIf Language = _Language.繁体 Then
             Value = Input_TW(BigConfig_Input.ConfigList(Index).ModValue)
         Else
             Value = Input_E(BigConfig_Input.ConfigList(Index).ModValue)
@@ -291,9 +292,9 @@ Public Class Frm_GensState
     Private Function GetOutputString(ByVal Index As Mod_Enum_HEM4100EX.Config_Output, ByVal ID As Byte) As String
         Dim Value As String
 
-        If Language = 0 Then
+        If Language = _Language.中文 Then
             Value = Output_C(BigConfig_Output.ConfigList(Index).ModValue)
-        ElseIf Language = 2 Then
+        ElseIf Language = _Language.繁体 Then
             Value = Output_TW(BigConfig_Output.ConfigList(Index).ModValue)
         Else
             Value = Output_E(BigConfig_Output.ConfigList(Index).ModValue)
@@ -549,9 +550,9 @@ Public Class Frm_GensState
     End Sub
     Private Sub SetTip(ByRef pic As PictureBox, ByVal str_C As String, ByVal str_TW As String, ByVal str_E As String)
 
-        If Language = 0 Then
+        If Language = _Language.中文 Then
             ToolTip1.SetToolTip(pic, str_C)
-        ElseIf Language = 2 Then
+        ElseIf Language = _Language.繁体 Then
             ToolTip1.SetToolTip(pic, str_TW)
         Else
             ToolTip1.SetToolTip(pic, str_E)
@@ -611,7 +612,7 @@ Public Class Frm_GensState
     ''' afterwards as defaults, so this must run first.
     ''' </summary>
     Private Sub Linguister()
-        If Language = 0 Then
+        If Language = _Language.中文 Then
             GroupBox1.Text = "传感器信息"
             LblC_11.Text = "背压压力"
             LblC_12.Text = "入口温度"
@@ -656,7 +657,7 @@ Public Class Frm_GensState
 
             Lbl_Alarm4.Text = "警  告"
             BypassStatus = BypassStatus_C
-        ElseIf Language = 2 Then
+        ElseIf Language = _Language.繁体 Then
             GroupBox1.Text = "感測器資訊"
             LblC_11.Text = "背壓壓力"
             LblC_12.Text = "入口溫度"
@@ -771,9 +772,9 @@ Public Class Frm_GensState
     Dim UseStr_E() As String = {"High Press.Alarm", "AUX. Sensor1 Open", "AUX. Sensor2 Open", "AUX. Sensor3 Open", "AUX. Sensor4 Open", "Sensor K1 Open", "Sensor K2 Open"}
 
     Private Function GetStr(ByVal _UseStr As UseStr) As String
-        If Language = 0 Then
+        If Language = _Language.中文 Then
             Return UseStr_C(_UseStr)
-        ElseIf Language = 2 Then
+        ElseIf Language = _Language.繁体 Then
             Return UseStr_TW(_UseStr)
         Else
             Return UseStr_E(_UseStr)

@@ -99,9 +99,6 @@ Module RWWords_HEM4100EX
         string_Conversion_B = Trim(TmpStr)
     End Function
 
-    Public Function hasNewWord() As Boolean
-    End Function
-
     ''' <summary>
     ''' Each name is registered with WriteZiKu before string_Conversion_A encodes it, because the
     ''' encoder can only index characters already in the tables.
@@ -281,24 +278,20 @@ Module RWWords_HEM4100EX
     '******字库操作
     Public Function ReadWriteZiKu(ByVal Addr As Byte, ByVal FunNum As Byte, ByVal StartAddr As ULong, ByVal DataLeng As UShort, Optional ByVal ByteNum As String = "0", Optional startProgressBar As Integer = -1, Optional endProgressBar As Integer = -1) As Boolean
         ' DataLeng and DataPointer count hex characters of ByteNum, two per byte. Each frame
-        ' carries TrueNumLong characters: 104 (52 bytes) over USB, 52 (26 bytes) over serial.
+        ' carries FrameLength characters: 104 (52 bytes) over USB, 52 (26 bytes) over serial.
         Dim i, DataNum, DataPointer As UShort
-        Dim TrueNumLong As UShort
+        Dim FrameLength As UShort
         Dim ErrFlag As Boolean
-        Dim TimeOver As Byte
-        Dim Timeoutlenth As Byte
         Dim ChxStartAddr As UShort
         Dim LoopTimes As UShort
         Dim ProgressNum As Short
         Dim DataByte() As Byte
 
         debugPrint("#######" & "字库操作")
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString &
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") &
                        "ReadWriteZiKu" & "功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & DataLeng & "内容" & ByteNum)
         ReDim DataByte(0)
         DataPointer = 0
-        TimeOver = 3
-        Timeoutlenth = 3
         ChxStartAddr = 0
         LoopTimes = DataLeng
         ' Any runtime error jumps to LocalErr with ErrFlag False, so the function returns False
@@ -306,15 +299,15 @@ Module RWWords_HEM4100EX
         On Error GoTo LocalErr
         Com_Hold = True
         If ComStyle = _ComType.SelectUSB Then
-            TrueNumLong = 104
+            FrameLength = 104
         Else
-            TrueNumLong = 52
+            FrameLength = 52
         End If
 
         If startProgressBar <> -1 Then
             ' The number of frames, used to step the progress bar; 300 characters over USB gives
             ' 3.
-            ProgressNum = IIf(DataLeng <= TrueNumLong, 1, Math.Ceiling(DataLeng / TrueNumLong))
+            ProgressNum = IIf(DataLeng <= FrameLength, 1, Math.Ceiling(DataLeng / FrameLength))
         End If
 
         Do
@@ -327,8 +320,8 @@ Module RWWords_HEM4100EX
                 YzCode += 1
                 Addr = YzCode
             End If
-            If DataLeng > TrueNumLong Then
-                DataNum = TrueNumLong
+            If DataLeng > FrameLength Then
+                DataNum = FrameLength
             Else
                 DataNum = DataLeng
             End If
@@ -388,12 +381,12 @@ Module RWWords_HEM4100EX
                 DataByte(7 + CInt(DataNum / 2)) = CRCL
                 DataByte(8 + CInt(DataNum / 2)) = CRCH
             End If
-            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString &
+            debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") &
                        "ReadWriteZiKu" & IIf(USB_Com, "USB", "COM") & "发送数据" & vbTab & ByteArray2HexString(DataByte))
 
             If ComStyle = _ComType.SelectUSB Then
                 If WriteReport(DataByte) = 0 Then
-                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString &
+                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") &
                        "ReadWriteZiKuUSB" & "发送数据失败")
                     GoTo LocalErr
                 End If
@@ -440,22 +433,22 @@ Module RWWords_HEM4100EX
                     COM.Read(DataByte, 0, DataByte.Length)
                     COM.DiscardInBuffer()
                 Else
-                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString &
+                    debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") &
                    "数据失败Com口没有回数据")
                     GoTo LocalErr
                 End If
-                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString &
+                debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") &
                "ReadWriteZiKu" & "收到数据" & vbTab & ByteArray2HexString(DataByte))
             End If
 
             If startProgressBar <> -1 Then
                 ' Moves the bar in equal steps per frame; a range of 10 to 40 over 3 frames gives
                 ' 20, 30, 40.
-                ProgressBar.Value = startProgressBar + Math.Floor(((DataPointer \ TrueNumLong) + 1) * (endProgressBar - startProgressBar) / ProgressNum)
+                ProgressBar.Value = startProgressBar + Math.Floor(((DataPointer \ FrameLength) + 1) * (endProgressBar - startProgressBar) / ProgressNum)
             End If
-            If DataLeng > TrueNumLong Then
-                DataPointer = DataPointer + TrueNumLong
-                DataLeng = DataLeng - TrueNumLong
+            If DataLeng > FrameLength Then
+                DataPointer = DataPointer + FrameLength
+                DataLeng = DataLeng - FrameLength
             Else
                 Exit Do
             End If
@@ -544,10 +537,10 @@ LocalErr:
     Public Sub WriteUcode(Optional startProgressBar As Integer = -1, Optional endProgressBar As Integer = -1)
         Dim StartAddrOffset As UShort
 
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "StrWordWriteUcode: " & ZK.StrWord.Length & vbTab & ZK.StrWord)
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "LabelStrWordWriteUcode: " & ZK.LabelStrWord.Length & vbTab & ZK.LabelStrWord)
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "OtherStrWordWriteUcode: " & ZK.OtherStrWord.Length & vbTab & ZK.OtherStrWord)
-        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "OtherStrAscWriteUcode: " & ZK.OtherStrAsc.Length & vbTab & ZK.OtherStrAsc)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "StrWordWriteUcode: " & ZK.StrWord.Length & vbTab & ZK.StrWord)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "LabelStrWordWriteUcode: " & ZK.LabelStrWord.Length & vbTab & ZK.LabelStrWord)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "OtherStrWordWriteUcode: " & ZK.OtherStrWord.Length & vbTab & ZK.OtherStrWord)
+        debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "OtherStrAscWriteUcode: " & ZK.OtherStrAsc.Length & vbTab & ZK.OtherStrAsc)
 
         ' Three counts, each four hex digits with the high byte first, are written at &H4E20 + 2;
         ' five OtherStrWord characters give "0005". They take six bytes, so the code table starts
@@ -631,22 +624,15 @@ LocalErr:
         Dim FileLength As Long
         Dim zkArray() As Byte
         Dim zkData As Byte()
-        Dim zk3 As Byte()
+        Dim glyph As Byte()
         Dim str As String
-        Dim str3() As String
-        Dim StrAscii() As String
         Dim ZkNum As Int32
         Dim ZKStart2 As UInteger
-        Dim Ukl, Ukh As Byte
         Dim KMode As Boolean
         Dim sb As StringBuilder = New StringBuilder
-        ReDim str3(47)
-        ReDim StrAscii(47)
         ReDim zkData(23)
         ZkNum = 0
         KMode = False
-        Ukl = ((StrUcode And &HFF00) / 256) And &HFF
-        Ukh = (StrUcode) And &HFF
         If StrUcode < &H3000 Then
             Return "000000000000000000000000000000000000000000000000"
         End If
@@ -678,7 +664,7 @@ LocalErr:
             Return "000000000000000000000000000000000000000000000000"
         End If
         '数组赋值
-        ReDim zk3(23)
+        ReDim glyph(23)
         ZkNum = 0
         Do
             zkData(ZkNum) = zkArray(ZKStart2 + ZkNum)
@@ -701,48 +687,48 @@ LocalErr:
             ' bytes 10, 8, ..., 0, shifted up two places, so byte 10's bit lands in bit 7 and byte
             ' 0's in bit 2.
             For i = 0 To 7
-                zk3(i) = 0
+                glyph(i) = 0
                 Dim j As Int32
                 For j = 0 To 5
-                    zk3(i) = zk3(i) * 2 + ((zkData((5 - j) * 2)) And (2 ^ (7 - i))) / (2 ^ (7 - i))
+                    glyph(i) = glyph(i) * 2 + ((zkData((5 - j) * 2)) And (2 ^ (7 - i))) / (2 ^ (7 - i))
                 Next
-                zk3(i) = zk3(i) * 4
+                glyph(i) = glyph(i) * 4
             Next
             ' Bytes 8 to 11 take bits 7 to 4 of odd source bytes 11 down to 1, placed the same
             ' way.
             For i = 8 To 11
-                zk3(i) = 0
+                glyph(i) = 0
                 Dim j As Int32
                 For j = 0 To 5
-                    zk3(i) = zk3(i) * 2 + ((zkData((5 - j) * 2 + 1)) And (2 ^ (15 - i))) / (2 ^ (15 - i))
+                    glyph(i) = glyph(i) * 2 + ((zkData((5 - j) * 2 + 1)) And (2 ^ (15 - i))) / (2 ^ (15 - i))
                 Next
-                zk3(i) = zk3(i) * 4
+                glyph(i) = glyph(i) * 4
             Next
             ' Bytes 12 to 19 take bit 19 - i from source bytes 22, 20, ..., 12 with no shift,
             ' filling bits 5 to 0.
             For i = 12 To 19
-                zk3(i) = 0
+                glyph(i) = 0
                 Dim j As Int32
                 For j = 0 To 5
-                    zk3(i) = zk3(i) * 2 + ((zkData((3 - j) * 2 + 16)) And (2 ^ (19 - i))) / (2 ^ (19 - i))
+                    glyph(i) = glyph(i) * 2 + ((zkData((3 - j) * 2 + 16)) And (2 ^ (19 - i))) / (2 ^ (19 - i))
                 Next
             Next
             ' Bytes 20 to 23 take bits 7 to 4 of source bytes 23, 21, ..., 13, also in bits 5 to
             ' 0.
             For i = 20 To 23
-                zk3(i) = 0
+                glyph(i) = 0
                 Dim j As Int32
                 For j = 0 To 5
-                    zk3(i) = zk3(i) * 2 + ((zkData((3 - j) * 2 + 17)) And (2 ^ (27 - i))) / (2 ^ (27 - i))
+                    glyph(i) = glyph(i) * 2 + ((zkData((3 - j) * 2 + 17)) And (2 ^ (27 - i))) / (2 ^ (27 - i))
                 Next
             Next
 
             i = 0
             Do
-                If (Len(Hex(zk3(i))) = 1) Then
-                    sb.Append("0" & Hex(zk3(i)))
-                ElseIf (Len(Hex(zk3(i))) = 2) Then
-                    sb.Append(Hex(zk3(i)))
+                If (Len(Hex(glyph(i))) = 1) Then
+                    sb.Append("0" & Hex(glyph(i)))
+                ElseIf (Len(Hex(glyph(i))) = 2) Then
+                    sb.Append(Hex(glyph(i)))
                 End If
                 i = i + 1
             Loop Until i > 23

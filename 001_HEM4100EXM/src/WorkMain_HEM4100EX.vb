@@ -309,7 +309,7 @@ Module WorkMain_HEM4100EX
                     Case ReadPWResult.通讯失败
                         ComCmd.WConfig = False
                         MsgBox(Info(写入数据失败), MsgBoxStyle.Information, Info(提示))
-                        debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "写配置失败", False)
+                        debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "写配置失败", False)
                         Exit Sub
                     Case ReadPWResult.密码错误
                         ComCmd.WConfig = False
@@ -586,7 +586,7 @@ Module WorkMain_HEM4100EX
                 If ComCmd.WriteClearFlash = False Then
                     Exit Select
                 End If
-                debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "########################################################################ClrFlashZK()", False)
+                debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "########################################################################ClrFlashZK()", False)
                 ClrFlashZK()
                 ComCmd.WriteClearFlash = False
             Case 11
@@ -598,7 +598,7 @@ Module WorkMain_HEM4100EX
                 If ComCmd.WriteClearFlash = True Then
                     Exit Select
                 End If
-                debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "########################################################################WriteFlashZK()", False)
+                debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "########################################################################WriteFlashZK()", False)
                 WriteFlashZK(0, 30)
 
                 ' A failed character write resets the cycle and drops any pending WConfig.
@@ -608,7 +608,7 @@ Module WorkMain_HEM4100EX
                     ZK.WriteZiKuFlag = False
                     WorkNum = 0
                 Else
-                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "########################################################################WriteUcode()", False)
+                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "########################################################################WriteUcode()", False)
                     WriteUcode(30, 40)
                     ComCmd.WriteChars = False
                     ZK.WriteZiKuFlag = False
@@ -624,7 +624,7 @@ Module WorkMain_HEM4100EX
                 If ComCmd.WriteLangString = False Then
                     Exit Select
                 End If
-                debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "########################################################################WriteFlashString()  WriteClearFlash :" & ComCmd.WriteClearFlash & "   WriteChars :" & ComCmd.WriteChars & "   WriteLangString :" & ComCmd.WriteLangString, False)
+                debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "########################################################################WriteFlashString()  WriteClearFlash :" & ComCmd.WriteClearFlash & "   WriteChars :" & ComCmd.WriteChars & "   WriteLangString :" & ComCmd.WriteLangString, False)
                 WriteFlashString(40, 80)
                 ComCmd.WriteLangString = False
 
@@ -634,7 +634,7 @@ Module WorkMain_HEM4100EX
                 End If
                 ComCmd.ReadUcode = False
                 If ComCmd.ClearLabelStrWord = True Then
-                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "读扩展UCODE  清除用户Unicode计数", False)
+                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "读扩展UCODE  清除用户Unicode计数", False)
                     ' Register 20002 is the same place the count read below returns as InData(2)
                     ' and InData(3), the OASC and Label counts. Writing it first means the count
                     ' read sees the result.
@@ -696,10 +696,10 @@ Module WorkMain_HEM4100EX
                         ZK.LabelStrWord = ZK.LabelStrWord & ChrW(CInt("&h" & addstr))
                     Next
 
-                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "StrWord读扩展UCODE: " & ZK.StrWord.Length & Chr(9) & ZK.StrWord, False)
-                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "OtherStrWord读扩展UCODE: " & ZK.OtherStrWord.Length & Chr(9) & ZK.OtherStrWord, False)
-                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "OtherStrAsc读扩展UCODE: " & ZK.OtherStrAsc.Length & Chr(9) & ZK.OtherStrAsc, False)
-                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString & "LabelStrWord读扩展UCODE: " & ZK.LabelStrWord.Length & Chr(9) & ZK.LabelStrWord, False)
+                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "StrWord读扩展UCODE: " & ZK.StrWord.Length & Chr(9) & ZK.StrWord, False)
+                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "OtherStrWord读扩展UCODE: " & ZK.OtherStrWord.Length & Chr(9) & ZK.OtherStrWord, False)
+                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "OtherStrAsc读扩展UCODE: " & ZK.OtherStrAsc.Length & Chr(9) & ZK.OtherStrAsc, False)
+                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "LabelStrWord读扩展UCODE: " & ZK.LabelStrWord.Length & Chr(9) & ZK.LabelStrWord, False)
                     ComCmd.ReadUcode = False
                 
                     

@@ -326,7 +326,7 @@ Module WorkMain_ACC4100
                         Case Common_ACC4100.ReadPWResult.通讯失败
                             STDLLCOMMON.ComCmd.WConfig = False
                             MsgBox(Common_ACC4100.Info(ParaSet_ACC4100.info_Text.写入数据失败), MsgBoxStyle.Information, Common_ACC4100.Info(ParaSet_ACC4100.info_Text.提示))
-                            STDLLCOMMON.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() + "写配置失败", False)
+                            STDLLCOMMON.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "写配置失败", False)
                             Exit Sub
                         Case Common_ACC4100.ReadPWResult.密码错误
                             STDLLCOMMON.ComCmd.WConfig = False
@@ -694,7 +694,7 @@ Module WorkMain_ACC4100
                     ' leads to case 1, which sets ReadUcode again and comes back here.
                     STDLLCOMMON.ComCmd.ReadUcode = False
                     If (STDLLCOMMON.ComCmd.ClearLabelStrWord = True) Then
-                        STDLLCOMMON.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() + "读扩展UCODE  清除用户Unicode计数", False)
+                        STDLLCOMMON.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "读扩展UCODE  清除用户Unicode计数", False)
                         ' This write is sent before the counts at 20000 are read, so the read
                         ' below already reflects it.
                         RWWords_ACC4100.ReadWriteZiKu(0, 10, 20002, 6 * 2, "000000000000")
@@ -761,10 +761,10 @@ Module WorkMain_ACC4100
                             Define_ACC4100.ZK.LabelStrWord = Define_ACC4100.ZK.LabelStrWord + ChrW(CInt("&h" + strtmp))
                         Next n
 
-                        STDLLCOMMON.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() + "StrWord读扩展UCODE: " & Define_ACC4100.ZK.StrWord.Length & vbTab & Define_ACC4100.ZK.StrWord, False)
-                        STDLLCOMMON.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() + "OtherStrWord读扩展UCODE: " & Define_ACC4100.ZK.OtherStrWord.Length & vbTab & Define_ACC4100.ZK.OtherStrWord, False)
-                        STDLLCOMMON.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() + "OtherStrAsc读扩展UCODE: " & Define_ACC4100.ZK.OtherStrAsc.Length & vbTab & Define_ACC4100.ZK.OtherStrAsc, False)
-                        STDLLCOMMON.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff").ToString() + "LabelStrWord读扩展UCODE: " & Define_ACC4100.ZK.LabelStrWord.Length & vbTab & Define_ACC4100.ZK.LabelStrWord, False)
+                        STDLLCOMMON.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "StrWord读扩展UCODE: " & Define_ACC4100.ZK.StrWord.Length & vbTab & Define_ACC4100.ZK.StrWord, False)
+                        STDLLCOMMON.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "OtherStrWord读扩展UCODE: " & Define_ACC4100.ZK.OtherStrWord.Length & vbTab & Define_ACC4100.ZK.OtherStrWord, False)
+                        STDLLCOMMON.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "OtherStrAsc读扩展UCODE: " & Define_ACC4100.ZK.OtherStrAsc.Length & vbTab & Define_ACC4100.ZK.OtherStrAsc, False)
+                        STDLLCOMMON.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "LabelStrWord读扩展UCODE: " & Define_ACC4100.ZK.LabelStrWord.Length & vbTab & Define_ACC4100.ZK.LabelStrWord, False)
 
 
                         STDLLCOMMON.ComCmd.ReadUcode = False
