@@ -19,7 +19,6 @@ Public Class Frm_GensState
     Dim FlowUnit As UInt16
     Private Capacity As Integer
 
-    Private pictureBoxs() As PictureBox
     Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' The timer is stopped for the whole tick so a slow update cannot overlap the next one.
         ' The Finally block turns it back on along every path, including the Exit Sub statements
@@ -86,9 +85,7 @@ Public Class Frm_GensState
                             PressUnit = "psi"
                     End Select
 
-                    ' Dividing by 1.0 makes a floating-point value, which the "0" format prints as
-                    ' a whole number.
-                    LblV_11.Text = Format(RealTimeData(5) / 1.0, "0") & PressUnit
+                    LblV_11.Text = Format(RealTimeData(5), "0") & PressUnit
 
                 End If
                 If RealTimeData(3) = &H7FFF Then
@@ -179,11 +176,6 @@ Public Class Frm_GensState
                     Format(RealTimeData(70) Mod 100, "00")
 
                 '***************************************************
-                Dim Alarm1() As String = New String(20) {}
-                Dim Alarm2() As String = New String(20) {}
-                Dim Alarm3() As String = New String(20) {}
-                Dim Alarm4() As String = New String(20) {}
-                Dim Alarm5() As String = New String(20) {}
                 Dim MonitorAlarmList As List(Of String) = New List(Of String)
 
                 If BitDataN(BitData(1), 1) Then MonitorAlarmList.Add(GetStr(UseStr.背压压力高报警))
@@ -281,9 +273,8 @@ Public Class Frm_GensState
         ' front. An entry shorter than three characters gives a negative length, and Mid throws.
         Value = ID & "  " & Mid(Value, 4, Value.Length - 3)
 
-        ' 0 + Index is the same entry as Index. Every caller passes an empty MonitorStr, so the
-        ' table text is returned in both branches.
-        If BigConfig_Input.ConfigList(0 + Index).ModValue = 0 Then
+        ' Every caller passes an empty MonitorStr, so the table text is returned in both branches.
+        If BigConfig_Input.ConfigList(Index).ModValue = 0 Then
             Return IIf(Trim(MonitorStr) = "", Value, ID & "  " & MonitorStr)
         Else
             Return Value
@@ -367,10 +358,10 @@ Public Class Frm_GensState
     ''' </summary>
     Private Sub InitView()
         '//////////////////////////////////////////////
-        PictureBox_LED_Manual.Image = IIf(False, My.Resources.Led_Q_red, My.Resources.Led_Q_gray)
-        PictureBox_LED_Auto.Image = IIf(False, My.Resources.Led_Q_red, My.Resources.Led_Q_gray)
-        PictureBox_LED_Close.Image = IIf(False, My.Resources.Led_Q_red, My.Resources.Led_Q_gray)
-        PictureBox_LED_Open.Image = IIf(False, My.Resources.Led_Q_red, My.Resources.Led_Q_gray)
+        PictureBox_LED_Manual.Image = My.Resources.Led_Q_gray
+        PictureBox_LED_Auto.Image = My.Resources.Led_Q_gray
+        PictureBox_LED_Close.Image = My.Resources.Led_Q_gray
+        PictureBox_LED_Open.Image = My.Resources.Led_Q_gray
 
         PictureBox1.Image = My.Resources.Green_Ulight
 
@@ -437,7 +428,6 @@ Public Class Frm_GensState
         ReadModdataCount = -1
 
         Linguister()
-        pictureBoxs = New PictureBox() {Pic_Output1, Pic_Output2, Pic_Output3, Pic_Output4, Pic_Output5}
 
         ' Each click overlay is moved inside the picture box that shows its icon, so its
         ' Transparent back colour blends with that icon. The Location set below is relative to the
@@ -516,7 +506,7 @@ Public Class Frm_GensState
             Exit Sub
         End Try
     End Sub
-    Private Sub PictureBox10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub PictureBox_Auto_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
        PictureBox_Auto.Click, PictureBox_Manual.Click, PictureBox_Reset.Click, _
        PictureBox_Load.Click, PictureBox_Unload.Click
         Dim pic As PictureBox
@@ -539,7 +529,7 @@ Public Class Frm_GensState
         End Select
     End Sub
 
-    Private Sub PictureBox10_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+    Private Sub PictureBox_Auto_MouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
         PictureBox_Auto.MouseDown, PictureBox_Manual.MouseDown, PictureBox_Reset.MouseDown, _
         PictureBox_Load.MouseDown, PictureBox_Unload.MouseDown
         Dim pic As PictureBox
@@ -559,7 +549,7 @@ Public Class Frm_GensState
         End If
 
     End Sub
-    Private Sub PictureBox10_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub PictureBox_Auto_MouseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         PictureBox_Auto.MouseEnter, PictureBox_Manual.MouseEnter, PictureBox_Reset.MouseEnter, _
         PictureBox_Load.MouseEnter, PictureBox_Unload.MouseEnter
         Dim pic As PictureBox
@@ -581,7 +571,7 @@ Public Class Frm_GensState
         End Select
 
     End Sub
-    Private Sub PictureBox10_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub PictureBox_Auto_MouseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
         PictureBox_Auto.MouseLeave, PictureBox_Manual.MouseLeave, PictureBox_Reset.MouseLeave, _
         PictureBox_Load.MouseLeave, PictureBox_Unload.MouseLeave
         Dim pic As PictureBox
@@ -589,7 +579,7 @@ Public Class Frm_GensState
         pic = CType(sender, PictureBox)
         pic.BackColor = Color.Transparent
     End Sub
-    Private Sub PictureBox10_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
+    Private Sub PictureBox_Auto_MouseUp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles _
        PictureBox_Auto.MouseUp, PictureBox_Manual.MouseUp, PictureBox_Reset.MouseUp, _
        PictureBox_Load.MouseUp, PictureBox_Unload.MouseUp
         Dim pic As PictureBox
