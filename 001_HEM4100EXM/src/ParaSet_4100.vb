@@ -58,7 +58,7 @@ Public Class BigConfig
   End Sub
   Public Function ReadConfig() As Boolean
     If ConfigList Is Nothing Then Return False
-    If Common_HEM4100EX.ReadWriteData(ModAddr, 3, Addr, ConfigList.Count, 0) Then
+    If Common_HEM4100EX.ReadWriteData(ModAddr, Enum_Modbus_FunCode.ReadHoldingRegisters, Addr, ConfigList.Count, 0) Then
       For i As Integer = 0 To ConfigList.Count - 1
         ConfigList(i).IndataValue = Define_HEM4100EX.InData(i)
         ' Both values take the device data, so after a read nothing is pending to write.
@@ -73,7 +73,7 @@ Public Class BigConfig
   Public Function ReadModValue() As Boolean
     Dim prompt As String = ""
     If ConfigList Is Nothing Then Return False
-    If Common_HEM4100EX.ReadWriteData(ModAddr, 3, Addr, ConfigList.Count, 0) Then
+    If Common_HEM4100EX.ReadWriteData(ModAddr, Enum_Modbus_FunCode.ReadHoldingRegisters, Addr, ConfigList.Count, 0) Then
       For i As Integer = 0 To ConfigList.Count - 1
         ' Only the device copy is refreshed; pending edits in IndataValue are kept.
         ConfigList(i).ModValue = Define_HEM4100EX.InData(i)
@@ -99,7 +99,7 @@ Public Class BigConfig
         End If
         debugPrint("写入参数地址" & CStr(ConfigList(i).Address) & vbTab & "新值是" & CStr(ConfigList(i).IndataValue) & vbTab & "旧值是" & CStr(ConfigList(i).ModValue), False)
         If CancelFlag = False Then
-          If Not Common_HEM4100EX.ReadWriteData(0, 6, ConfigList(i).Address, ConfigList.Item(i).IndataValue, 0) Then
+          If Not Common_HEM4100EX.ReadWriteData(0, Enum_Modbus_FunCode.WriteSingleHoldingRegister, ConfigList(i).Address, ConfigList.Item(i).IndataValue, 0) Then
             If MsgBox(Common_HEM4100EX.Info(ParaSet_HEM4100EX.info_Text.写入数据失败), vbExclamation + vbRetryCancel) = MsgBoxResult.Retry Then
               ' Stepping back one makes the loop's Next retry the same register.
               i = i - 1 : Continue For

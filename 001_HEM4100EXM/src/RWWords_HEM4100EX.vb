@@ -548,7 +548,7 @@ LocalErr:
         ZK.ByteNum = Mid(Hex(Len(ZK.OtherStrWord) + &H10000), 2, 4) & Mid(Hex(Len(ZK.OtherStrAsc) + &H10000), 2, 4) & Mid(Hex(Len(ZK.LabelStrWord) + &H10000), 2, 4)
         If ZK.WStrWordUcodeFlag = True Then
             StartAddrOffset = 2
-            ReadWriteData(0, 6, ZK.ChineseUcode_Addr, Len(ZK.StrWord), 0, -1, 100)
+            ReadWriteData(0, Enum_Modbus_FunCode.WriteSingleHoldingRegister, ZK.ChineseUcode_Addr, Len(ZK.StrWord), 0, -1, 100)
         Else
             StartAddrOffset = 2
         End If
@@ -587,16 +587,16 @@ LocalErr:
         ZK.ByteNum = ZK.MenuString
         ' The menu area gets function 9 with lengths 0 and 1 before MenuString is written. A
         ' failure in either call stops before any data is sent.
-        If ReadWriteZiKu(ModAddr, &H9, &H800C000, &H0) = False Then
+        If ReadWriteZiKu(ModAddr, &H9, ZK.MainotherString_Addr, &H0) = False Then
             WorkNum = 0
             Exit Sub
         End If
-        If ReadWriteZiKu(ModAddr, &H9, &H800C000, &H1) = False Then
+        If ReadWriteZiKu(ModAddr, &H9, ZK.MainotherString_Addr, &H1) = False Then
             WorkNum = 0
             Exit Sub
         End If
         ProgressBar.Value = 50
-        If ReadWriteZiKu(ModAddr, &HA, &H800C000, Len(ZK.ByteNum), ZK.ByteNum, startProgressBar, endProgressBar) = False Then
+        If ReadWriteZiKu(ModAddr, &HA, ZK.MainotherString_Addr, Len(ZK.ByteNum), ZK.ByteNum, startProgressBar, endProgressBar) = False Then
             MsgBox(Info(ParaSet_HEM4100EX.info_Text.写入数据失败), vbInformation, ModName)
             WorkNum = 0
             Exit Sub

@@ -67,14 +67,14 @@ Module WorkMain_HEM4100EX
             Case 2       ''遥信数据、实时测量数据、机组加载和卸载时间
                 Dim CNum As Integer
                 '*************显示遥控开关量*************   
-                If ReadWriteData(ModAddr, 3, 0, 19, 0, -1, 100) = False Then  ''8000 遥信状态字
+                If ReadWriteData(ModAddr, Enum_Modbus_FunCode.ReadHoldingRegisters, 0, 19, 0, -1, 100) = False Then  ''8000 遥信状态字
                     ' A failed read leads to the Case 1 reset on the next tick.
                     WorkNum = 0
                 Else
                     For CNum = 0 To 18
                         BitData(CNum) = InData(CNum)
                     Next
-                    If ReadWriteData(ModAddr, 3, JianKongAddr, 96, 0, -1, 100) = False Then  ''读取搜集数据
+                    If ReadWriteData(ModAddr, Enum_Modbus_FunCode.ReadHoldingRegisters, JianKongAddr, 96, 0, -1, 100) = False Then  ''读取搜集数据
                         WorkNum = 0
                     Else
                         For CNum = 0 To 95
@@ -94,7 +94,7 @@ Module WorkMain_HEM4100EX
                         End If
                    
                         If ComCmd.ReadJZData = True Then
-                            If ReadWriteData(ModAddr, 3, CompanyJZAddr, 20, 0, -1, 100) = False Then
+                            If ReadWriteData(ModAddr, Enum_Modbus_FunCode.ReadHoldingRegisters, CompanyJZAddr, 20, 0, -1, 100) = False Then
                                 WorkNum = 0
                                 Exit Sub
                             Else
@@ -570,7 +570,7 @@ Module WorkMain_HEM4100EX
                             If JZDataBuf(i) = &HFFFFL And JZFFFFEnable = False Then
 
                             Else
-                                If ReadWriteData(ModAddr, 6, (ComCmd.WriteJZData And &HFFFF&) + i, JZDataBuf(i), 0, -1, 100) = False Then
+                                If ReadWriteData(ModAddr, Enum_Modbus_FunCode.WriteSingleHoldingRegister, (ComCmd.WriteJZData And &HFFFF&) + i, JZDataBuf(i), 0, -1, 100) = False Then
                                     WorkNum = 0
                                     JZFFFFEnable = False
                                     ComCmd.WriteJZData = 0
@@ -638,11 +638,11 @@ Module WorkMain_HEM4100EX
                     ' Register 20002 is the same place the count read below returns as InData(2)
                     ' and InData(3), the OASC and Label counts. Writing it first means the count
                     ' read sees the result.
-                    ReadWriteZiKu(ModAddr, 10, 20002, 12, "000000000000", -1, -1)
+                    ReadWriteZiKu(ModAddr, 10, ZK.ChineseUcode_Addr + 2, 12, "000000000000", -1, -1)
                 End If
                 ComCmd.ClearLabelStrWord = False
 
-                If ReadWriteData(ModAddr, 3, 20000, 4, 0, -1, 100) = False Then
+                If ReadWriteData(ModAddr, Enum_Modbus_FunCode.ReadHoldingRegisters, ZK.ChineseUcode_Addr, 4, 0, -1, 100) = False Then
                     WorkNum = 0
                     Exit Select
                 End If
@@ -655,7 +655,7 @@ Module WorkMain_HEM4100EX
                     ZK.ZK_Num_OHZ = InData(1)
                     ZK.ZK_Num_OASC = InData(2)
                     ZK.ZK_Num_Label = InData(3)
-                    If ReadWriteData(ModAddr, 3, 20004, ZK.ZK_Num_HZ + ZK.ZK_Num_OHZ + ZK.ZK_Num_OASC + ZK.ZK_Num_Label, 0, -1, 100) = False Then
+                    If ReadWriteData(ModAddr, Enum_Modbus_FunCode.ReadHoldingRegisters, ZK.ChineseUcode_Addr + 4, ZK.ZK_Num_HZ + ZK.ZK_Num_OHZ + ZK.ZK_Num_OASC + ZK.ZK_Num_Label, 0, -1, 100) = False Then
                         '又来一个指令，读取所有中英文字库
                         WorkNum = 0
                         Exit Select

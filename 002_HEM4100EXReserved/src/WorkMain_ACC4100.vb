@@ -697,7 +697,7 @@ Module WorkMain_ACC4100
                         STDLLCOMMON.debugPrint(Format(Now, "yyyy-MM-dd HH:mm:ss.fff") + "读扩展UCODE  清除用户Unicode计数", False)
                         ' This write is sent before the counts at 20000 are read, so the read
                         ' below already reflects it.
-                        RWWords_ACC4100.ReadWriteZiKu(0, 10, 20002, 6 * 2, "000000000000")
+                        RWWords_ACC4100.ReadWriteZiKu(0, 10, Define_ACC4100.ZK.ChineseUcode_Addr + 2, 6 * 2, "000000000000")
 
                     End If
                     STDLLCOMMON.ComCmd.ClearLabelStrWord = False
@@ -705,7 +705,7 @@ Module WorkMain_ACC4100
                     '读总数
 
                     Dim addr As Byte = STDLLCOMMON.ModAddr
-                    If Not ReadWriteData(addr, 3, CUShort(20000), CUShort(2 * 2), 0) Then
+                    If Not ReadWriteData(addr, 3, Define_ACC4100.ZK.ChineseUcode_Addr, 2 * 2, 0) Then
 
                         Define_ACC4100.WorkNum = 0
                         Exit Sub
@@ -724,7 +724,7 @@ Module WorkMain_ACC4100
                         ' Label, and each loop below skips the sum of the earlier counts. For
                         ' example, counts 5, 2, 3, 1 read 11 registers, and the Label entry is
                         ' InData(10).
-                        If Not ReadWriteData(addr, 3, CUShort(20004), CUShort(Define_ACC4100.ZK.ZK_Num_HZ + Define_ACC4100.ZK.ZK_Num_OHZ + Define_ACC4100.ZK.ZK_Num_OASC + Define_ACC4100.ZK.ZK_Num_Label), 0) Then
+                        If Not ReadWriteData(addr, 3, Define_ACC4100.ZK.ChineseUcode_Addr + 4, CUShort(Define_ACC4100.ZK.ZK_Num_HZ + Define_ACC4100.ZK.ZK_Num_OHZ + Define_ACC4100.ZK.ZK_Num_OASC + Define_ACC4100.ZK.ZK_Num_Label), 0) Then
 
                             Define_ACC4100.WorkNum = 0
                             Exit Sub
