@@ -71,8 +71,7 @@ Public Class Frm_Data
     End Sub
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim j As Integer = 0
-        ' This is the last column index, so the loops cover columns 0 through 8.
-        Dim RecordNum As UInt16 = 8
+        Dim LastColumn As UInt16 = 8
         Try
             If Trim(Me.DataGridView1.Rows(0).Cells(0).Value) = "" Then
                 MsgBox(Info(info_Text.没有要保存的内容), MsgBoxStyle.Information, Info(info_Text.提示))
@@ -90,11 +89,10 @@ Public Class Frm_Data
             If dlg.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
                 Exit Sub
             End If
-            Dim DB As String = dlg.FileName
             Dim filenum As Integer = FreeFile()
             ' OpenMode.Output creates the file or overwrites an existing one.
-            FileOpen(filenum, DB, OpenMode.Output)
-            For j = 0 To RecordNum
+            FileOpen(filenum, dlg.FileName, OpenMode.Output)
+            For j = 0 To LastColumn
                 If Not DataGridView1.Columns(j).Visible Then Continue For
                 Dim str As String = DataGridView1.Columns(j).HeaderText
                 ' Pad by display width, not by characters. Under a double-byte ANSI code page a
@@ -111,7 +109,7 @@ Public Class Frm_Data
             ' Print adds no line break, so each row is ended explicitly.
             Print(filenum, vbCrLf)
             For j = 0 To DataGridView1.Rows.Count - 1
-                For i As Integer = 0 To RecordNum
+                For i As Integer = 0 To LastColumn
                     Dim ss As DataGridViewCell = DataGridView1(i, j)
                     If Not ss.Visible Then Continue For
                     ' A Nothing cell writes nothing, so later values on that line shift left.

@@ -77,8 +77,8 @@ Module Mod_MoreEvent
 
 #Region "----- 读取大事件信息 -----"
     Public Function ReadMoreEventlog_Big() As Boolean
-        Dim read_add As UInt16
-        Dim oil_add As UInt16
+        Dim table As UInt16
+        Dim entry As UInt16
         Dim value As UInt16
         Dim BytesOfBigRecord As Integer = 664
         Try
@@ -110,13 +110,13 @@ Module Mod_MoreEvent
                 ' The high byte picks the label table (0 for events, 1 for shutdowns) and the low
                 ' byte is the index into it. For example, &H0103 gives shutdown entry 3. Any other
                 ' high byte gives a blank type.
-                read_add = value >> 8
-                oil_add = value Mod 256
-                Select Case read_add
+                table = value >> 8
+                entry = value Mod 256
+                Select Case table
                     Case 0
-                        MoreEventRecord_Big(k).EventType = GetDisplayStr(MoreEvent_C, MoreEvent_TW, MoreEvent_E, oil_add) ''事件
+                        MoreEventRecord_Big(k).EventType = GetDisplayStr(MoreEvent_C, MoreEvent_TW, MoreEvent_E, entry) ''事件
                     Case 1
-                        MoreEventRecord_Big(k).EventType = GetDisplayStr(ShutDown_C_real, ShutDown_TW_real, ShutDown_E_real, oil_add)
+                        MoreEventRecord_Big(k).EventType = GetDisplayStr(ShutDown_C_real, ShutDown_TW_real, ShutDown_E_real, entry)
                         ''停机
                     Case Else
                         MoreEventRecord_Big(k).EventType = " "
@@ -167,17 +167,17 @@ Module Mod_MoreEvent
         Dim i As Int16
         Try
             '可以一次性把这60条小事件都读进来！
-            If Not (ReadWriteData(ModAddr, Enum_Modbus_FunCode.ReadHoldingRegisters, CType((startAddr + 4) And &HFFFF, UInt16), regCount * 60, 0, 0, 90)) Then
+            If Not (ReadWriteData(ModAddr, Enum_Modbus_FunCode.ReadHoldingRegisters, (startAddr + 4) And &HFFFF, regCount * 60, 0, 0, 90)) Then
                 Return False
             End If
             ReDim MoreEventRecord_Small(59)
             For i = 0 To 59
                 ' 11 registers per snapshot, so snapshot 2 starts at InData(22).
-                Dim j As Integer = i * 11
+                Dim j As Integer = i * regCount
                 MoreEventRecord_Small(i).转速 = IIf(InData(j + 0) <> &HFFFF, InData(j + 0), 0)
-                MoreEventRecord_Small(i).水温 = IIf(InData(j + 1) <> &HFFFF, Cint16(InData(j + 1)) / 1, 0)
+                MoreEventRecord_Small(i).水温 = IIf(InData(j + 1) <> &HFFFF, Cint16(InData(j + 1)), 0)
                 MoreEventRecord_Small(i).排压 = IIf(InData(j + 2) <> &HFFFF, InData(j + 2), 0)
-                MoreEventRecord_Small(i).排温 = IIf(InData(j + 3) <> &HFFFF, Cint16(InData(j + 3)) / 1, 0)
+                MoreEventRecord_Small(i).排温 = IIf(InData(j + 3) <> &HFFFF, Cint16(InData(j + 3)), 0)
                 MoreEventRecord_Small(i).油压 = IIf(InData(j + 4) <> &HFFFF, InData(j + 4), 0)
                 MoreEventRecord_Small(i).燃油位 = IIf(InData(j + 5) <> &HFFFF, InData(j + 5), 0)
                 MoreEventRecord_Small(i).电池 = Format(IIf(InData(j + 6) <> &HFFFF, InData(j + 6), 0) / 10, "0.0")   '无符号
@@ -197,7 +197,6 @@ Module Mod_MoreEvent
             Return True
         Catch ex As Exception
             Return False
-        Finally
         End Try
     End Function
 #End Region
