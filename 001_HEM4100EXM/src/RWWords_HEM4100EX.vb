@@ -282,8 +282,6 @@ Module RWWords_HEM4100EX
         Dim i, DataNum, DataPointer As UShort
         Dim FrameLength As UShort
         Dim ErrFlag As Boolean
-        Dim ChxStartAddr As UShort
-        Dim LoopTimes As UShort
         Dim ProgressNum As Short
         Dim DataByte() As Byte
 
@@ -292,8 +290,6 @@ Module RWWords_HEM4100EX
                        "ReadWriteZiKu" & "功能码" & FunNum & "起始地址" & vbTab & StartAddr & "长度" & DataLeng & "内容" & ByteNum)
         ReDim DataByte(0)
         DataPointer = 0
-        ChxStartAddr = 0
-        LoopTimes = DataLeng
         ' Any runtime error jumps to LocalErr with ErrFlag False, so the function returns False
         ' and sets ComData_Err. Com_Hold is cleared on both paths.
         On Error GoTo LocalErr

@@ -696,10 +696,10 @@ Module WorkMain_HEM4100EX
                         ZK.LabelStrWord = ZK.LabelStrWord & ChrW(CInt("&h" & addstr))
                     Next
 
-                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "StrWord读扩展UCODE: " & ZK.StrWord.Length & Chr(9) & ZK.StrWord, False)
-                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "OtherStrWord读扩展UCODE: " & ZK.OtherStrWord.Length & Chr(9) & ZK.OtherStrWord, False)
-                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "OtherStrAsc读扩展UCODE: " & ZK.OtherStrAsc.Length & Chr(9) & ZK.OtherStrAsc, False)
-                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "LabelStrWord读扩展UCODE: " & ZK.LabelStrWord.Length & Chr(9) & ZK.LabelStrWord, False)
+                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "StrWord读扩展UCODE: " & ZK.StrWord.Length & vbTab & ZK.StrWord, False)
+                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "OtherStrWord读扩展UCODE: " & ZK.OtherStrWord.Length & vbTab & ZK.OtherStrWord, False)
+                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "OtherStrAsc读扩展UCODE: " & ZK.OtherStrAsc.Length & vbTab & ZK.OtherStrAsc, False)
+                    debugPrint(Strings.Format(Now, "yyyy-MM-dd HH:mm:ss.fff") & "LabelStrWord读扩展UCODE: " & ZK.LabelStrWord.Length & vbTab & ZK.LabelStrWord, False)
                     ComCmd.ReadUcode = False
                 
                     

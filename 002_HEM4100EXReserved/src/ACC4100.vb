@@ -264,7 +264,7 @@ Public Class ACC4100
         If fr IsNot Nothing Then
             fr.Close()
         End If
-        TopLable.Text = (e.Node.Text)
+        TopLabel.Text = e.Node.Text
         Select Case e.Node.Name
             Case "Config", "Module" : fr = New Frm_Module
             Case "Timer" : fr = New Frm_StateDelay
@@ -569,8 +569,6 @@ Public Class ACC4100
             Return True
         Catch ex As Exception
             Return False
-        Finally
-            xmlDoc = Nothing
         End Try
     End Function
 

@@ -63,9 +63,6 @@ Public Class Frm_Maintain
         Define_ACC4100.BigConfig_Maintain.ConfigList(1 + (index - 1) * 20).IndataValue = EditConfig_1.CValue
         Call WriteStrValue(TextBox1, index)
     End Sub
-    Private Sub selectCheck()
-
-    End Sub
     Private Sub TextBox1_LostFocus(sender As Object, e As EventArgs) Handles TextBox1.LostFocus
         If Not frmLoad Then
             Exit Sub
@@ -101,9 +98,10 @@ Public Class Frm_Maintain
     End Sub
     Private Sub WriteStrValue(ByRef UserText As TextBox, ByVal inputindex As Integer)
         Dim tempText As String
-        ' Text equal to entry 72 of any of the three language tables is stored as an empty label.
-        ' Other text is stored with its leading spaces removed.
-        If UserText.Text <> info_Text_C(72) And UserText.Text <> info_Text_TW(72) And UserText.Text <> info_Text_E(72) Then
+        ' Text equal to the label prompt in any of the three languages is stored as an empty
+        ' label. Other text is stored with its leading spaces removed.
+        Dim prompt As ParaSet_ACC4100.info_Text = ParaSet_ACC4100.info_Text.输入维护标签
+        If UserText.Text <> info_Text_C(prompt) And UserText.Text <> info_Text_TW(prompt) And UserText.Text <> info_Text_E(prompt) Then
             tempText = LTrim(UserText.Text)
             UserText.Text = tempText
         Else

@@ -57,7 +57,7 @@ Public Class Frm_Module
             EditConfig_3.CValue = BigConfig_Module.ConfigList(6).IndataValue
             EditConfig_4.CValue = BigConfig_Module.ConfigList(7).IndataValue
         Catch ex As Exception
-            MsgBox(ex.Message + Chr(13) + "Error:" + Name + ".ReadValue", MsgBoxStyle.Critical)
+            MsgBox(ex.Message + vbCr + "Error:" + Name + ".ReadValue", MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub WriteValue()
@@ -72,7 +72,7 @@ Public Class Frm_Module
             BigConfig_Module.ConfigList(6).IndataValue = EditConfig_3.CValue
             BigConfig_Module.ConfigList(7).IndataValue = EditConfig_4.CValue
         Catch ex As Exception
-            MsgBox(ex.Message + Chr(13) + "Error:" + Name + ".WriteValue", MsgBoxStyle.Critical)
+            MsgBox(ex.Message + vbCr + "Error:" + Name + ".WriteValue", MsgBoxStyle.Critical)
         End Try
     End Sub
 

@@ -97,7 +97,7 @@ Public Class Common
     Public Shared fr As Form
     Public Shared frmMain As Form
     Public Shared Frm_MDI As Form
-    Public Shared TopLable As System.Windows.Forms.Label
+    Public Shared TopLabel As System.Windows.Forms.Label
 
     Public Shared ModName As String = ""
     Public Shared ContrConfigName As String = ""

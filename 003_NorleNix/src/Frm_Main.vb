@@ -12,7 +12,7 @@ Public Class Frm_Main
         plugin = _plugin
         Common.frmMain = Me
         Common.Frm_MDI = Me
-        Common.TopLable = LblTop
+        Common.TopLabel = LblTop
         Common.ProgressBar = ProgressBar1
         Common.BtnCancel = BtnCancel
         Common.COM = New System.IO.Ports.SerialPort
