@@ -87,7 +87,7 @@ Partial Public Class Frm_GensState
                         ' °F = 32 + °C × 1.8, so 25 °C shows as "25°C,77°F". The "###" format
                         ' rounds to whole degrees and prints no digits when the result rounds to
                         ' zero.
-                        LblV.Text = CInt(Cint16(RealTimeData(SensorValue))) & "°C," & Format(32 + Cint16(RealTimeData(SensorValue)) * 1.8, "###") & "°F"
+                        LblV.Text = Cint16(RealTimeData(SensorValue)) & "°C," & Format(32 + Cint16(RealTimeData(SensorValue)) * 1.8, "###") & "°F"
                     End If
                 ' Sensor type 4 also lands here, so it is displayed in kPa/bar/psi.
                 Case 2, 4

@@ -5,7 +5,7 @@ Imports NorleNix
 Public Class BigConfig
   Private _Addr As UInt32
   Private _Name As String
-  Private _ReadValue As Boolean
+  Private _IfRWValue As Boolean
   Private _ConfigList As New List(Of Config)
   Property Addr() As UInt32
     Get
@@ -25,10 +25,10 @@ Public Class BigConfig
   End Property
   Property IfRWValue() As Boolean
     Get
-      Return _ReadValue
+      Return _IfRWValue
     End Get
     Set(ByVal value As Boolean)
-      _ReadValue = value
+      _IfRWValue = value
     End Set
   End Property
   Property ConfigList() As List(Of Config)
@@ -87,7 +87,7 @@ Public Class BigConfig
   End Function
   Public Function WriteConfig(ByVal BarValue As Byte, ByVal AvgBar As Byte) As Boolean
     ' Progress share per register, e.g. AvgBar 20 over 10 registers gives 2 per register.
-    Dim SpacBar As Double = CDbl(AvgBar) / ConfigList.Count
+    Dim BarPerRegister As Double = CDbl(AvgBar) / ConfigList.Count
     Dim i As Int16
     For i = 0 To ConfigList.Count - 1
       ' Only registers whose pending value differs from the last device read are written.
@@ -115,7 +115,7 @@ Public Class BigConfig
 
       ' The flag is cleared before returning, so the next write does not start cancelled.
       If CancelFlag = True Then CancelFlag = False : Return False
-      NorleNix.Common.ProgressBar.Value = BarValue + CInt(i * SpacBar)
+      NorleNix.Common.ProgressBar.Value = BarValue + CInt(i * BarPerRegister)
     Next
     Return True
   End Function
