@@ -4,8 +4,8 @@
 ''' </summary>
 Module InitValue_HEM4100EX
     ''' <summary>
-    ''' VB upper bounds are inclusive, so these arrays hold 27, 13, 260, 90 and 14 words. The counts
-    ''' passed to BigConfig at the end of SetInitvalue must match these lengths.
+    ''' These arrays hold 27, 13, 260, 90 and 14 words. The counts passed to BigConfig at the end of
+    ''' SetInitvalue must match these lengths.
     ''' </summary>
     Public InitValue_Config_Bypass(26) As UInt16
     Public InitValue_Config_Module(12) As UInt16

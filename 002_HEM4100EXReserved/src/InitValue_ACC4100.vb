@@ -5,9 +5,8 @@
 Module InitValue_ACC4100
 
     ''' <summary>
-    ''' VB array bounds are inclusive, so (13) holds 14 words. Each size here must equal the word
-    ''' count passed to BigConfig at the end of SetInitvalue. Resize both together, or the block
-    ''' length no longer matches the table.
+    ''' Each size here must equal the word count passed to BigConfig at the end of SetInitvalue.
+    ''' Resize both together, or the block length no longer matches the table.
     ''' </summary>
     Public InitValue_Config_Timer(13) As UShort
     Public InitValue_Config_Engine(56) As UShort
