@@ -237,7 +237,7 @@ Public Class EditConfig_
             ' ValueChanged, so the event is raised here directly. Otherwise the assignment raises
             ' it through TrackBar1_ValueChanged, so CValueChange fires once either way.
             If Me.TrackBar1.Value = _trackValue Then
-                Me.OnMyTrack_ValueChange(Nothing)
+                Me.OnCValueChange(Nothing)
             Else
                 Me.TrackBar1.Value = _trackValue
             End If
@@ -284,7 +284,7 @@ Public Class EditConfig_
     ''' e is Nothing when the change comes through the CValue setter, so handlers must not rely on
     ''' it.
     ''' </summary>
-    Protected Overridable Sub OnMyTrack_ValueChange(ByRef e As System.EventArgs)
+    Protected Overridable Sub OnCValueChange(ByRef e As System.EventArgs)
         RaiseEvent CValueChange(Me, e)
     End Sub
 
@@ -295,7 +295,6 @@ Public Class EditConfig_
     ''' This matches the designer's Panel2 left edge, and CNumRightMove offsets from it.
     ''' </summary>
     Dim panel2Left As Long = 124
-    Dim cRangeLeft As Long = 468
     Dim IfInit As Boolean = False
     Public Sub New()
         ' 此调用是 Windows 窗体设计器所必需的。
@@ -354,9 +353,7 @@ Public Class EditConfig_
         Try
             _trackValue = Me.TrackBar1.Value
             Me.NumericUpDown1.Value = CDec(Me.TrackBar1.Value / _ntScale)
-            If IfInit Then
-                Me.OnMyTrack_ValueChange(e)
-            End If
+            Me.OnCValueChange(e)
         Catch ex As Exception
             MsgBox(ex.ToString, MsgBoxStyle.Information, ModName)
         End Try

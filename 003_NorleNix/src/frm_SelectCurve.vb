@@ -163,7 +163,6 @@ Public Class frm_SelectCurve
             ' The last row is never returned as a selection.
             If DataGridView1.SelectedRows(0).Index <> DataGridView1.RowCount - 1 Then
                 selectCurve = CType(DataGridView1.SelectedRows(0).Tag, CurveInfo)
-                selectCurve = selectCurve
                 ' Only this path returns OK. Exit closes the form without setting it.
                 Me.DialogResult = Windows.Forms.DialogResult.OK
                 Me.Close()
