@@ -399,7 +399,6 @@ Module RWWords_HEM4100EX
             '---------接受数据 
             ReDim DataByte(9)
             If FunNum = 10 Then
-                ReDim DataByte(6 + DataNum + 1 + 1)
                 ReDim DataByte(8)
             End If
             ' Waits for one reply: up to 300 ms for a USB report, or up to 1000 ms for the serial
@@ -576,10 +575,8 @@ LocalErr:
     End Sub
 
     Public Sub WriteFlashString(Optional startProgressBar As Integer = -1, Optional endProgressBar As Integer = -1)
-        Dim strNum As Int32
         ProgressBar.Visible = True
         '----------值、单位、标签
-        strNum = Len(ZK.ByteNum) / 2 / 2048
         ZK.ByteNum = ZK.MenuString
         ' The menu area gets function 9 with lengths 0 and 1 before MenuString is written. A
         ' failure in either call stops before any data is sent.
