@@ -3,7 +3,6 @@
 ''' event.
 ''' </summary>
 Public Module USB_HID_ACC4100
-    Private bAlertable As Integer
     Private Capabilities As USB_HID_API_ACC4100.HIDP_CAPS
     Private DataString As String
     Private DetailData As Integer
@@ -306,13 +305,10 @@ Public Module USB_HID_ACC4100
 
         Dim PreparsedDataString(0 To 29) As Byte
         Dim TheValueCaps() As Byte
-        Dim InfoString As Object
 
         Result = USB_HID_API_ACC4100.HidD_GetPreparsedData(HIDHandle, PreparsedData)
         Result = USB_HID_API_ACC4100.RtlMoveMemory(PreparsedDataString(0), PreparsedData, 30)
 
-        InfoString = PreparsedDataString
-        InfoString = System.Text.Encoding.Unicode.GetString(InfoString)
 
         Result = USB_HID_API_ACC4100.HidP_GetCaps(PreparsedData, Capabilities)
 
@@ -370,7 +366,6 @@ Public Module USB_HID_ACC4100
                                    NumberOfBytesRead, HIDOverlapped)
 
 
-            bAlertable = True
             Result = USB_HID_API_ACC4100.WaitForSingleObject(EventObject, 100)
 
 
@@ -414,8 +409,6 @@ Public Module USB_HID_ACC4100
         Dim OutputReport() As Byte
         Dim NumberOfBytesWritten As Integer
 
-        Dim writeResult As Byte = 0
-
         If Not MyDeviceDetected And Not DeviceWasFound Then
             MyDeviceDetected = FindTheHid()
         ElseIf Not MyDeviceDetected And DeviceWasFound Then
@@ -423,7 +416,7 @@ Public Module USB_HID_ACC4100
         End If
 
         If Not MyDeviceDetected And Not DeviceWasFound Then
-            Return writeResult
+            Return 0
 
         Else
 
@@ -458,7 +451,7 @@ Public Module USB_HID_ACC4100
         End If
 
 
-        Return writeResult
+        Return 0
 
     End Function
 
