@@ -44,7 +44,7 @@ Public Class HEM4100EX
         If fr IsNot Nothing Then
             fr.Close()
         End If
-        TopLabel.Text = (e.Node.Text)
+        TopLabel.Text = e.Node.Text
         Select Case e.Node.Name
             Case "Monitor", "Engine Status" : fr = New Frm_GensState
             Case "Event Log" : fr = New Frm_Event

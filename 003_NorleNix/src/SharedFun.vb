@@ -123,8 +123,8 @@ Public Class SharedFun
             Else
                 If ShortFlag = True Then
                     ' bar is kPa / 100 and psi is kPa × 0.145, both taken from the signed
-                    ' register like kPa. 100 kPa gives "1.0 bar , 14.5 Psi" here and "1.00 bar , 14.50 Psi"
-                    ' below.
+                    ' register like kPa. 100 kPa gives "1.0 bar , 14.5 Psi" here and
+                    ' "1.00 bar , 14.50 Psi" below.
                     Return SharedFun.GetMonitorValue(PressValue) & "kPa" & " , " & Format((SharedFun.Cint16(PressValue) / 100), "0.0") & " bar" & " , " & Format((SharedFun.Cint16(PressValue) * 0.145), "0.0") & " Psi"
                 End If
                 Return SharedFun.GetMonitorValue(PressValue) & "kPa" & " , " & Format((SharedFun.Cint16(PressValue) / 100), "0.00") & " bar" & " , " & Format((SharedFun.Cint16(PressValue) * 0.145), "0.00") & " Psi"
